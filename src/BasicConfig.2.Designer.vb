@@ -1,0 +1,54 @@
+Partial Class BasicConfig
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ckbEnScript4 As CheckBox
+    Friend WithEvents ckbEnScript3 As CheckBox
+    Friend WithEvents ckbEnScript2 As CheckBox
+    Friend WithEvents ckbEnScript1 As CheckBox
+    Friend WithEvents lblScrpt1 As Label
+    Friend WithEvents lblProgramEn As Label
+    Friend WithEvents lblFStopIO As Label
+    Friend WithEvents lblStpModeEn As Label
+    Friend WithEvents lblScriptStop As Label
+    Friend WithEvents lblMotorStop As Label
+    Friend WithEvents ckbEnPointGo As CheckBox
+    Friend WithEvents lblIOEn As Label
+    Friend WithEvents lblMotorComEn As Label
+    Friend WithEvents lblFStopHBit As Label
+    Friend WithEvents Label4 As Label
+    Friend WithEvents Label2 As Label
+    Friend WithEvents lblErTemp As Label
+    Friend WithEvents cbxErVoltage As ComboBox
+    Friend WithEvents cbxErOt As ComboBox
+    Friend WithEvents cbxErMotor As ComboBox
+    Friend WithEvents lblErMotor As Label
+    Friend WithEvents Label6 As Label
+    Friend WithEvents lblOvrunOrg As Label
+    Friend WithEvents Label1 As Label
+    Friend WithEvents Label8 As Label
+    Friend WithEvents Label5 As Label
+    Friend WithEvents Label7 As Label
+    Friend WithEvents Label3 As Label
+    Friend WithEvents ckbOROTL4 As CheckBox
+    Friend WithEvents ckbOROTL3 As CheckBox
+    Friend WithEvents ckbOROTL2 As CheckBox
+    Friend WithEvents ckbOROTL1 As CheckBox
+    Friend WithEvents ckbOROTH4 As CheckBox
+    Friend WithEvents ckbOROTH3 As CheckBox
+    Friend WithEvents ckbOROTH2 As CheckBox
+    Friend WithEvents ckbOROTH1 As CheckBox
+    Friend WithEvents ckbOROrgL4 As CheckBox
+    Friend WithEvents ckbOROrgL3 As CheckBox
+    Friend WithEvents ckbOROrgL2 As CheckBox
+    Friend WithEvents ckbOROrgL1 As CheckBox
+    Friend WithEvents ckbOROrgH4 As CheckBox
+    Friend WithEvents ckbOROrgH3 As CheckBox
+    Friend WithEvents ckbOROrgH2 As CheckBox
+    Friend WithEvents ckbOROrgH1 As CheckBox
+    Friend WithEvents ckbFStopL4 As CheckBox
+    Friend WithEvents ckbFStopL3 As CheckBox
+    Friend WithEvents ckbFStopL2 As CheckBox
+    Friend WithEvents ckbFStopL1 As CheckBox
+    Friend WithEvents ckbFStopH4 As CheckBox
+    Friend WithEvents ckbFStopH3 As CheckBox
+End Class

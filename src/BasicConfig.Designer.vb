@@ -1,0 +1,55 @@
+Partial Class BasicConfig
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lblOvrRMd As Label
+    Friend WithEvents lblErrorSend As Label
+    Friend WithEvents MenuStrip As MenuStrip
+    Friend WithEvents ファイルFToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 開くOToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 保存SToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents gbxConfig As GroupBox
+    Friend WithEvents cbxErTemp As ComboBox
+    Friend WithEvents lblRespMd As Label
+    Friend WithEvents ToolStripSeparator1 As ToolStripSeparator
+    Friend WithEvents 終了XToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents SaveFileDialog As SaveFileDialog
+    Friend WithEvents OpenFileDialog As OpenFileDialog
+    Friend WithEvents btnRomRead As Button
+    Friend WithEvents btnSend As Button
+    Friend WithEvents btnUnlock As Button
+    Friend WithEvents lblOTSide As Label
+    Friend WithEvents cbxScrAutoStart As ComboBox
+    Friend WithEvents lblScrMd As Label
+    Friend WithEvents ToolTip1 As ToolTip
+    Friend WithEvents gbxIO As GroupBox
+    Friend WithEvents lblOutputE As Label
+    Friend WithEvents lblPulDown As Label
+    Friend WithEvents lblStandard As Label
+    Friend WithEvents lblPulUp As Label
+    Friend WithEvents pnlIOBit4 As Panel
+    Friend WithEvents rbtCh4OutputE As RadioButton
+    Friend WithEvents rbtCh4PullDown As RadioButton
+    Friend WithEvents rbtCh4Standard As RadioButton
+    Friend WithEvents rbtCh4PulUp As RadioButton
+    Friend WithEvents pnlIOBit3 As Panel
+    Friend WithEvents rbtCh3OutputE As RadioButton
+    Friend WithEvents rbtCh3PullDown As RadioButton
+    Friend WithEvents rbtCh3Standard As RadioButton
+    Friend WithEvents rbtCh3PulUp As RadioButton
+    Friend WithEvents pnlIOBit2 As Panel
+    Friend WithEvents rbtCh2OutputE As RadioButton
+    Friend WithEvents rbtCh2PullDown As RadioButton
+    Friend WithEvents rbtCh2Standard As RadioButton
+    Friend WithEvents rbtCh2PulUp As RadioButton
+    Friend WithEvents pnlIOBit1 As Panel
+    Friend WithEvents rbtCh1OutputE As RadioButton
+    Friend WithEvents rbtCh1PullDown As RadioButton
+    Friend WithEvents rbtCh1Standard As RadioButton
+    Friend WithEvents rbtCh1PulUp As RadioButton
+    Friend WithEvents lblIOBit1 As Label
+    Friend WithEvents gbxEnMotion As GroupBox
+    Friend WithEvents ckbEnScript8 As CheckBox
+    Friend WithEvents ckbEnScript7 As CheckBox
+    Friend WithEvents ckbEnScript6 As CheckBox
+    Friend WithEvents ckbEnScript5 As CheckBox
+End Class

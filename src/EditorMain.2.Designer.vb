@@ -1,0 +1,54 @@
+Partial Class EditorMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MenuStrip As System.Windows.Forms.MenuStrip
+    Friend WithEvents ファイルFToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ファイルから読込みRToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ファイルへ保存WToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 設定SToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CAN通信ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnScript8 As System.Windows.Forms.Button
+    Friend WithEvents btnScript7 As System.Windows.Forms.Button
+    Friend WithEvents btnScript6 As System.Windows.Forms.Button
+    Friend WithEvents btnScript5 As System.Windows.Forms.Button
+    Friend WithEvents btnScript2 As System.Windows.Forms.Button
+    Friend WithEvents btnScript1 As System.Windows.Forms.Button
+    Friend WithEvents btnScript4 As System.Windows.Forms.Button
+    Friend WithEvents btnScript3 As System.Windows.Forms.Button
+    Friend WithEvents btnScriptWrite As System.Windows.Forms.Button
+    Friend WithEvents btnScriptRead As System.Windows.Forms.Button
+    Friend WithEvents lblScriptNo As System.Windows.Forms.Label
+    Friend WithEvents tssCANConnect As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents pnlDataInput As System.Windows.Forms.Panel
+    Friend WithEvents gbxScriptView As System.Windows.Forms.GroupBox
+    Friend WithEvents vsbScriptScroll As System.Windows.Forms.VScrollBar
+    Friend WithEvents StatusStrip As System.Windows.Forms.StatusStrip
+    Friend WithEvents btnCANConnect As System.Windows.Forms.Button
+    Friend WithEvents gbxDataInput As System.Windows.Forms.GroupBox
+    Friend WithEvents gbxAction As System.Windows.Forms.GroupBox
+    Friend WithEvents lblVersion As System.Windows.Forms.Label
+    Friend WithEvents OpenFileDialog As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents SaveFileDialog As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents btnJOGPlus As System.Windows.Forms.Button
+    Friend WithEvents btnJOGMinus As System.Windows.Forms.Button
+    Friend WithEvents gbxJOG As System.Windows.Forms.GroupBox
+    Friend WithEvents lblPulsUnit As System.Windows.Forms.Label
+    Friend WithEvents lblJOGSpeedUnit As System.Windows.Forms.Label
+    Friend WithEvents pnlNowPos As System.Windows.Forms.Panel
+    Friend WithEvents tssCANStatus As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents gbxMonitor As System.Windows.Forms.GroupBox
+    Friend WithEvents lblNowPosData As System.Windows.Forms.Label
+    Friend WithEvents lblNowPos As System.Windows.Forms.Label
+    Friend WithEvents cbxMonitorON As System.Windows.Forms.CheckBox
+    Friend WithEvents btnDispChange As System.Windows.Forms.Button
+    Friend WithEvents cmsPDtEdit As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents 行削除DToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 行挿入IToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SEEDEDITORのバージョン情報AToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SEED設定ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 固定設定表示BToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 基本設定MToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+End Class

@@ -1,0 +1,457 @@
+Imports System.IO
+Imports System.Text
+Imports System.Threading
+
+Partial Public Class EditorMain
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>モータのON/OFFを行う</summary>
+    Public Sub MotorOnOff(ByVal sID As Integer, ByVal sw As Integer)
+        ' sw=0: OFF      sw=1:ON
+        Dim Param(6) As String : Dim ParamStr As String : Dim FuncStr As String : Dim CANLine As String : Dim PRCnt As Integer
+        Dim xBuf(256) As Byte
+
+        If IsReceiveMotorCont() Then
+            MessageBx(CNF_MSG_MS_MOTOR_CONT_RECEIVE_ACCESS_NOT_ONLY_FOUCED_OUTAGE(), TTL_COM_PORT(), MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Exit Sub
+        End If
+
+        StatusDisplayClear()
+        ' Raise MonitorStop before touching the port so the monitor timer stays off the line
+        ' during this exchange. Sleep(0) gives up the rest of the time slice only when the monitor
+        ' was running.
+        Dim OldStop As Boolean = MonitorStop : MonitorStop = True : If Not OldStop Then Thread.Sleep(0)
+        For PRCnt = 0 To 5 : Param(PRCnt) = "" : Next
+        Param(0) = sID.ToString
+        If sw = 0 Then
+            ' Both branches use sequence 80 and differ only in Param(1).
+            Param(1) = "0" : CommonClass.ResistSequenceDataLine(sID, ParamStr, 80, Param, 0)
+        Else
+            Param(1) = "1" : CommonClass.ResistSequenceDataLine(sID, ParamStr, 80, Param, 0)
+        End If
+        '--- CAN Header Setting START
+        ScriptClass.CANHeaderSetting(sID, FuncStr, 6) : CANLine = FuncStr & ParamStr & vbCr
+        '--- CAN Header Setting END
+        CANPortDiscared()
+        If CANPortWrite(CANLine) = 0 Then
+            ' Only a return of 13 continues. 13 is the carriage-return code, the same terminator
+            ' appended to CANLine. Any other result leaves the status and monitor flags untouched.
+            If GetPacketResponse() = 13 Then
+                ' With RespMd 1 the extra reply is read. xBuf has 257 elements, so a 256-byte read
+                ' fits.
+                If CommonClass.SEED(sID - 1).BSet.RespMd = 1 Then Call CANPortPacketRead(xBuf, 0, 256)
+                CtrlStatusDispOn(sID - 1) = True
+                ' On success the monitor resumes even if it was stopped on entry. On any failure
+                ' MonitorStop stays True.
+                MonitorStop = False
+            End If
+        End If
+    End Sub
+    ''' <summary>読込ボタン用リセット処理</summary>
+    Private Sub btnOneReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOneReset.Click
+        Dim Param(6) As String : Dim ParamStr As String : Dim FuncStr As String : Dim CANLine As String : Dim PRCnt As Integer : Dim sID As Integer
+        Dim xBuf(256) As Byte
+        sID = DispFixedID
+        ' Only a ConnectedID value of exactly 1 allows the reset.
+        If ConnectedID(sID - 1) = 1 Then
+            If IsReceiveMotorCont() Then
+                MessageBx(CNF_MSG_MS_MOTOR_CONT_RECEIVE_ACCESS_NOT_ONLY_FOUCED_OUTAGE(), TTL_COM_PORT(), MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Exit Sub
+            End If
+            StatusDisplayClear()
+            Dim OldStop As Boolean = MonitorStop : MonitorStop = True : If Not OldStop Then Thread.Sleep(0)
+            For PRCnt = 0 To 5 : Param(PRCnt) = "" : Next
+            ' Sequence 111 is sent with all parameters empty.
+            CommonClass.ResistSequenceDataLine(sID, ParamStr, 111, Param, 0)
+            '--- CAN Header Setting START
+            ScriptClass.CANHeaderSetting(sID, FuncStr, 6) : CANLine = FuncStr & ParamStr & vbCr
+            '--- CAN Header Setting END
+            CANPortDiscared()
+            If CANPortWrite(CANLine) = 0 Then
+                If GetPacketResponse() = 13 Then
+                    If CommonClass.SEED(sID - 1).BSet.RespMd = 1 Then Call CANPortPacketRead(xBuf, 0, 256)
+                    ' Refresh the target display, then put the monitor back as it was.
+                    TrgPosDisp(sID) : MonitorStop = OldStop
+                End If
+            End If
+        End If
+    End Sub
+    ''' <summary>全IDリセット処理</summary>
+    Public Sub AllReset()
+        Dim Param(6) As String : Dim PRCnt As Integer : Dim ParamStr As String : Dim CANLine As String : Dim FuncStr As String
+        StatusDisplayClear()
+        Dim OldStop As Boolean = MonitorStop : MonitorStop = True : If Not OldStop Then Thread.Sleep(0)
+        For PRCnt = 0 To 5 : Param(PRCnt) = "" : Next : Param(0) = "0" : Param(1) = ""
+        ' CANHeaderSetting receives ID 0 here, the same form btnErrorReset_Click uses.
+        CommonClass.ResistSequenceDataLine(DispFixedID, ParamStr, 111, Param, 0)
+        '--- CAN Header Setting START
+        ScriptClass.CANHeaderSetting(0, FuncStr, 6) : CANLine = FuncStr & ParamStr & vbCr
+        '--- CAN Header Setting END
+        CANPortDiscared()
+        If CANPortWrite(CANLine) = 0 Then
+            ' The monitor is restored only after a 13 response.
+            If GetPacketResponse() = 13 Then MonitorStop = OldStop
+        End If
+    End Sub
+    ''' <summary>マウスの右クリックが押された場合　CANSendウインドウを表示する(途中)</summary>
+    Private Sub lblMainTitle_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lblMainTitle.MouseClick
+        ' Only a right click opens CANSend.
+        If e.Button = Windows.Forms.MouseButtons.Right Then CANSend.Show()
+    End Sub
+    ''' <summary>プログラムステータス取得IOモニタ同時でのONは使用できないようにする。</summary>
+    Private Sub cbxPrgStatus_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbxPrgStatus.CheckedChanged
+        ' While any monitor is on, clear the step highlights and reset both selection indexes to
+        ' -1.
+        If cbxMonitorON.Checked Or cbxIOMonitor.Checked Or cbxPrgStatus.Checked Then
+            If ExSel <> -1 Then StepPanel(ExSel).BackColor = Color.White : ExSel = -1
+            If LastExSel <> -1 Then StepPanel(LastExSel).BackColor = Color.White : LastExSel = -1
+        End If
+        ProgramStatusDisp(cbxMonitorON.Checked)
+        ' The three monitor check boxes share one counter. Each check adds 1 and each uncheck
+        ' subtracts 1, so with two monitors on MonitorCount is 2. Every change of Checked must
+        ' pass through these handlers to keep it balanced.
+        If cbxPrgStatus.Checked Then : MonitorCount += 1 : Else : MonitorCount -= 1 : End If
+
+        ' Keep copies of the three check states for code that reads the flags instead of the
+        ' controls.
+        cbxIOMonitorChecked = cbxIOMonitor.Checked : cbxMonitorONChecked = cbxMonitorON.Checked : cbxPrgStatusChecked = cbxPrgStatus.Checked
+    End Sub
+    ''' <summary>モニタオンオフ 2010.0426 モニタが動作中なのか停止中であるのか確認するためにカウントを入れるように</summary>
+    Private Sub cbxMonitorON_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbxMonitorON.CheckedChanged
+        ' Same counting rule as cbxPrgStatus_CheckedChanged. Increment on check, decrement on
+        ' uncheck.
+        MonitorDisp(cbxMonitorON.Checked) : If cbxMonitorON.Checked Then : MonitorCount += 1 : Else : MonitorCount -= 1 : End If
+    End Sub
+    ''' <summary>IOモニタオンオフ 2010.0426 モニタが動作中なのか停止中であるのか確認するためにカウントを入れるように</summary>
+    Private Sub cbxIOMonitor_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbxIOMonitor.CheckedChanged
+        ' Same counting rule as cbxPrgStatus_CheckedChanged. Increment on check, decrement on
+        ' uncheck.
+        IODisp(cbxIOMonitor.Checked) : If cbxIOMonitor.Checked Then : MonitorCount += 1 : Else : MonitorCount -= 1 : End If
+    End Sub
+    ''' <summary>右クリックでメンテ画面表示</summary>
+    Private Sub lblVersion_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lblVersion.MouseClick
+        ' Only a right click opens the maintenance window.
+        If e.Button = Windows.Forms.MouseButtons.Right Then Maintenance.Show()
+    End Sub
+    ''' <summary>時間設定 2009.03.20</summary>
+    Private Sub nudMonitorTime_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' Timer interval in milliseconds, taken straight from the spin box.
+        tmMonit.Interval = CInt(nudMonitorTime.Value)
+    End Sub
+    ''' <summary>フォームが閉じられる時に行われる処理</summary>
+    Private Sub EditorMain_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+        If btnCANConnect.Text.Equals(BTN_CONNECT_TTL(1)) Then Call CANCutsub()
+        Dim InBf As Integer : Dim OutBf As Integer : Dim PrOpn As Boolean
+        ' If IsOpen throws, try to close the port anyway. PrOpn then stays False, so the closing
+        ' sequence below is skipped.
+        Try : PrOpn = SerialPort.IsOpen : Catch ex As Exception : Dim dummy As String = ex.Message : Try : SerialPort.Close() : Catch ex2 As Exception : Dim dummy2 As String = ex2.Message : End Try : End Try
+        If PrOpn Then
+            CANPortWrite("C" & vbCr) : GetPacketResponse() : CANEnable = False
+            ' Wait one monitor interval, in milliseconds like tmMonit.Interval, for the reply to
+            ' drain before closing. A value of 100 gives 100 ms. The "* 1" does not change the
+            ' value.
+            Thread.Sleep(CInt(nudMonitorTime.Value) * 1)
+            If Debug_Mode Then
+                ' In debug mode, report any bytes still queued in either direction before the port
+                ' is closed.
+                InBf = SerialPort.BytesToRead : OutBf = SerialPort.BytesToWrite
+                If (InBf <> 0) Or (OutBf <> 0) Then
+                    MessageBx(String.Format(ERR_MSG_SERIAL_CLOSE_BUFFER_LEFT(), InBf.ToString, OutBf.ToString), TTL_SERIAL_PORT(), MessageBoxButtons.OK, MessageBoxIcon.Information)
+                End If
+            End If
+            CANPortClose()
+        End If
+        ' Leave the monitor stopped whether or not the port was open.
+        MonitorStop = True
+    End Sub
+    ''' <summary>CAN通信開始終了を行う</summary>
+    Private Sub btnCANConnect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCANConnect.Click
+        Dim ConSts As Integer : Dim TBf(3) As Byte
+        If Debug_Mode Then
+            Dim StartTimeUSB As Date : StartTimeUSB = DateTime.Now
+            Dim PortWriteWriter As New StreamWriter((CurrentFolder & "\CANPortWrite.txt"), True, System.Text.Encoding.Default)
+            PortWriteWriter.WriteLine((StartTimeUSB.ToString & " " & ZeroPlus((StartTimeUSB.Millisecond Mod 1000).ToString, 3) & " : " & "Clicked btnCANConnect"))
+            PortWriteWriter.Close()
+        End If
+        ' While UnHoldedFlag is set, connecting and disconnecting are both refused.
+        If UnHoldedFlag Then
+            MessageBox.Show(ERR_MSG_UNEXPECTED_COMM_PROBREM(), TTL_ERR_CAN_PORT_CONNECT(), MessageBoxButtons.OK, MessageBoxIcon.Error) : Exit Sub
+        End If
+        Dim CurText As String = btnCANConnect.Text
+        ' The button stays disabled with a wait cursor until the click is finished. Every Exit Sub
+        ' below must restore colour, Enabled and Cursor, as the ones at 155, 168 and 262 do.
+        btnCANConnect.BackColor = Color.Gold : btnCANConnect.Enabled = False : Cursor = Cursors.WaitCursor
+
+        ' The caption decides the action. BTN_CONNECT_TTL(0) means connect, anything else means
+        ' disconnect. FormClosed tests BTN_CONNECT_TTL(1) to decide whether to disconnect.
+        If CurText.Equals(BTN_CONNECT_TTL(0)) Then
+            '通信開始ボタンの処理　USB通信開始/USB&Motor通信開始をする
+            If COMEnable And CANEnable Then
+                ' Already connected while motor-controller reception is active, so refuse and
+                ' restore the button.
+                If (IsReceiveMotorCont()) Then
+                    MessageBx(CNF_MSG_MS_MOTOR_CONT_RECEIVE_ACCESS_NOT_ONLY_FOUCED_OUTAGE(), TTL_COM_PORT(), MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    btnCANConnect.BackColor = Color.White : btnCANConnect.Enabled = True : Cursor = Cursors.Default
+                    ActiveControl = btnCANConnect
+                    Exit Sub
+                End If
+            End If
+            ' Wait COM_MOTR_CONT_TIME_MAX after connecting before checking IsReceiveMotorCont, so
+            ' the check sees the state after connection.
+            ConSts = CANConnectsub() : Delay(COM_MOTR_CONT_TIME_MAX)
+            If IsReceiveMotorCont() Then
+                If COMEnable And CANEnable Then
+                    ' The caption stays on the connect text, but the stop, script-stop and
+                    ' error-reset buttons are enabled anyway.
+                    btnCANConnect.Text = BTN_CONNECT_TTL(0) : btnAStop.Enabled = True : btnScrptStop.Enabled = True : btnErrorReset.Enabled = True : btnReleaseAStop.Enabled = True
+                    MessageBx(CNF_MSG_MS_MOTOR_CONT_RECEIVE_ACCESS_NOT_ONLY_FOUCED_OUTAGE(), TTL_COM_PORT(), MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Else
+                    MessageBx(CNF_MSG_MS_MOTOR_CONT_RECEIVE_NOT_ACCESS(), TTL_COM_PORT(), MessageBoxButtons.OK, MessageBoxIcon.Information)
+                End If
+                btnCANConnect.BackColor = Color.White : btnCANConnect.Enabled = True : Cursor = Cursors.Default
+                ActiveControl = btnCANConnect
+                Exit Sub
+            End If
+            ' Stop the monitor before scanning. If ConSts is -1 it stays stopped and no controls
+            ' are enabled.
+            MonitorStop = True
+            If ConSts <> -1 Then
+                StatusDisplayClear()
+                If COMEnable Then
+                    Call ScanID() : Call CANUSBStatus(TBf)
+                    btnAStop.Enabled = True : btnReleaseAStop.Enabled = True
+                    tmMonit.Enabled = True : tmMonitStart = DateTime.Now : MonitorStop = False
+                    ' Model codes 3 and 4 label AD3 as the Z phase. DisplayLanguge 0 selects the
+                    ' Japanese text.
+                    If (ModelName(DispFixedID - 1) = 3) Or (ModelName(DispFixedID - 1) = 4) Then
+                        If (CommonClass.DisplayLanguge = 0) Then lblAD3.Text = "Z相" Else lblAD3.Text = "Z-phase"
+                    Else
+                        lblAD3.Text = "AD3"
+                    End If
+                    ' Controls are enabled only when the displayed ID is connected. Otherwise the
+                    ' same controls are disabled and script state is reset to 0.
+                    If ConnectedID(DispFixedID - 1) = 1 Then
+                        btnScriptRead.Enabled = True : btnScriptWrite.Enabled = True
+                        btnScript1.Enabled = True : btnScript2.Enabled = True : btnScript3.Enabled = True : btnScript4.Enabled = True
+                        btnScript5.Enabled = True : btnScript6.Enabled = True : btnScript7.Enabled = True : btnScript8.Enabled = True
+                        btnRegRef.Enabled = True
+                        gbxJOG.Enabled = True : gbxMonitor.Enabled = True : gbxIO.Enabled = True : gbxAction.Enabled = True : gbxProgramStatus.Enabled = True
+                        btnMotorOn.Enabled = True : btnMotorOff.Enabled = True : btnErrorReset.Enabled = True : btnScrptStop.Enabled = True : btnReleaseAStop.Enabled = True
+                        btnGo.Enabled = True : btnJOGPlus.Enabled = True : btnJOGMinus.Enabled = True : nudTarget.Enabled = True : nudJOGStep.Enabled = True : nudJOGSpeed1.Enabled = True
+                        btnOneReset.Enabled = True : lblDestination.Enabled = True : lblJOGPuls.Enabled = True : lblJOGSpeed1.Enabled = True : lblPulsUnit.Enabled = True : lblJOGSpeedUnit.Enabled = True
+                        cbxMonitorON.Enabled = True : lblNowPos.Enabled = True : lblSpeed.Enabled = True : lblDeviation.Enabled = True
+                        lblNowPosData.Enabled = True : lblSpeedData.Enabled = True : lblDeviationData.Enabled = True
+                        lblNowPosUnit.Enabled = True : lblSpeedUnit.Enabled = True : lblDeviationUnit.Enabled = True : lblCurrent.Enabled = True
+                        lblMathCurrent.Enabled = True
+                        If (TargetPosToMonit = True) Then
+                            lblTarget.Enabled = True : pnlTarget.Enabled = True : lblTargetData.Enabled = True : lblTargetUnit.Enabled = True
+                        End If
+                        ' Model 2 shows voltage only in control modes 3 and 4.
+                        If (ModelName(DispFixedID - 1) = 2) And (CommonClass.SEED(DispFixedID - 1).FSet.MtrCtrlType.Mode <> 3) And (CommonClass.SEED(DispFixedID - 1).FSet.MtrCtrlType.Mode <> 4) Then
+                            lblVolt.Enabled = False : lblVoltData.Enabled = False : lblVoltUnit.Enabled = False
+                        Else
+                            lblVolt.Enabled = True : lblVoltData.Enabled = True : lblVoltUnit.Enabled = True
+                        End If
+                        lblOutCurrentData.Enabled = True : lblMsrCurData.Enabled = True : lblTemprature.Enabled = True : lblTmprtData.Enabled = True : lblOpCurUnit.Enabled = True : lblMsrCurUnit.Enabled = True : lblTmprtUnit.Enabled = True : lblStatus.Enabled = True
+                        pnlStatus.Enabled = True : cbxIOMonitor.Enabled = True : lblAD3.Enabled = True
+                        ' Model 4 has no AD2 display.
+                        If (ModelName(DispFixedID - 1) = 4) Then
+                            lblAD2.Enabled = False : pnlAD2.Enabled = False
+                        Else
+                            lblAD2.Enabled = True : pnlAD2.Enabled = True
+                        End If
+                        lblAD1.Enabled = True : lblAD0.Enabled = True : lblIO3.Enabled = True : lblIO2.Enabled = True : lblIO1.Enabled = True : lblIO0.Enabled = True : cbxPrgStatus.Enabled = True
+                        lblExecScriptNo.Enabled = True : lblExecLine.Enabled = True
+                        ' Models 1 and 2 do not show the executing point number.
+                        If (ModelName(DispFixedID - 1) <> 2) And (ModelName(DispFixedID - 1) <> 1) Then lblExecPntNo.Enabled = True Else lblExecPntNo.Enabled = False
+                        ' The four extra I/O banks are shown only for models 7 and 8.
+                        If (ModelName(DispFixedID - 1) = 7) Or (ModelName(DispFixedID - 1) = 8) Then
+                            lblIOBank1.Enabled = True : lblIObit1017.Enabled = True : pnlIOBank1.Enabled = True : lblIOBank1Data.Enabled = True
+                            lblIOBank2.Enabled = True : lblIOBit181F.Enabled = True : pnlIOBank2.Enabled = True : lblIOBank2Data.Enabled = True
+                            lblIOBank3.Enabled = True : lblIOBit2027.Enabled = True : pnlIOBank3.Enabled = True : lblIOBank3Data.Enabled = True
+                            lblIOBank4.Enabled = True : lblIOBit282F.Enabled = True : pnlIOBank4.Enabled = True : lblIOBank4Data.Enabled = True
+                        Else
+                            lblIOBank1.Enabled = False : lblIObit1017.Enabled = False : pnlIOBank1.Enabled = False : lblIOBank1Data.Enabled = False
+                            lblIOBank2.Enabled = False : lblIOBit181F.Enabled = False : pnlIOBank2.Enabled = False : lblIOBank2Data.Enabled = False
+                            lblIOBank3.Enabled = False : lblIOBit2027.Enabled = False : pnlIOBank3.Enabled = False : lblIOBank3Data.Enabled = False
+                            lblIOBank4.Enabled = False : lblIOBit282F.Enabled = False : pnlIOBank4.Enabled = False : lblIOBank4Data.Enabled = False
+                        End If
+                        CtrlStatusDispOn(DispFixedID - 1) = True : MonitorStop = False : Dim tmp As Integer = CInt(nudMonitorTime.Value)
+                    Else
+                        btnScriptRead.Enabled = False : btnScriptWrite.Enabled = False
+                        btnScript1.Enabled = False : btnScript2.Enabled = False : btnScript3.Enabled = False : btnScript4.Enabled = False
+                        btnScript5.Enabled = False : btnScript6.Enabled = False : btnScript7.Enabled = False : btnScript8.Enabled = False
+                        btnRegRef.Enabled = False
+                        gbxJOG.Enabled = False : gbxMonitor.Enabled = False : gbxIO.Enabled = False : gbxAction.Enabled = False : gbxProgramStatus.Enabled = False
+                        btnMotorOn.Enabled = False : btnMotorOff.Enabled = False : btnErrorReset.Enabled = False : btnScrptStop.Enabled = False
+                        btnAStop.BackColor = NORMAL_ASTOP_BCOLOR : btnAStop.ForeColor = NORMAL_ASTOP_FCOLOR
+                        btnScrptStop.BackColor = NORMAL_SSTOP_BCOLOR : btnScrptStop.ForeColor = NORMAL_SSTOP_FCOLOR
+                        If (PointDispOn = True) Then
+                            PointDataDlg.btnAllStop.BackColor = NORMAL_ASTOP_BCOLOR : PointDataDlg.btnAllStop.ForeColor = NORMAL_ASTOP_FCOLOR
+                        End If
+                        pnlStatus.BackColor = Color.White : pnlStatus.ForeColor = Color.Black : lblMotorStatus.Text = ""
+                        lblIOBank1.Enabled = False : lblIObit1017.Enabled = False : pnlIOBank1.Enabled = False : lblIOBank1Data.Enabled = False
+                        lblIOBank2.Enabled = False : lblIOBit181F.Enabled = False : pnlIOBank2.Enabled = False : lblIOBank2Data.Enabled = False
+                        lblIOBank3.Enabled = False : lblIOBit2027.Enabled = False : pnlIOBank3.Enabled = False : lblIOBank3Data.Enabled = False
+                        lblIOBank4.Enabled = False : lblIOBit282F.Enabled = False : pnlIOBank4.Enabled = False : lblIOBank4Data.Enabled = False
+                        ScriptState = 0 : btnScrptStop.Text = BTN_SCRIPTSTOP_TTL()(ScriptState) : ToolTip1.SetToolTip(btnScrptStop, BTN_SCRIPTSTOP_TOOLTIP()(ScriptState))
+                    End If
+                End If
+            End If
+        Else
+            ' Stop the timer before disconnecting so no monitor tick uses the port while it is
+            ' being cut.
+            tmMonit.Enabled = False
+            CANUSBStatus(TBf) : CANCutsub()
+            ' IDs 1 to 14 map to indices 0 to 13, as in every ID array here.
+            For PRCnt As Integer = 1 To 14 : ReceiveMotorCont(PRCnt - 1) = False : Next
+            Call ResetConnectedStatus() : Call ResetAllRebootItemFlag()
+            btnAStop.Enabled = False : btnMotorOn.Enabled = False : btnMotorOff.Enabled = False : btnErrorReset.Enabled = False : btnScrptStop.Enabled = False : btnReleaseAStop.Enabled = False : btnRegRef.Enabled = False
+            btnAStop.BackColor = NORMAL_ASTOP_BCOLOR : btnAStop.ForeColor = NORMAL_ASTOP_FCOLOR
+            btnScrptStop.BackColor = NORMAL_SSTOP_BCOLOR : btnScrptStop.ForeColor = NORMAL_SSTOP_FCOLOR
+            If (PointDispOn = True) Then
+                PointDataDlg.btnAllStop.BackColor = NORMAL_ASTOP_BCOLOR : PointDataDlg.btnAllStop.ForeColor = NORMAL_ASTOP_FCOLOR
+            End If
+            pnlStatus.BackColor = Color.White : pnlStatus.ForeColor = Color.Black : lblMotorStatus.Text = ""
+            ScriptState = 0 : btnScrptStop.Text = BTN_SCRIPTSTOP_TTL()(ScriptState) : ToolTip1.SetToolTip(btnScrptStop, BTN_SCRIPTSTOP_TOOLTIP()(ScriptState)) : MonitorStop = True
+        End If
+        btnCANConnect.BackColor = Color.White : btnCANConnect.Enabled = True : Cursor = Cursors.Default : ActiveControl = btnCANConnect
+    End Sub
+    ''' <summary>ディスチェンジボタン操作 2009.03.13</summary>
+    Private Sub btnDispChange_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDispChange.Click
+        Dim ID As Integer : Dim ReadRtn As Integer : Dim MstSts As Integer : Dim SctSts As Integer
+        For ID = 1 To 14
+            ' Read setup only for connected IDs whose ReadConfigFlag bit 0 is clear. Any refusal
+            ' below leaves the whole loop, and the dialog is not shown.
+            If (ConnectedID(ID - 1) <> 0) And (ReadConfigFlag(ID - 1) = 0) Then
+                If (IsReceiveMotorCont()) Then
+                    MessageBx(CNF_MSG_MS_MOTOR_CONT_RECEIVE_NOT_ACCESS_SETUP_DATA(), TTL_COM_PORT(), MessageBoxButtons.OK, MessageBoxIcon.Information) : Exit Sub
+                End If
+                SctSts = IsScriptState(ID)
+                ' Script states 1 and 2 block the read. Negative values mean the state could not
+                ' be obtained.
+                If (SctSts = 1) Or (SctSts = 2) Then
+                    MessageBx(WRN_MSG_ACTIVE_NOTREAD_SCRP(), TTL_WRN(), MessageBoxButtons.OK, MessageBoxIcon.Warning) : Exit Sub
+                ElseIf (SctSts < 0) Then
+                    MessageBx(ERR_MSG_CAN_NOTREAD_SETUP_FOR_EDIT(), TTL_WRN(), MessageBoxButtons.OK, MessageBoxIcon.Warning) : Exit Sub
+                End If
+                MstSts = IsMotorState(ID, 2)
+                ' Only motor state 0 allows the setup read.
+                If (MstSts = 0) Then
+                    ' Or 1 sets bit 0 and keeps other bits, so the next open skips this ID.
+                    Cursor = Cursors.WaitCursor : ReadRtn = ConfigRead(ID, 1) : ReadConfigFlag(ID - 1) = ReadConfigFlag(ID - 1) Or 1 : Cursor = Cursors.Default
+                Else
+                    MessageBx(WRN_MSG_ACTIVE_MOTOR_NO_READ_PARAM_FOR_EDIT(), TTL_WRN(), MessageBoxButtons.OK, MessageBoxIcon.Warning) : Exit Sub
+                End If
+            End If
+        Next : PointDispOn = True : PointDataDlg.Show()
+    End Sub
+    ''' <summary>IDごとに異なるToolTipを書き込むようにするサブルーチン</summary>
+    Public Sub SetIDToolTip(ByVal ID As Integer)
+        ' The loop rewrites the text and tooltip of all 14 ID labels.
+        For ID = 1 To 14
+            lblID(ID - 1).Text = ID.ToString : ToolTip1.SetToolTip(lblID(ID - 1), "ID " & ID.ToString & " : " & (FixedInfo.GetModelString(ID)) & " ,  SNo. : " & (FixedInfo.GetSerialString(ID)) & vbNewLine & ToolTipID_L() & ToolTipID_R())
+        Next
+    End Sub
+    ''' <summary>エラーリセットBTNが押された時の処理</summary>
+    Private Sub btnErrorReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnErrorReset.Click
+        Dim Param(6) As String : Dim PRCnt As Integer : Dim ParamStr As String : Dim CANLine As String : Dim FuncStr As String
+        Dim ID As Integer : Dim ByteData(256) As Byte
+        If IsReceiveMotorCont() Then
+            MessageBx(CNF_MSG_MS_MOTOR_CONT_RECEIVE_ACCESS_NOT_ONLY_FOUCED_OUTAGE(), TTL_COM_PORT(), MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Exit Sub
+        End If
+        StatusDisplayClear()
+        Dim OldStop As Boolean = MonitorStop : MonitorStop = True : If Not OldStop Then Thread.Sleep(0)
+        For PRCnt = 0 To 5 : Param(PRCnt) = "" : Next : Param(0) = "0" : Param(1) = ""
+        ' The header goes to ID 0 rather than DispFixedID, which matches the loop below that
+        ' re-enables status display on every connected ID.
+        CommonClass.ResistSequenceDataLine(DispFixedID, ParamStr, 84, Param, 0)
+        '--- CAN Header Setting START
+        ScriptClass.CANHeaderSetting(0, FuncStr, 6) : CANLine = FuncStr & ParamStr & vbCr
+        '--- CAN Header Setting END
+        CANPortDiscared()
+        If CANPortWrite(CANLine) = 0 Then
+            If GetPacketResponse() = 13 Then
+                For ID = 1 To 14
+                    ' Only IDs with a non-zero ConnectedID get their status display turned back
+                    ' on.
+                    If ConnectedID(ID - 1) <> 0 Then CtrlStatusDispOn(ID - 1) = True
+                Next : MonitorStop = False
+            End If
+        End If
+    End Sub
+    ''' <summary>Goボタンの処理</summary>
+    Private Sub btnGo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGo.Click
+        Dim PRCnt As Integer : Dim Param(6) As String : Dim ParamStr As String : Dim CANLine As String
+        Dim FuncStr As String : Dim sID As Integer : Dim IntReturn As Integer
+        Dim ByteData(256) As Byte
+        If IsReceiveMotorCont() Then
+            MessageBx(CNF_MSG_MS_MOTOR_CONT_RECEIVE_ACCESS_NOT_ONLY_FOUCED_OUTAGE(), TTL_COM_PORT(), MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Exit Sub
+        End If
+        IntReturn = IsScriptState(DispFixedID)
+        If IntReturn = 0 Then
+            ' Motor state 1, or 11 and above, ends the click silently. State 0 switches the motor
+            ' on first.
+            If (MTStTbl(DispFixedID - 1) >= 11) Or (MTStTbl(DispFixedID - 1) = 1) Then Exit Sub
+            ' MotorOnOff clears MonitorStop on success, so OldStop captured below is usually
+            ' False.
+            If MTStTbl(DispFixedID - 1) = 0 Then MotorOnOff(DispFixedID, 1)
+            If nudJOGSpeed1.Value <> 0 Then
+                StatusDisplayClear()
+                Dim OldStop As Boolean = MonitorStop : MonitorStop = True : If Not OldStop Then Thread.Sleep(0)
+                For PRCnt = 0 To 5 : Param(PRCnt) = "" : Next : sID = DispFixedID
+                If rbtSpeed1.Checked Then
+                    ' CInt rounds to even on .5, so 2.5 becomes 2 and 3.5 becomes 4.
+                    Param(0) = CInt(nudJOGSpeed1.Value).ToString
+                Else
+                    Param(0) = CInt(nudJOGSpeed2.Value).ToString
+                End If
+                Param(1) = CInt(nudTarget.Value).ToString
+                ' Sequence 102 takes the speed in Param(0) and the target position in Param(1).
+                CommonClass.ResistSequenceDataLine(sID, ParamStr, 102, Param, 0)
+                '--- CAN Header Setting START
+                ScriptClass.CANHeaderSetting(sID, FuncStr, 6) : CANLine = FuncStr & ParamStr & vbCr
+                '--- CAN Header Setting END
+                CANPortDiscared()
+                IntReturn = CANPortWrite(CANLine)
+                If IntReturn = 0 Then
+                    IntReturn = GetPacketResponse()
+                    If IntReturn = 13 Then
+                        If CommonClass.SEED(sID - 1).BSet.RespMd = 1 Then Call CANPortPacketRead(ByteData, 0, 256)
+                        ' Models 7 and 8 never get MotionEndFlag set here.
+                        If (ModelName(DispFixedID - 1) <> 7) And (ModelName(DispFixedID - 1) <> 8) Then MotionEndFlag(DispFixedID - 1) = True
+                        ' Restore the monitor only after a 13 response. On failure it stays
+                        ' stopped.
+                        MonitorStop = OldStop : Exit Sub
+                    End If
+                End If
+            Else
+                StatusDisplay(CNF_MSG_INPUT_SPEED()) : Exit Sub
+            End If
+        Else
+            ' Script states 1 and 2 and 3 each get their own warning. -1 means a CAN error.
+            If (IntReturn = 2) Or (IntReturn = 1) Then MessageBx(WRN_MSG_SCRP_EXEC(), TTL_WRN(), MessageBoxButtons.OK, MessageBoxIcon.Warning) : Exit Sub
+            If IntReturn = 3 Then MessageBx(WRN_MSG_FOUT_EXEC(), TTL_WRN(), MessageBoxButtons.OK, MessageBoxIcon.Warning) : Exit Sub
+            If IntReturn = -1 Then MessageBx(WRN_MSG_CAN_ERROR(), TTL_WRN(), MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        End If
+    End Sub
+    ''' <summary> レジスタ参照メニューが選択された時の処理 2013.0719</summary>
+    Private Sub btnRegRef_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRegRef.Click
+        If (IsReceiveMotorCont()) Then
+            MessageBx(CNF_MSG_MS_MOTOR_CONT_RECEIVE_ACCESS_NOT_ONLY_FOUCED_OUTAGE(), TTL_COM_PORT(), MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Exit Sub
+        End If
+        RegisterDlg.Show()
+    End Sub
+    ''' <summary>現在選択中のIDのBLUELEDを設定する。</summary>
+    Public Sub SelLamp(ByVal ID As Integer)
+        ' Repaint only on change. LampID 0 means no lamp is lit yet. ID must be 1 to 14.
+        If LampID <> ID Then
+            pnlIDLED(ID - 1).BackColor = Color.SteelBlue
+            If LampID <> 0 Then pnlIDLED(LampID - 1).BackColor = Color.Silver
+            LampID = ID
+        End If
+    End Sub
+End Class

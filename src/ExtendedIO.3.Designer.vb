@@ -1,0 +1,4 @@
+Partial Class ExtendedIO
+    Inherits System.Windows.Forms.Form
+
+End Class

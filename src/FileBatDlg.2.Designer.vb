@@ -1,0 +1,54 @@
+Partial Class FileBatDlg
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cbxScA6 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxScA5 As System.Windows.Forms.CheckBox
+    Friend WithEvents pnlIDAS As System.Windows.Forms.Panel
+    Friend WithEvents cbxScA4 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxScA3 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxScA2 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxScA1 As System.Windows.Forms.CheckBox
+    Friend WithEvents pnlID9S As System.Windows.Forms.Panel
+    Friend WithEvents cbxSc98 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxSc97 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxSc96 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxSc95 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxSc94 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxSc93 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxSc92 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxSc91 As System.Windows.Forms.CheckBox
+    Friend WithEvents pnlIDCS As System.Windows.Forms.Panel
+    Friend WithEvents cbxScC8 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxScC7 As System.Windows.Forms.CheckBox
+    Friend WithEvents pnlIDBS As System.Windows.Forms.Panel
+    Friend WithEvents pbRD As System.Windows.Forms.ProgressBar
+    Friend WithEvents pnlIDEP As System.Windows.Forms.Panel
+    Friend WithEvents cbxPointE As System.Windows.Forms.CheckBox
+    Friend WithEvents pnlIDDP As System.Windows.Forms.Panel
+    Friend WithEvents cbxPointD As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxPoint7 As System.Windows.Forms.CheckBox
+    Friend WithEvents pnlIDCP As System.Windows.Forms.Panel
+    Friend WithEvents cbxPointC As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxPoint8 As System.Windows.Forms.CheckBox
+    Friend WithEvents pnlIDBP As System.Windows.Forms.Panel
+    Friend WithEvents cbxPointB As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxPoint6 As System.Windows.Forms.CheckBox
+    Friend WithEvents pnlIDAP As System.Windows.Forms.Panel
+    Friend WithEvents cbxPointA As System.Windows.Forms.CheckBox
+    Friend WithEvents pnlID8P As System.Windows.Forms.Panel
+    Friend WithEvents pnlID9P As System.Windows.Forms.Panel
+    Friend WithEvents cbxPoint9 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxPoint5 As System.Windows.Forms.CheckBox
+    Friend WithEvents pnlID7P As System.Windows.Forms.Panel
+    Friend WithEvents pnlID6P As System.Windows.Forms.Panel
+    Friend WithEvents bwFileRead As System.ComponentModel.BackgroundWorker
+    Friend WithEvents bwFileWrite As System.ComponentModel.BackgroundWorker
+    Friend WithEvents pnlID5P As System.Windows.Forms.Panel
+    Friend WithEvents ssBat As System.Windows.Forms.StatusStrip
+    Friend WithEvents tsslbStatus As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents btnAbort As System.Windows.Forms.Button
+    Friend WithEvents cbxPoint4 As System.Windows.Forms.CheckBox
+    Friend WithEvents pnlID4P As System.Windows.Forms.Panel
+    Friend WithEvents pnlID3P As System.Windows.Forms.Panel
+    Friend WithEvents cbxPoint3 As System.Windows.Forms.CheckBox
+End Class

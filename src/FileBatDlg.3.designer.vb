@@ -1,0 +1,52 @@
+Partial Class FileBatDlg
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btnClose As System.Windows.Forms.Button
+    Friend WithEvents btnBatWrite As System.Windows.Forms.Button
+    Friend WithEvents btnBatRead As System.Windows.Forms.Button
+    Friend WithEvents cbxScr7 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxScr6 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxScr5 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxScr4 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxScr3 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxScr2 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxScr1 As System.Windows.Forms.CheckBox
+    Friend WithEvents pnlID2P As System.Windows.Forms.Panel
+    Friend WithEvents cbxPoint2 As System.Windows.Forms.CheckBox
+    Friend WithEvents pnlID1P As System.Windows.Forms.Panel
+    Friend WithEvents cbxPoint1 As System.Windows.Forms.CheckBox
+    Friend WithEvents pnlTitlP As System.Windows.Forms.Panel
+    Friend WithEvents cbxPoint As System.Windows.Forms.CheckBox
+    Friend WithEvents lblPoint As System.Windows.Forms.Label
+    Friend WithEvents lblMainMessage As System.Windows.Forms.Label
+    Friend WithEvents cbxSc81 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxScr8 As System.Windows.Forms.CheckBox
+    Friend WithEvents lblSc7 As System.Windows.Forms.Label
+    Friend WithEvents cbxSc38 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxSc37 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxSc23 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxSc22 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxSc21 As System.Windows.Forms.CheckBox
+    Friend WithEvents pnlID3S As System.Windows.Forms.Panel
+    Friend WithEvents cbxSc36 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxSc35 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxSc34 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxSc33 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxSc32 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxSc31 As System.Windows.Forms.CheckBox
+    Friend WithEvents lblSc8 As System.Windows.Forms.Label
+    Friend WithEvents lblSc6 As System.Windows.Forms.Label
+    Friend WithEvents pnlID4S As System.Windows.Forms.Panel
+    Friend WithEvents cbxSc48 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxSc47 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxSc46 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxSc45 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxSc44 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxSc43 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxSc42 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxSc41 As System.Windows.Forms.CheckBox
+    Friend WithEvents lblSc5 As System.Windows.Forms.Label
+    Friend WithEvents lblSc4 As System.Windows.Forms.Label
+    Friend WithEvents lblSc3 As System.Windows.Forms.Label
+    Friend WithEvents cbxSc24 As System.Windows.Forms.CheckBox
+End Class

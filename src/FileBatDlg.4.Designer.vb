@@ -1,0 +1,51 @@
+Partial Class FileBatDlg
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cbxSc25 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxSc28 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxSc27 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxSc26 As System.Windows.Forms.CheckBox
+    Friend WithEvents pnlID2S As System.Windows.Forms.Panel
+    Friend WithEvents lblSc2 As System.Windows.Forms.Label
+    Friend WithEvents pnlTitle As System.Windows.Forms.Panel
+    Friend WithEvents lblSc1 As System.Windows.Forms.Label
+    Friend WithEvents cbxSc68 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxSc67 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxSc66 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxSc65 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxSc64 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxSc63 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxSc62 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxSc74 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxSc73 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxSc72 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxSc71 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxSc61 As System.Windows.Forms.CheckBox
+    Friend WithEvents pnlID8S As System.Windows.Forms.Panel
+    Friend WithEvents cbxSc88 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxSc87 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxSc86 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxSc85 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxSc84 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxSc83 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxSc82 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxSc75 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxSc76 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxSc56 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxSc57 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxSc58 As System.Windows.Forms.CheckBox
+    Friend WithEvents pnlID5S As System.Windows.Forms.Panel
+    Friend WithEvents cbxSc55 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxSc54 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxSc53 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxSc52 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxSc51 As System.Windows.Forms.CheckBox
+    Friend WithEvents pnlID7S As System.Windows.Forms.Panel
+    Friend WithEvents cbxSc78 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbxSc77 As System.Windows.Forms.CheckBox
+    Friend WithEvents pnlID6S As System.Windows.Forms.Panel
+    Friend WithEvents tmFileInterval As System.Windows.Forms.Timer
+    Friend WithEvents pnlConfigTitle As System.Windows.Forms.Panel
+    Friend WithEvents cbxMC As System.Windows.Forms.CheckBox
+    Friend WithEvents lblMotorConfig As System.Windows.Forms.Label
+End Class

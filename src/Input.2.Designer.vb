@@ -1,0 +1,57 @@
+Partial Class Input
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btnDelete As System.Windows.Forms.Button
+    Friend WithEvents btnInsert As System.Windows.Forms.Button
+    Friend WithEvents btnCancel As System.Windows.Forms.Button
+    Friend WithEvents btnCange As System.Windows.Forms.Button
+    Friend WithEvents DataLabel25 As System.Windows.Forms.Label
+    Friend WithEvents DataLabel24 As System.Windows.Forms.Label
+    Friend WithEvents DataLabel23 As System.Windows.Forms.Label
+    Friend WithEvents DataLabel22 As System.Windows.Forms.Label
+    Friend WithEvents DataLabel21 As System.Windows.Forms.Label
+    Friend WithEvents DataLabel20 As System.Windows.Forms.Label
+    Friend WithEvents DataBox8_2 As System.Windows.Forms.ComboBox
+    Friend WithEvents DataBox7_2 As System.Windows.Forms.ComboBox
+    Friend WithEvents DataBox6_2 As System.Windows.Forms.ComboBox
+    Friend WithEvents DataBox5_2 As System.Windows.Forms.ComboBox
+    Friend WithEvents DataBox4_2 As System.Windows.Forms.ComboBox
+    Friend WithEvents DataBox3_2 As System.Windows.Forms.ComboBox
+    Friend WithEvents DataLabel10 As System.Windows.Forms.Label
+    Friend WithEvents DataLabel9 As System.Windows.Forms.Label
+    Friend WithEvents DataLabel8 As System.Windows.Forms.Label
+    Friend WithEvents DataLabel7 As System.Windows.Forms.Label
+    Friend WithEvents DataLabel6 As System.Windows.Forms.Label
+    Friend WithEvents DataLabel5 As System.Windows.Forms.Label
+    Friend WithEvents DataBox2 As System.Windows.Forms.ComboBox
+    Friend WithEvents DataBox8_1 As System.Windows.Forms.TextBox
+    Friend WithEvents DataBox7_1 As System.Windows.Forms.TextBox
+    Friend WithEvents DataBox6_1 As System.Windows.Forms.TextBox
+    Friend WithEvents DataBox5_1 As System.Windows.Forms.TextBox
+    Friend WithEvents DataBox4_1 As System.Windows.Forms.TextBox
+    Friend WithEvents DataBox3_1 As System.Windows.Forms.TextBox
+    Friend WithEvents DataLabel4 As System.Windows.Forms.Label
+    Friend WithEvents DataLabel3 As System.Windows.Forms.Label
+    Friend WithEvents btnTeaching As System.Windows.Forms.Button
+    Friend WithEvents ckbORPlL0 As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbORMnL0 As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbORPlH3 As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbORMnH3 As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbORMnL1 As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbORPlL1 As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbORMnH2 As System.Windows.Forms.CheckBox
+    Friend WithEvents lblOvrunPlus As System.Windows.Forms.Label
+    Friend WithEvents ckbORMnH1 As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbORMnL3 As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbORPlL3 As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbORMnL2 As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbORMnH0 As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbORPlH2 As System.Windows.Forms.CheckBox
+    Friend WithEvents ckbORPlL2 As System.Windows.Forms.CheckBox
+    Friend WithEvents lblOvrunPlusHi As System.Windows.Forms.Label
+    Friend WithEvents ckbORPlH0 As System.Windows.Forms.CheckBox
+    Friend WithEvents lblOvrunPlusLo As System.Windows.Forms.Label
+    Friend WithEvents ckbORPlH1 As System.Windows.Forms.CheckBox
+    Friend WithEvents lblOvrunPlusBit As System.Windows.Forms.Label
+    Friend WithEvents lblOvrunMinusBit As System.Windows.Forms.Label
+End Class

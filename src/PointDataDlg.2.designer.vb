@@ -1,0 +1,50 @@
+Partial Class PointDataDlg
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents pnlPointGo As Panel
+    Friend WithEvents btnPointGo As Button
+    Friend WithEvents pnlPointData As Panel
+    Friend WithEvents pnlPDJog As Panel
+    Friend WithEvents OpenFileDialog As OpenFileDialog
+    Friend WithEvents SaveFileDialog As SaveFileDialog
+    Friend WithEvents cmsPDtEdit As ContextMenuStrip
+    Friend WithEvents 行削除DToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents 行挿入IToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As ToolStripSeparator
+    Friend WithEvents 時間一括入力TToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents MenuStrip1 As MenuStrip
+    Friend WithEvents ファイルFToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents 新規作成NToolStripMenuItemClickToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As ToolStripSeparator
+    Friend WithEvents ファイルから開くOToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ファイルへ保存WToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As ToolStripSeparator
+    Friend WithEvents 終了XToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents ToolTip1 As ToolTip
+    Friend WithEvents btnNext As Button
+    Friend WithEvents btnAllStop As Button
+    Friend WithEvents btnAllReset As Button
+    Friend WithEvents btnPosSet As Button
+    Friend WithEvents lblPoint As Label
+    Friend WithEvents pnlSelID14 As Panel
+    Friend WithEvents lblSelID14 As Label
+    Friend WithEvents pnlSelID13 As Panel
+    Friend WithEvents lblSelID13 As Label
+    Friend WithEvents pnlSelID12 As Panel
+    Friend WithEvents lblSelID12 As Label
+    Friend WithEvents pnlSelID11 As Panel
+    Friend WithEvents lblSelID11 As Label
+    Friend WithEvents pnlSelID10 As Panel
+    Friend WithEvents lblSelID10 As Label
+    Friend WithEvents pnlSelID9 As Panel
+    Friend WithEvents lblSelID9 As Label
+    Friend WithEvents pnlSelID8 As Panel
+    Friend WithEvents lblSelID8 As Label
+    Friend WithEvents pnlSelID7 As Panel
+    Friend WithEvents lblSelID7 As Label
+    Friend WithEvents pnlSelID6 As Panel
+    Friend WithEvents lblSelID6 As Label
+    Friend WithEvents pnlSelID5 As Panel
+    Friend WithEvents lblSelID5 As Label
+    Friend WithEvents pnlSelID4 As Panel
+End Class
