@@ -8,6 +8,54 @@ Partial Public Class BasicConfig
 
     ' Be used by other class 
 
+    Public Enum EnmSeedModel As Integer
+        SEED2 = EditorMain.MODEL_NAME.SEED2
+        MS_Round = EditorMain.MODEL_NAME.MS1A
+        MS_Square = EditorMain.MODEL_NAME.MS3A
+    End Enum
+
+    Public Enum productName As Integer
+        SEED2 = EditorMain.MODEL_NAME.SEED2
+        MS02 = EditorMain.MODEL_NAME.MS1A
+        MS05 = EditorMain.MODEL_NAME.MS3A
+    End Enum
+
+    ''' <summary>
+    ''' エラーリアクションの下位ニブル（スクリプト番号を持つもの）
+    ''' </summary>
+    Public Enum EnmErSendIndex As Integer
+        es_PSTOP = 1
+        es_Cont = 2
+    End Enum
+
+    Public Enum EnmErrorLevel As Integer
+        FB_Noerror = 0
+    End Enum
+
+    Public Enum EnmConfReadFlag As Integer
+        flg_Basic = 1
+        flg_basc_con = 4
+    End Enum
+
+    Public Enum EnmConfigModify As Integer
+        None = 0
+        Motor = 1
+    End Enum
+
+    Public Enum EnmIsScrReturnCode As Integer
+        State_DeviceNotFound = EditorMain.ERROR_BUFFER
+        State_EXE = EditorMain.NORMAL_READ
+        State_DBG = EditorMain.NORMAL_WRITE
+    End Enum
+
+    Public Enum EnmMotorCheck As Integer
+        Non_ReadState = EditorMain.NORMAL_CHECK
+    End Enum
+
+    Public Enum EnmMotorState As Integer
+        [Stop] = EditorMain.NORMAL_CHECK
+    End Enum
+
 #Region "Control Contents Init"
 
     ''' <summary>

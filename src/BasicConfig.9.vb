@@ -412,7 +412,7 @@ Partial Public Class BasicConfig
                 ckbScriptStopEn.BackColor = SystemColors.Control
             End If
 
-            Dim sName = EditorMain.CommonClass.SEED(SelectedID - 1).BSet.MtCtrSt.Script
+            Dim sName = EditorMain.CommonClass.SEED(SelectedID - 1).BSet.MtCtrSt.ScriptRun
 
             If EditorMain.CommonClass.SEED(SelectedID - 1).BSet.MtCtrSt.Motor <> Source.MtCtrSt.Motor Then
                 tmp = False

@@ -93,6 +93,22 @@ Partial Public Class Define
         BITS8
     End Enum
 
+    Public Const BaudRateMax As Integer = 4
+    Public Const PARITY_NONE As Integer = Parity.NONE
+    Public Const PARITY_ODD As Integer = Parity.ODD
+    Public Const PARITY_EVEN As Integer = Parity.EVEN
+    Public Const PARITY_MARK As Integer = Parity.MARK
+    Public Const PARITY_SPACE As Integer = Parity.SPACE
+    Public Const ParityMax As Integer = 5
+    Public Const StopBits_NONE As Integer = StopBits.NONE
+    Public Const StopBits_1 As Integer = StopBits.ONE
+    Public Const StopBits_2 As Integer = StopBits.TWO
+    Public Const StopBits_1_5 As Integer = StopBits.ONE_POINT_FIVE
+    Public Const StopBitsMax As Integer = 4
+    Public Const DataBitsMax As Integer = 4
+    Public Const JPN As Integer = Language.Japanese
+    Public Const MAINTE_NORMAL As Integer = 1
+
     Enum Language
         Japanese
         English
@@ -649,3 +665,27 @@ Partial Public Class Define
     End Function
 
 End Class
+
+''' <summary>
+''' IsScriptState の戻り値
+''' </summary>
+Public Enum ScriptState As Integer
+    NotActive = EditorMain.NO_SCRIPT
+    Finish = EditorMain.NO_SCRIPT
+    TemporaryStop = EditorMain.ACTIVE_NO_WRITE_READ
+    Halt = EditorMain.ACTIVE_NO_WRITE_READ
+End Enum
+
+''' <summary>
+''' IsMotorState の戻り値
+''' </summary>
+Public Enum MtrStateDefine As Integer
+    STOP_DONE = EditorMain.NORMAL_CHECK
+End Enum
+
+''' <summary>
+''' ReadConfigFlag のビット
+''' </summary>
+Public Enum ConfigReadFlag As Integer
+    PointData_conf = 1
+End Enum

@@ -97,7 +97,7 @@ Partial Public Class EditorMain
             tSt = "[" & cBuf & " " & rBuf & "]" & "(" & ZeroPlus(Hex(code), 2) & ")"
         End If
 
-        ldx = LastSendCommand.IndexOf(CR)
+        ldx = LastSendCommand.IndexOf(vbCr)
         If ldx >= 0 Then
             msSt = LastSendCommand.Substring(0, ldx) & "<CR>"
         Else

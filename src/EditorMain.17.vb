@@ -4,7 +4,6 @@ Partial Public Class EditorMain
     'Script関連
     'Utility関連
 
-    Public StepLabel()() As TextBox
 
     ''' <summary>
     ''' Returns the low four bits as a "0"/"1" string, most significant first. For example, 5 gives

@@ -13,11 +13,6 @@ Imports QuateNex.BasicConfig
 Partial Public Class EditorMain
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' 255 (&amp;HFF) in a reply byte marks an unset value; the parser turns it into -1, or into 0
-    ''' for the IO and AD channel modes.
-    ''' </summary>
-    Public Const COM_MOTR_CONT_TIME_MAX As Integer = &HFF
 
 
 #Region "FUNCTION, SUB"

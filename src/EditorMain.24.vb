@@ -17,7 +17,6 @@ Partial Public Class EditorMain
     ' [SEED_n---1~70(14*5=フレーム数RSA,RSV,RSA,VNポート)][0-14～]      0～ ：内容
     '  StepMemory(x)(a) ：生ラベル                                                          　 a=0~20
     'ステップメモリー部ラベル　StepLabel(1)は　StepMemoryLabel(1)を指す（ポインター）
-    Public StepLabel()() As TextBox
 
     'Script用変数
 

@@ -107,6 +107,59 @@ Partial Public Class EditorMain
         FSTOP = 3
     End Enum
 
+    ''' <summary>
+    ''' CtrlTbl() の値（STATE_LED と同じ）
+    ''' </summary>
+    Public Enum MACHINE_CONTROL_STATUS As Integer
+        SCRIPTSTOP_ = STATE_LED.PAUSE
+        MECHASTOP_ = STATE_LED.FSTOP
+    End Enum
+
+    Public Enum SCRIPT_STOP_STATUS As Integer
+        NORMAL = SCRIPT.NOMAL
+        STOPED = SCRIPT.PAUSE
+    End Enum
+
+    ''' <summary>
+    ''' FSet.MtrCtrlType.Mode の値（Define.MotorType と同じ）
+    ''' </summary>
+    Public Enum MotorType As Integer
+        Stepmotor = Define.MotorType.STEPPER
+        ServoMotor1 = Define.MotorType.MICRO_STEPPER
+        ServoMotor2 = Define.MotorType.BLUSHLESS
+        DCmotor = Define.MotorType.DC
+    End Enum
+
+    Public Enum EnumMotorType As Integer
+        Movingcoil = Define.MotorType.BLUSHLESS
+        Movingmagnet = Define.MotorType.DC
+    End Enum
+
+    ''' <summary>
+    ''' Input の cbxSelMode のインデックス
+    ''' </summary>
+    Public Enum cSelectWord As Integer
+        SELECT_M_CODE = 0
+        SELECT_MT_CODE = 0
+        SELECT_PP_CODE = 1
+        SELECT_PGCIRQ = 1
+        SELECT_IOCIRQ = 1
+        SELECT_TR_CODE = 2
+    End Enum
+
+    ''' <summary>
+    ''' モータ設定のない機種（MODEL_NAME.MS1A / MS3A）
+    ''' </summary>
+    Public Enum TspModelName As Integer
+        CRLK12A = MODEL_NAME.MS1A
+        Advance_A = MODEL_NAME.MS3A
+    End Enum
+
+    Public Enum enumModel As Integer
+        DS_LT3 = MODEL_NAME.MS1A
+        DS_LC1 = MODEL_NAME.MS3A
+    End Enum
+
     Public Delegate Sub TargetPositionDisplay(ID As Byte)
 
     Public Delegate Sub errCodeDispDelegate(Code As Byte, Message As String)

@@ -2797,6 +2797,40 @@ Partial Public Class EditorMain
     Public ScriptClass As SEEDScript
     Public Fnc As Fnc
     Public LabelClass As ScriptLabel
+
+    ''' <summary>
+    ''' CommonClass / DefineClass の同名メンバーをそのまま指す
+    ''' </summary>
+    Public Property DisplayLanguge As Integer
+        Get
+            Return CommonClass.DisplayLanguge
+        End Get
+        Set(value As Integer)
+            CommonClass.DisplayLanguge = value
+        End Set
+    End Property
+
+    Public ReadOnly Property SEED As Common.SetUp()
+        Get
+            Return CommonClass.SEED
+        End Get
+    End Property
+
+    Public ReadOnly Property DispLines As Integer
+        Get
+            Return DefineClass.DispLines
+        End Get
+    End Property
+
+    Public ReadOnly Property MaxLineNo As Integer()
+        Get
+            Return DefineClass.MaxLineNo
+        End Get
+    End Property
+
+    Public Function MOTOR_STATUS() As String()
+        Return DefineClass.MOTOR_STATUS()
+    End Function
     Public MotorConfigClass As MotorConfig
     Public BasicConfigClass As BasicConfig
     Public FixedInfoClass As FixedInfo
@@ -2853,6 +2887,29 @@ Partial Public Class EditorMain
     Public Const RESP_DOUBLE_PACKET As Integer = -6
     Public Const PACKET_FORMAT_ERROR As Integer = -7
     Public Const COM_PORT_CLOSE As Integer = -8
+    Public Const ERROR_BUFFER As Integer = -1
+    Public Const ERROR_FILE_DATA As Integer = FILE_DATA_ERR
+    Public Const ERROR_CHECK_GENERAL As Integer = -10
+    Public Const ERROR_CHECK_NUM1 As Integer = -11
+    Public Const ERROR_CHECK_NUM2 As Integer = -12
+    Public Const ERROR_CHECK_NUM_DATA1 As Integer = -13
+    Public Const ERROR_CHECK_NUM_DATA2 As Integer = -14
+    ''' <summary>
+    ''' IsMotorState / IsScriptState / ConfigRead の引数・戻り値
+    ''' </summary>
+    Public Const NORMAL_CHECK As Integer = 0
+    Public Const NORMAL_READ As Integer = 1
+    Public Const NORMAL_WRITE As Integer = 2
+    Public Const NO_SCRIPT As Integer = 0
+    Public Const ACTIVE_NO_WRITE_READ As Integer = 3
+    Public Const UNCONNECTED_ As Integer = CONNECT.NO
+    Public Const MAX_CTRL_OBJ As Integer = Define.MaxIDNo
+    Public Const MODEL_SD30_PS As Integer = MODEL_NAME.MS1A
+    Public Const MODEL_SD40_PGF As Integer = MODEL_NAME.MS3A
+    Public Const STEPPER_MS109B As Integer = MODEL_NAME.MS1A
+    Public Const STEPPER_MS109C As Integer = MODEL_NAME.MS3A
+    Public Const StrCrLf As String = vbCrLf
+    Public Const StrLF As String = vbLf
     ''' <summary>
     ''' State codes. READY shares the value 0 with NORMAL, so only the context tells which set a
     ''' stored 0 belongs to.

@@ -3,6 +3,10 @@ Imports System.Management
 Public Class PasswordChange
     Private iniFileName As String
 
+    Public Enum engLanguge As Integer
+        japanese = Define.Language.Japanese
+    End Enum
+
 
     Public SELECT_ITEM_J() As String = New String(3) {"基本設定", "モータ初期設定 ", "スクリプト・ポイントデータ", "一括 読み/書き"}
     Public SELECT_ITEM_E() As String = New String(3) {"Basic Setup", "Motor Initial Setup ", "Script, Point Data", "Batch Read/Write"}
