@@ -14,7 +14,7 @@ Partial Public Class BasicConfig
         MS_Square = EditorMain.MODEL_NAME.MS3A
     End Enum
 
-    Public Enum productName As Integer
+    Public Shadows Enum productName As Integer
         SEED2 = EditorMain.MODEL_NAME.SEED2
         MS02 = EditorMain.MODEL_NAME.MS1A
         MS05 = EditorMain.MODEL_NAME.MS3A
