@@ -247,7 +247,7 @@ Partial Public Class BasicConfig
     End Function
 
 
-    Private Sub btnConfigMirror_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub btnConfigMirror_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnConfigMirror.MouseClick
         Dim tmpMgm(13) As Common.SetUp
 
         EditorMain.GetManagementParam(tmpMgm)
@@ -725,7 +725,7 @@ Partial Public Class BasicConfig
     ''' <param name="sender">btnExtendedIOを指す</param>
     ''' <param name="e">btnExtendedIOのクリックイベント</param>
     ''' <remarks>拡張IOの設定画面を表示する</remarks>
-    Private Sub btnExtendedIO_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub btnExtendedIO_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnExtendedIO.MouseClick
         ' ShowDialog blocks until the extended IO form is closed.
         ExtendedIO.ShowDialog()
     End Sub

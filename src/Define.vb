@@ -722,4 +722,268 @@ Partial Public Class Define
 
 #End Region
 
+#Region "テーブル初期化"
+
+    '----------------------------------------------------------
+    ' コマンド一覧(全モデル共通の行順)
+    ' 列0:コマンドコード, 列1～6:パラメータ1～6の形式(0:非表示, 1:テキスト, 2以上:コンボリスト番号)
+    '----------------------------------------------------------
+    Private Shared ReadOnly CmdForm As Integer(,) = {
+        {&H0, 0, 0, 0, 0, 0, 0}, {&H14, 1, 21, 21, 1, 0, 0}, {&H20, 1, 1, 0, 0, 0, 0}, {&H23, 1, 0, 0, 0, 0, 0},
+        {&H24, 1, 1, 0, 0, 0, 0}, {&H25, 1, 1, 1, 1, 0, 0}, {&H26, 1, 0, 0, 0, 0, 0}, {&H27, 1, 0, 0, 0, 0, 0},
+        {&H41, 2, 34, 0, 0, 0, 0}, {&H50, 13, 3, 0, 0, 0, 0}, {&H51, 13, 0, 0, 0, 0, 0}, {&H52, 13, 0, 0, 0, 0, 0},
+        {&H53, 13, 6, 0, 0, 0, 0}, {&H54, 13, 0, 0, 0, 0, 0}, {&H55, 13, 9, 10, 1, 0, 0}, {&H5B, 7, 7, 0, 0, 0, 0},
+        {&H5C, 4, 1, 1, 1, 0, 0}, {&H5D, 13, 1, 12, 1, 1, 0}, {&H5E, 4, 1, 1, 1, 0, 0}, {&H5F, 13, 11, 1, 0, 0, 0},
+        {&H60, 5, 1, 1, 0, 0, 0}, {&H61, 1, 1, 0, 0, 0, 0}, {&H62, 1, 1, 0, 0, 0, 0}, {&H63, 1, 1, 0, 0, 0, 0},
+        {&H64, 1, 1, 0, 0, 0, 0}, {&H65, 1, 1, 0, 0, 0, 0}, {&H66, 1, 1, 0, 0, 0, 0}, {&H68, 1, 1, 0, 0, 0, 0},
+        {&H6A, 1, 8, 0, 0, 0, 0}, {&H6B, 1, 8, 0, 0, 0, 0}, {&H6C, 1, 8, 0, 0, 0, 0}, {&H6F, 1, 0, 0, 0, 0, 0},
+        {&H70, 1, 1, 0, 0, 0, 0}, {&H71, 17, 18, 1, 1, 0, 0}, {&H72, 17, 18, 17, 1, 1, 0}, {&H73, 15, 16, 1, 0, 0, 0},
+        {&H74, 15, 1, 1, 0, 0, 0}, {&H75, 14, 1, 0, 0, 0, 0}, {&H76, 14, 1, 1, 0, 0, 0}, {&H77, 1, 0, 0, 0, 0, 0},
+        {&H78, 1, 0, 0, 0, 0, 0}, {&H79, 1, 0, 0, 0, 0, 0}, {&H7A, 11, 0, 0, 0, 0, 0}, {&H7F, 0, 0, 0, 0, 0, 0},
+        {&H80, 17, 19, 1, 0, 0, 0}, {&H81, 17, 17, 20, 1, 0, 0}, {&H90, 13, 1, 0, 0, 0, 0}, {&H91, 1, 1, 1, 1, 1, 0}}
+
+    ' コマンド名称(CmdFormと同じ行順) 日本語版／英語版
+    Private Shared ReadOnly CmdName_J As String() = {"", "オーバーラン設定", "電流制限", "インポジション", "加減速レート", "同期設定", "ソフトリミット(CW)", "ソフトリミット(CCW)",
+        "情報取得", "励磁", "モータ停止", "スクリプト停止", "強制停止", "エラーリセット", "デジタル出力", "強制モード",
+        "プログラム開始(Wait)", "ポイントＧｏ", "スクリプト開始(Wait)", "スクリプト開始", "モータ動作完了(Wait)", "時間指定移動1", "電流指定移動1", "速度指定移動1",
+        "時間指定移動2", "電流指定移動2", "速度指定移動2", "位置移動2(速度ﾌﾟﾛﾌｧｲﾙなし)", "時間指定移動3", "電流指定移動3", "速度指定移動3", "現在位置初期化",
+        "時間分岐", "値分岐", "変数分岐", "DIO分岐", "ビット分岐", "ループ開始(回数設定)", "カウンタ分岐", "ラベル/コメント",
+        "行分岐", "待ち時間", "スクリプト呼出し", "スクリプト終了", "代入", "演算", "ターゲットID", "コマンド送信"}
+    Private Shared ReadOnly CmdName_E As String() = {"", "Overrun Setting", "Current Limit", "In Position", "Accel/Decel Rate", "Sync Setting", "Soft Limit(CW)", "Soft Limit(CCW)",
+        "Get Information", "Excitation", "Motor Stop", "Script Stop", "Forced Stop", "Error Reset", "Digital Output", "Compulsion Mode",
+        "Program Start(Wait)", "Point Go", "Script Start(Wait)", "Script Start", "Motor Running Finished(Wait)", "Time Move1", "Current Running", "Speed Move1",
+        "Time Move2", "Current Accel", "Speed Move2", "Position Move2", "Time Move3", "Current Moving", "Speed Move3", "Initial Position",
+        "Time Branch", "Value Branch", "Variable Branch", "DIOP Branch", "BITP Branch", "Loop Start(Set count)", "Counter Branch", "Label/Comment",
+        "Line Branch", "Wait Time", "Script Call", "Script End", "Substitution", "Calculation", "Target ID", "Command Send"}
+
+    ' パラメータ名称：1コマンド1文字列、パラメータ1～6を "|" で区切る
+    Private Shared ReadOnly PrmName_J As String() = {"", "モード|原点|OT|IO設定", "最大電流|電流", "許容誤差", "加速レート|減速レート",
+        "オート・カレント・ダウン" & vbCrLf & "逆起係数|パラメータ2|パラメータ3|パラメータ4", "リミット位置", "リミット位置",
+        "取得情報|ID", "ID|励磁", "ID", "ID", "ID|停止方法", "ID", "ID|出力|状態|パルス時間", "モード1|モード2",
+        "待ちモード|時間|ステップ行番号|ステップ行番号", "ID|ポイントNo|レジスタ|パラメータ4|パラメータ5", "待ちモード|時間|ステップ行番号|ステップ行番号", "ID|スクリプトNo|パラメータ",
+        "待ちモード|時間|ステップ行番号", "時間|移動量", "電流|移動量", "速度|移動量", "時間|目標位置", "電流|目標位置", "速度|目標位置", "速度|目標位置",
+        "時間|方向", "電流|方向", "速度|方向", "初期化", "時間|ステップ行番号", "レジスタ|比較|値|ステップ行番号", "レジスタ|比較|レジスタ|ステップ行番号(真)|ステップ行番号(偽)",
+        "入力|状態|ステップ行番号", "入力|ステップ行番号(ON)|ステップ行番号(OFF)", "カウンタ|回数", "カウンタ" & vbCrLf & "No|ステップ行番号(継続)|ステップ行番号(終了)", "ラベル名（５文字）",
+        "ステップ行番号", "時間", "スクリプトNo", "", "代入先|代入元|値", "レジスタ|レジスタ|演算|値", "ID|コマンド", "文字列|データ2|データ3|データ4|データ5"}
+    Private Shared ReadOnly PrmName_E As String() = {"", "Mode|Origin|OT|IO Setting", "Max Current|Current", "Tolerance Pulse", "Acceleration Rate|Deceleration Rate",
+        "Automatic Current Down" & vbCrLf & "Counter Electromotive Coefficient|Parameter 2|Parameter 3|Parameter 4", "Limit Position", "Limit Position",
+        "Information|ID", "ID|Excitation", "ID", "ID", "ID|Stop Mode", "ID", "ID|Output|State|Pulse Time", "Mode 1|Mode 2",
+        "Wait Mode|Time|Step Line No|Step Line No", "ID|Point No|Register|Parameter 4|Parameter 5", "Wait Mode|Time|Step Line No|Step Line No", "ID|Script No|Parameter",
+        "Wait Mode|Time|Step Line No", "Time|Distance", "Current|Distance", "Speed|Distance", "Time|Target Position", "Current|Target Position", "Speed|Target Position", "Speed|Target Position",
+        "Time|Direction", "Current|Direction", "Speed|Direction", "Initialize", "Time|Step Line No", "Register|Compare|Value|Step Line No", "Register|Compare|Register|Step Line No(True)|Step Line No(False)",
+        "Input|State|Step Line No", "Input|Step Line No(ON)|Step Line No(OFF)", "Counter|Count", "Counter" & vbCrLf & "No|Step Line No(Loop)|Step Line No(End)", "Label Name (5 characters)",
+        "Step Line No", "Time", "Script No", "", "Destination|Source|Value", "Register|Register|Operation|Value", "ID|Command", "String|Data 2|Data 3|Data 4|Data 5"}
+    ' 単位(言語共通)
+    Private Shared ReadOnly PrmUnit As String() = {"", "", "%|%", "Pulse", "", "", "Pulse", "Pulse",
+        "", "", "", "", "", "", "|||ms", "",
+        "|ms", "", "|ms", "||Pulse", "|ms", "ms|Pulse", "mA|Pulse", "(x10)pps|Pulse", "ms|Pulse", "mA|Pulse", "(x10)pps|Pulse", "(x10)pps|Pulse",
+        "ms", "mA", "(x10)pps", "", "ms", "", "", "", "", "", "", "",
+        "", "ms", "", "", "", "", "", ""}
+
+    ' 各コマンドのパラメータのバイト数 {コード, パラメータ1, 2, …}
+    Private Shared ReadOnly CmdBytes As Integer()() = {
+        New Integer() {&H14, 1, 1, 1, 1}, New Integer() {&H20, 2, 1}, New Integer() {&H23, 2}, New Integer() {&H24, 2, 2},
+        New Integer() {&H25, 2, 1, 1, 1}, New Integer() {&H26, 3}, New Integer() {&H27, 3}, New Integer() {&H30, 1, 1, 1},
+        New Integer() {&H3A, 1, 1}, New Integer() {&H41, 1}, New Integer() {&H42, 1}, New Integer() {&H43, 1},
+        New Integer() {&H44, 1}, New Integer() {&H45, 1}, New Integer() {&H47, 1, 1}, New Integer() {&H48, 1},
+        New Integer() {&H4A, 1, 1}, New Integer() {&H50, 1, 1}, New Integer() {&H51, 1}, New Integer() {&H52, 1},
+        New Integer() {&H53, 1, 1}, New Integer() {&H54, 1}, New Integer() {&H55, 1, 1, 1, 1}, New Integer() {&H57, 1, 2, 2},
+        New Integer() {&H5B, 1, 1}, New Integer() {&H5C, 1, 2, 1, 1}, New Integer() {&H5D, 1, 1, 1, 1, 1}, New Integer() {&H5E, 1, 2, 1, 1},
+        New Integer() {&H5F, 1, 1, 3}, New Integer() {&H60, 1, 2, 1}, New Integer() {&H61, 2, 3}, New Integer() {&H62, 2, 3},
+        New Integer() {&H63, 2, 3}, New Integer() {&H64, 2, 3}, New Integer() {&H65, 2, 3}, New Integer() {&H66, 2, 3},
+        New Integer() {&H68, 2, 3}, New Integer() {&H6A, 2, 1}, New Integer() {&H6B, 2, 1}, New Integer() {&H6C, 2, 1},
+        New Integer() {&H6F, 1}, New Integer() {&H70, 2, 1}, New Integer() {&H71, 1, 1, 2, 1}, New Integer() {&H72, 1, 1, 1, 1, 1},
+        New Integer() {&H73, 1, 1, 1}, New Integer() {&H74, 1, 1, 1}, New Integer() {&H75, 1, 2}, New Integer() {&H76, 1, 1, 1},
+        New Integer() {&H77, 5}, New Integer() {&H78, 1}, New Integer() {&H79, 2}, New Integer() {&H7A, 1},
+        New Integer() {&H80, 1, 1, 3}, New Integer() {&H81, 1, 1, 1, 2}, New Integer() {&H90, 1, 1}, New Integer() {&H91, 5}}
+
+    ' Get情報 {コード, 情報パラメータ1～5の形式}
+    Private Shared ReadOnly InfoForm As Integer(,) = {
+        {&H41, 34, 0, 0, 0, 0}, {&H42, 34, 0, 0, 0, 0}, {&H43, 34, 0, 0, 0, 0}, {&H44, 34, 0, 0, 0, 0},
+        {&H45, 34, 0, 0, 0, 0}, {&H47, 34, 22, 0, 0, 0}, {&H48, 34, 0, 0, 0, 0}, {&H4A, 34, 17, 0, 0, 0}}
+
+    Public Sub New()
+        Dim i, j As Integer
+
+        PassWordKey = New String() {KeyPassword, KeyBasicPassword, KeyMotorPassword, KeyProgramPassword, KeyBatchPassword}
+        NUD8_MAX = 255
+        NUD16_MAX = 65535
+        NUD24_MAX = 16777215
+        SEED2_PUNCH_MIN = 0
+        SEED2_PUNCH_MAX = 255
+        SEED3_PUNCH_MIN = 1
+        SEED3_PUNCH_MAX = 65535
+        SEED3_ACDC_RAT_MIN = 1
+        SEED3_ACDC_RAT_MAX = 65535
+        SEED3_STMC_RAT_MIN = 1
+        SEED3_STMC_RAT_MAX = 65535
+
+        ' スクリプト行数はID毎(モデル判明時に MaxScriptSEED～MaxScriptMS を設定する)
+        MaxLineNo = New Integer(14) {}
+        For i = 0 To 14
+            MaxLineNo(i) = MaxScriptSEED
+        Next
+        MaxPoint = MaxPointSeed3
+        DispLines = DefaultDispLines
+        NullCommand = BlankCommand
+
+        FixedParamTable = New Byte() {&H1, &H2, &H3, &H4, &H5, &H6, &H7, &H8, &H9, &HFF}
+        BasicParamTable = New Byte() {&H10, &H11, &H12, &H13, &H14, &H15, &H16, &H17, &H18, &HFF}
+        BasicParamTableMS = New Byte() {&H10, &H11, &H12, &H13, &H14, &H15, &H16, &H17, &H18, &H19, &HFF}
+        MotorParamTable = New Byte() {&H20, &H21, &H22, &H23, &H24, &H25, &H26, &H27, &H28, &H29, &H2A, &HFF}
+        MotorParamTableS3 = MotorParamTable
+
+        ' パラメータのバイト数
+        SeqByteValue3STMC = New Byte(255, 7) {}
+        For Each item2 As Integer() In CmdBytes
+            For j = 1 To UBound(item2)
+                SeqByteValue3STMC(item2(0), j) = CByte(item2(j))
+            Next
+        Next
+        SeqByteValue3BLDC = SeqByteValue3STMC
+        SeqByteValueMS = SeqByteValue3STMC
+        SeqByteValue2 = CType(SeqByteValue3STMC.Clone(), Byte(,))
+        SeqByteValue2(&H14, 4) = 0                          '2's : IO設定なし
+
+        ' コマンド形式
+        _ParamForm3BLDC = CmdForm
+        _ParamFormMC1A3 = CmdForm
+        _ParamFormMC3A3 = CmdForm
+        _ParamForm2 = CType(CmdForm.Clone(), Integer(,))
+        i = Array.IndexOf(CmdName_E, "Overrun Setting")
+        _ParamForm2(i, 2) = 0 : _ParamForm2(i, 3) = 0 : _ParamForm2(i, 4) = 0    '2's : ビットパターン入力
+        _ParamForm2(Array.IndexOf(CmdName_E, "BITP Branch"), 1) = 1
+        _ParamFormMS = AddRow(CmdForm, New Integer() {&H57, 1, 1, 1, 0, 0, 0})
+
+        ' 名称・単位
+        _ElementName3STMC_J = CmdName_J : _ElementName3STMC_E = CmdName_E
+        _ElementName3BLDC_J = CmdName_J : _ElementName3BLDC_E = CmdName_E
+        _ElementName2_J = CmdName_J : _ElementName2_E = CmdName_E
+        _ElementNameMS_J = CmdName_J.Concat({"モータドライバ制御"}).ToArray()
+        _ElementNameMS_E = CmdName_E.Concat({"Motor Driver Control"}).ToArray()
+        _ParamName3STMC_J = SplitTable(PrmName_J) : _ParamName3STMC_E = SplitTable(PrmName_E)
+        _ParamName3BLDC_J = _ParamName3STMC_J : _ParamName3BLDC_E = _ParamName3STMC_E
+        _ParamName2_J = _ParamName3STMC_J : _ParamName2_E = _ParamName3STMC_E
+        _ParamNameMS_J = AddRow(_ParamName3STMC_J, New String() {"ID", "値1", "値2", "", "", ""})
+        _ParamNameMS_E = AddRow(_ParamName3STMC_E, New String() {"ID", "Value 1", "Value 2", "", "", ""})
+        _ParamTanni3STMC_J = SplitTable(PrmUnit) : _ParamTanni3STMC_E = _ParamTanni3STMC_J
+        _ParamTanni3BLDC_J = _ParamTanni3STMC_J : _ParamTanni3BLDC_E = _ParamTanni3STMC_J
+        _ParamTanni2_J = _ParamTanni3STMC_J : _ParamTanni2_E = _ParamTanni3STMC_J
+        _ParamTanniMS_J = AddRow(_ParamTanni3STMC_J, New String() {"", "", "", "", "", ""}) : _ParamTanniMS_E = _ParamTanniMS_J
+
+        ' Get情報
+        _GetInfoParamForm2 = InfoForm : _GetInfoParamFormMC1A3 = InfoForm
+        _GetInfoParamFormMC3A3 = InfoForm : _GetInfoParamFormMS = InfoForm
+        _GetInfoNameList3_J = New String() {"目標位置取得", "現在位置取得", "電流値取得", "動作情報取得", "システムセンサ情報取得", "AD情報取得", "IO情報取得", "レジスタ値取得", ""}
+        _GetInfoNameList3_E = New String() {"Get Target Position", "Get Now Position", "Get Current", "Get Motor Status", "Get System Sensor", "Get AD Data", "Get I/O", "Get Register", ""}
+        _GetInfoNameList2_J = _GetInfoNameList3_J : _GetInfoNameList2_E = _GetInfoNameList3_E
+        _GetInfoNameListMS_J = _GetInfoNameList3_J : _GetInfoNameListMS_E = _GetInfoNameList3_E
+        _GetInfoParamName3_J = SplitTable({"取得情報|ID", "取得情報|ID", "取得情報|ID", "取得情報|ID", "取得情報|ID", "取得情報|ID|ADチャンネル", "取得情報|ID", "取得情報|ID|レジスタ"})
+        _GetInfoParamName3_E = SplitTable({"Information|ID", "Information|ID", "Information|ID", "Information|ID", "Information|ID", "Information|ID|AD Channel", "Information|ID", "Information|ID|Register"})
+        _GetInfoParamName2_J = _GetInfoParamName3_J : _GetInfoParamName2_E = _GetInfoParamName3_E
+        _GetInfoParamNameMS_J = _GetInfoParamName3_J : _GetInfoParamNameMS_E = _GetInfoParamName3_E
+        _GetInfoParamUnit3_J = SplitTable({"", "", "", "", "", "", "", ""})
+        _GetInfoParamUnit3_E = _GetInfoParamUnit3_J : _GetInfoParamUnit2_J = _GetInfoParamUnit3_J : _GetInfoParamUnit2_E = _GetInfoParamUnit3_J
+        _GetInfoParamUnitMS_J = _GetInfoParamUnit3_J : _GetInfoParamUnitMS_E = _GetInfoParamUnit3_J
+
+        ' コンボリスト ("コード:名称"、コードは送信する値の16進2桁)
+        _ParamComboList_J = NewComboList(True)
+        _ParamComboList_E = NewComboList(False)
+
+        MOTOR_STATUS_J = New String() {"モータ駆動OFF", "モータ駆動ON", "インポジション", "カレントダウン", "Unknown", "Unknown", "Unknown", "Unknown", "Unknown", "Unknown", "Unknown",
+            "温度異常", "モータ異常", "OT停止", "電圧異常", "Unknown", "Unknown", "Unknown", "Unknown", "Unknown", "ネットワーク異常"}
+        MOTOR_STATUS_E = New String() {"Motor OFF", "Motor ON", "In Position", "Current Down", "Unknown", "Unknown", "Unknown", "Unknown", "Unknown", "Unknown", "Unknown",
+            "Temp. Error", "Motor Error", "OT Stop", "Volt Error", "Unknown", "Unknown", "Unknown", "Unknown", "Unknown", "Network Error"}
+
+        PTGO_MODE_LABEL_J = "プログラム開始モード" : PTGO_MODE_LABEL_E = "Program Start Mode"
+        PTGO_MODE_J = New String() {"差分", "絶対", "直接指定"} : PTGO_MODE_E = New String() {"Relative", "Absolute", "Direct"}
+        SCRP_MODE_LABEL_J = "スクリプト開始モード" : SCRP_MODE_LABEL_E = "Script Start Mode"
+        SCRP_MODE_J = New String() {"SA", "STA(Wait)"} : SCRP_MODE_E = SCRP_MODE_J
+        SBST_MODE_LABEL_J = "代入モード" : SBST_MODE_LABEL_E = "Substitution Mode"
+        SBST_MODE_J = New String() {"SET", "ADD", "SUB", "RNG"} : SBST_MODE_E = SBST_MODE_J
+        MCNT_MODE_LABEL_J = "モーターカウントモード" : MCNT_MODE_LABEL_E = "Motor Count Mode"
+        MCNT_MODE_J = New String() {"COU", "VAR", "BIT", "DIO", "ADC"} : MCNT_MODE_E = New String() {"COU", "VAR", "BIT", "DIO"}
+        TAMV_MODE_LABEL_J = "移動指令" : TAMV_MODE_LABEL_E = "Move Command"
+        TAMV_MODE_J = New String() {"数値", "レジスタ"} : TAMV_MODE_E = New String() {"Value", "Register"}
+
+        _BaudRateName = New String() {"9600", "19200", "57600", "115200"}
+        _ParityName = New String() {"NONE", "ODD", "EVEN", "MARK", "SPACE"}
+        _DataBitsName = New String() {"5", "6", "7", "8"}
+        _StopBitsName = New String() {"NONE", "1", "2", "1.5"}
+    End Sub
+
+    ' "a|b|c" の並びを (行, 0～5) の表にする
+    Private Shared Function SplitTable(ByVal rows As String()) As String(,)
+        Dim tbl(UBound(rows), 5) As String
+        For i As Integer = 0 To UBound(rows)
+            Dim cols As String() = rows(i).Split("|"c)
+            For j As Integer = 0 To 5
+                tbl(i, j) = If(j <= UBound(cols), cols(j), "")
+            Next
+        Next
+        Return tbl
+    End Function
+
+    ' 表の最後に1行追加した表を返す
+    Private Shared Function AddRow(Of TCell)(ByVal src As TCell(,), ByVal row As TCell()) As TCell(,)
+        Dim tbl(UBound(src, 1) + 1, UBound(src, 2)) As TCell
+        For i As Integer = 0 To UBound(tbl, 1)
+            For j As Integer = 0 To UBound(tbl, 2)
+                tbl(i, j) = If(i <= UBound(src, 1), src(i, j), row(j))
+            Next
+        Next
+        Return tbl
+    End Function
+
+    Private Shared Function NewComboList(ByVal jpn As Boolean) As String(,)
+        Dim tbl(73, 17) As String
+        Dim i As Integer
+        For i = 0 To 73
+            For j As Integer = 0 To 17
+                tbl(i, j) = ""
+            Next
+        Next
+        Dim SetList = Sub(no As Integer, first As Integer, items As String())
+                          For k As Integer = 0 To UBound(items)
+                              tbl(no, first + k) = items(k)
+                          Next
+                      End Sub
+        Dim Numbered = Function(first As Integer, count As Integer, name As String) As String()
+                           Return Enumerable.Range(first, count).Select(Function(n) Hex(n).PadLeft(2, "0"c) & ":" & name & (n - first + 1).ToString()).ToArray()
+                       End Function
+        Dim Reg As String() = Numbered(RegisterStart, MaxRegisterNo, If(jpn, "レジスタ", "Register"))
+        Dim IDs As String() = Numbered(1, MaxIDNo, "ID")
+        Dim OwnID As String = If(jpn, "0F:自ID", "0F:Own ID")
+        SetList(3, 0, {"00:OFF", "01:ON"})
+        SetList(4, 0, If(jpn, {"00:完了待ち", "01:完了待ち(時間分岐)", "02:待たない", "03:分岐"}, {"00:Wait", "01:Wait(Time Branch)", "02:No Wait", "03:Branch"}))
+        SetList(5, 0, If(jpn, {"00:完了待ち", "01:完了待ち(時間分岐)", "02:待たない"}, {"00:Wait", "01:Wait(Time Branch)", "02:No Wait"}))
+        SetList(6, 0, If(jpn, {"00:減速停止", "01:即停止"}, {"00:Decel Stop", "01:Immediate Stop"}))
+        SetList(7, 0, {"00:OFF", "01:ON"})
+        SetList(8, 0, {"00:CW", "01:CCW"})
+        SetList(9, 0, Numbered(1, MaxIOCh, "OUT"))
+        SetList(10, 0, If(jpn, {"00:OFF", "01:ON", "02:パルス"}, {"00:OFF", "01:ON", "02:Pulse"}))
+        SetList(11, 0, Numbered(1, MaxScriptNo, If(jpn, "スクリプト", "Script")))
+        SetList(12, 0, {If(jpn, "00:なし", "00:None")})
+        SetList(12, 1, Reg)
+        SetList(FullIDTbl, 0, {If(jpn, "00:全ID", "00:All ID")})
+        SetList(FullIDTbl, 1, IDs)
+        SetList(FullIDTbl, MaxIDNo + 1, {OwnID})
+        SetList(IDTbl, 0, IDs)
+        SetList(IDTbl, MaxIDNo, {OwnID})
+        SetList(14, 0, Numbered(1, MaxLoopCounterNo, If(jpn, "カウンタ", "Counter")))
+        SetList(15, 0, Numbered(1, MaxIOCh, "IN"))
+        SetList(16, 0, {"00:OFF", "01:ON"})
+        SetList(17, 0, Reg)
+        SetList(18, 0, {"01:=", "02:<>", "03:>", "04:>=", "05:<", "06:<="})
+        SetList(19, 0, Reg)
+        SetList(19, MaxRegisterNo, {If(jpn, "FF:値", "FF:Value")})
+        SetList(20, 0, {"01:+", "02:-", "03:*", "04:/"})
+        SetList(21, 0, If(jpn, {"00:無効", "01:有効"}, {"00:Disable", "01:Enable"}))
+        SetList(22, 0, Numbered(0, MaxADCh, "AD"))
+        SetList(53, 0, Reg)
+        Return tbl
+    End Function
+
+#End Region
+
 End Class

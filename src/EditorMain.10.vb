@@ -86,6 +86,26 @@ Partial Public Class EditorMain
 
     End Sub
 
+    ''' <summary>ID ラベル左クリック：その ID を選択し、接続を確かめて表示・操作部を切り替える（PointDataDlg.lblID1_MouseClick と同じ流れ）</summary>
+    Private Sub lblID1_MouseClick(sender As Object, e As MouseEventArgs) Handles lblID1.MouseClick, lblID2.MouseClick, lblID3.MouseClick, lblID4.MouseClick, lblID5.MouseClick, lblID6.MouseClick, lblID7.MouseClick, lblID8.MouseClick, lblID9.MouseClick, lblID10.MouseClick, lblID11.MouseClick, lblID12.MouseClick, lblID13.MouseClick, lblID14.MouseClick
+        If e.Button <> MouseButtons.Left Then Exit Sub
+        For i As Integer = 1 To 14
+            If sender.Equals(lblID(i - 1)) Then
+                Call CheckConnectID(i)
+                DispFixedID = i : bDispFixedID = CByte(i)
+                Call SelLamp(i)
+                ' 未読み込みなら設定を読む（btnDispChange_Click と同じ）
+                If ConnectedID(i - 1) <> 0 And ReadConfigFlag(i - 1) = 0 Then
+                    ConfigRead(i, NORMAL_READ) : ReadConfigFlag(i - 1) = ReadConfigFlag(i - 1) Or 1
+                End If
+                vsbScriptScroll.Maximum = DefineClass.MaxLineNo(i - 1)
+                LineNoFig = (DefineClass.MaxLineNo(i - 1) - 1).ToString.Length
+                Call UndoBuffLoad()
+                Call DispIDControlEnable()
+            End If
+        Next
+    End Sub
+
     ''' <summary>
     ''' NUDコントロールブレ判定
     ''' </summary>
@@ -283,5 +303,33 @@ Partial Public Class EditorMain
         CommonClass.SEED(trgID - 1).MSet.MtrCtrEr.Temprature = CommonClass.SEED(srcID - 1).MSet.MtrCtrEr.Temprature
         CommonClass.SEED(trgID - 1).MSet.MtrCtrEr.LoVoltage = CommonClass.SEED(srcID - 1).MSet.MtrCtrEr.LoVoltage
         CommonClass.SEED(trgID - 1).MSet.MtrCtrEr.HiVoltage = CommonClass.SEED(srcID - 1).MSet.MtrCtrEr.HiVoltage
+    End Sub
+
+    Private Sub nudScriptNo_ValueChanged(sender As Object, e As EventArgs) Handles nudScriptNo.ValueChanged
+        ' FormInit までは（デザイナーの初期値設定）バッファが無いので何もしない
+        If FormInit Then UndoBuffLoad()
+    End Sub
+
+    ''' <summary>
+    ''' 表示スクリプトの切替：編集中のスクリプト(UndoID/UndoScrpt)をアンドゥバッファから StepProgramData へ戻し、
+    ''' 表示する ID(DispFixedID)・スクリプト(nudScriptNo)をアンドゥバッファへ読み込んでアンドゥをリセットする
+    ''' </summary>
+    Public Sub UndoBuffLoad()
+        Dim i As Integer
+        If UndoID <> 0 Then
+            For i = 0 To DefineClass.MaxLineNo(UndoID - 1) - 2
+                StepProgramData(UndoID - 1, UndoScrpt - 1, i) = SPDUndo(UndoDisp, i)
+            Next
+        End If
+        UndoID = DispFixedID
+        UndoScrpt = CInt(nudScriptNo.Value)
+        For i = 0 To DefineClass.MaxLineNo(UndoID - 1) - 2
+            SPDUndo(0, i) = StepProgramData(UndoID - 1, UndoScrpt - 1, i)
+        Next
+        UndoStart = 0 : UndoDisp = 0 : UndoSet = 0 : UndoCount = 0
+        Sel_StartLine = 0 : Sel_EndLine = 0
+        LabelClass.MakeLabelTable(0, UndoID, UndoScrpt, LabelClass.LabelTable(UndoID - 1, UndoScrpt - 1))
+        ProgramDisplay(UndoID, UndoScrpt, gStepNo, gStepNo + DefineClass.DispLines - 1, StepProgramData, 0)
+        ScriptButton()
     End Sub
 End Class

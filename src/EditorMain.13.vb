@@ -553,6 +553,7 @@ Partial Public Class EditorMain
                         If rchar = 13 Then '// Destinate to a Particular Serial Port // 
                             '1パケット分を読み捨てる
                             DiscardOnePacket(z_Counter)
+                            z_AckCount += 1
                             If Debug_Mode > 1 Then
                                 If CR_Counter < 0 Or CR_GetPointer > CR_SetPointer Then
                                     BeginInvoke(PacketStr, p_ComBuf, Str)

@@ -121,6 +121,26 @@ Partial Public Class EditorMain
 
     End Sub
 
+    ' メッセージボックス：MessageBoxDlg に文言・タイトル・ボタン・アイコンを渡してモーダル表示し、押されたボタンを返す
+    Public Function MessageBx(ByVal text As String, ByVal caption As String, ByVal buttons As MessageBoxButtons, ByVal icon As MessageBoxIcon) As DialogResult
+        MessageBoxDlg.msg = text
+        MessageBoxDlg.ttl = caption
+        MessageBoxDlg.btn = buttons
+        MessageBoxDlg.ico = icon
+        MessageBoxDlg.key = MessageBoxDlg.ShowDialog()
+        Return MessageBoxDlg.key
+    End Function
+
+    ' ステータスバーへのメッセージ表示（errDispDelegate と同じ形）
+    Public Sub StatusDisplay(ByVal Message As String)
+        tssCANStatus.Text = Message
+    End Sub
+
+    ' ステータスバーのメッセージ消去
+    Public Sub StatusDisplayClear()
+        tssCANStatus.Text = ""
+    End Sub
+
     ''' <summary>
     ''' Returns 1 when the byte is stored, and 0 when the buffer already holds CR_BF_SIZE bytes. A
     ''' rejected byte is lost, and the pointers and count stay as they were.
@@ -275,6 +295,288 @@ Partial Public Class EditorMain
         End Try
 
     End Sub
+
+    ''' <summary>
+    ''' Mono は DataReceived を発生しないので、受信データがあれば受信割り込み処理を直接呼ぶ（ポーリング）
+    ''' </summary>
+    Private Sub CANPortPoll()
+        Try
+            If SerialPort IsNot Nothing AndAlso SerialPort.IsOpen AndAlso SerialPort.BytesToRead > 0 Then SerialPort_DataReceived(SerialPort, Nothing)
+        Catch ex As Exception
+            COMEnable = False
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' リングバッファ先頭から CR(または BEL)までを取り出す。待つ種類（tPacket: t パケット／
+    ''' それ以外: インターフェース応答）でない古いデータは読み捨て、TIME_OVER 秒までポーリングして待つ。
+    ''' zAck なら z+CR の受付（z_AckCount）が来た時点で 0 を返す。戻り値：取り出したバイト数（0 = 無し）
+    ''' </summary>
+    Private Function CANPortGetToCR(ByRef buf() As Byte, ByVal tPacket As Boolean, Optional ByVal zAck As Boolean = False) As Integer
+        Dim limit As DateTime = DateTime.Now.AddMilliseconds(TIME_OVER * 1000)
+        Dim i, n As Integer
+        Do
+            CANPortPoll()
+            If zAck And z_AckCount > 0 Then Return 0
+            n = 0
+            For i = 0 To CR_Counter - 1
+                If CR_Buffer((CR_GetPointer + i) Mod CR_BF_SIZE) = 13 Or CR_Buffer((CR_GetPointer + i) Mod CR_BF_SIZE) = 7 Then n = i + 1 : Exit For
+            Next
+            If n > 0 Then
+                ReDim buf(n - 1)
+                For i = 0 To n - 1 : GetRingBuff(buf(i)) : Next
+                If (buf(0) = &H74) = tPacket Then Return n
+            Else
+                System.Threading.Thread.Sleep(1)
+            End If
+        Loop While DateTime.Now < limit
+        Return 0
+    End Function
+
+    ''' <summary>CAN ポートへ文字列を送信する。0 = 正常, -1 = 送信エラー</summary>
+    Public Function CANPortWrite(ByVal data As String) As Integer
+        LastSendCommand = data
+        LastSendCommandTime = DateTime.Now
+        ' 送信コマンド番号 = t パケットの b2（ヘッダ "t30N8FN00" の次の２桁）
+        If data.StartsWith("t") And data.Length >= 11 Then LastSendCommandNo = CByte(Convert.ToInt32(data.Substring(9, 2), 16))
+        Try
+            SerialPort.Write(data)
+        Catch ex As Exception
+            COMEnable = False
+            MessageBx(ERR_MSG_CAN_PORT_WRITE() & StrCrLf & ex.Message, TTL_SERIAL_PORT(), MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return -1
+        End Try
+        If Debug_Mode <> 0 Then RingBufferLog(" W:" & data.Replace(vbCr, "<CR>"))
+        Return 0
+    End Function
+
+    ''' <summary>
+    ''' 最後の送信に対するインターフェースの応答を待つ。13 = 受付(z+CR または CR), 7 = BEL, 0 = タイムアウト
+    ''' </summary>
+    Public Function GetPacketResponse() As Integer
+        Dim buf() As Byte = Nothing
+        Dim n As Integer = CANPortGetToCR(buf, False, True)
+        If n = 0 And z_AckCount > 0 Then
+            ' z+CR は受信処理で読み捨てられるので、その数で受付を判定する
+            z_AckCount -= 1
+            Return 13
+        End If
+        If n = 0 Then
+            CountOfTimeOut += 1
+            Return 0
+        End If
+        Return buf(n - 1)
+    End Function
+
+    ''' <summary>
+    ''' 受信した１パケット（t…CR）を buf(offset～) にコピーする。戻り値：CR を含むバイト数, 0 = 受信なし
+    ''' </summary>
+    Public Function CANPortPacketRead(ByRef buf() As Byte, ByVal offset As Integer, ByVal count As Integer) As Integer
+        Dim pkt() As Byte = Nothing
+        Dim n As Integer = CANPortGetToCR(pkt, True)
+        If buf Is Nothing OrElse buf.Length < offset + count Then ReDim Preserve buf(offset + count - 1)
+        n = Math.Min(n, count)
+        If n > 0 Then Array.Copy(pkt, 0, buf, offset, n)
+        Return n
+    End Function
+
+    ''' <summary>受信データ（ポート・リングバッファ）を捨てる。0 = 正常</summary>
+    Public Function CANPortDiscared() As Integer
+        Try
+            SerialPort.DiscardInBuffer()
+        Catch ex As Exception
+            COMEnable = False
+            Call StatusDisplay(ERR_MSG_CAN_PORT_BUFFER_CLEAR_EX & "[CANPortDiscared()]: " & ex.Message)
+            Return -1
+        End Try
+        ClrRingBuff()
+        p_Flag = 0 : p_Counter = 0 : z_Flag = 0 : z_Counter = 0 : z_AckCount = 0
+        Return 0
+    End Function
+
+    ''' <summary>パケットのデータ部（先頭 "t"+ID+DLC の５文字の後～CR の前）を文字列で返す</summary>
+    Public Function GetPacketString(ByVal pkt() As Byte) As String
+        Dim n As Integer = Array.IndexOf(pkt, CByte(13))
+        If n < 0 Then n = pkt.Length
+        If n <= Define.PacketHeaderLen Then Return ""
+        Return System.Text.Encoding.ASCII.GetString(pkt, Define.PacketHeaderLen, n - Define.PacketHeaderLen)
+    End Function
+
+    ''' <summary>インターフェースコマンドの応答（CR まで）を buf に返す。13 = 正常, 7 = BEL, 0 = タイムアウト</summary>
+    Public Function GetResponse(ByRef buf() As Byte) As Integer
+        Dim n As Integer = CANPortGetToCR(buf, False)
+        If n = 0 Then
+            ReDim buf(-1)
+            CountOfTimeOut += 1
+            Return 0
+        End If
+        Return buf(n - 1)
+    End Function
+
+    Public Function CANPortBytesToRead() As Integer
+        Return SerialPort.BytesToRead
+    End Function
+
+    Public Function CANPortReadByte(ByRef b As Byte) As Integer
+        b = CByte(SerialPort.ReadByte())
+        Return 1
+    End Function
+
+    Public Sub CANPortClose()
+        Try
+            SerialPort.Close()
+        Catch ex As Exception
+            Call StatusDisplay(ex.Message)
+        End Try
+        COMEnable = False : CANEnable = False
+    End Sub
+
+    ''' <summary>ms ミリ秒待つ（その間も受信をポーリングする）</summary>
+    Public Sub Delay(ByVal ms As Integer)
+        Dim limit As DateTime = DateTime.Now.AddMilliseconds(ms)
+        Do
+            CANPortPoll()
+            System.Threading.Thread.Sleep(1)
+        Loop While DateTime.Now < limit
+    End Sub
+
+    ''' <summary>CommonClass の CAN ポート設定を SerialPort に反映する（開いていれば CAN を閉じてから）</summary>
+    Public Sub CANSerialConfiguration()
+        If SerialPort Is Nothing Then
+            SerialPort = New System.IO.Ports.SerialPort()
+            AddHandler SerialPort.ErrorReceived, AddressOf SerialPort_ErrorReceived
+        End If
+        If SerialPort.IsOpen Then
+            ' 接続中なら切断ボタンと同じ処理で切断する
+            If CANConnectState <> 0 Then btnCANConnect_Click(btnCANConnect, EventArgs.Empty)
+            Try
+                SerialPort.Close()
+            Catch ex As Exception
+                MessageBx(ERR_MSG_CANUSB_SETUP_CLOSE() & StrCrLf & ex.Message, TTL_SERIAL_PORT(), MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End Try
+        End If
+        With CommonClass
+            SerialPort.PortName = .CANPortName : SerialPort.BaudRate = .CANBaudRate : SerialPort.Parity = .CANParity
+            SerialPort.DataBits = .CANDataBits : SerialPort.StopBits = .CANStopBits : SerialPort.Handshake = .CANHandshake
+            SerialPort.ReadBufferSize = .CANReadBuffer : SerialPort.WriteBufferSize = .CANWriteBuffer
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' ポートを開き、USB-CAN インターフェースを CAN バスに接続する（C → S8 → V → O）。0 = 正常, -1 = 失敗
+    ''' </summary>
+    Public Function CANConnectsub() As Integer
+        Dim rBuf() As Byte = Nothing
+        Dim cmd() As String = {"S8", "V", "O"}
+        Dim i As Integer
+        Try
+            CANSerialConfiguration()
+            SerialPort.Open()
+        Catch ex As Exception
+            COMEnable = False : CANEnable = False
+            MessageBx(ERR_MSG_CAN_PORT_OPEN() & StrCrLf & CommonClass.CANPortName & " : " & ex.Message, TTL_ERR_CAN_PORT_CONNECT(), MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return -1
+        End Try
+        COMEnable = True : OPEN_SQ = True
+        CANPortDiscared()
+        ' 前回オープンのままなら閉じておく（応答は問わない）
+        CANPortWrite("C" & vbCr) : GetResponse(rBuf)
+        For i = 0 To cmd.Length - 1
+            If CANPortWrite(cmd(i) & vbCr) <> 0 OrElse GetResponse(rBuf) <> 13 Then
+                OPEN_SQ = False
+                MessageBx({ERR_MSG_CANUSB_S8_FAIL(), ERR_MSG_CANUSB_V_FAIL(), ERR_MSG_CANUSB_O_FAIL()}(i), TTL_ERR_CAN_PORT_CONNECT(), MessageBoxButtons.OK, MessageBoxIcon.Error)
+                CANPortClose()
+                Return -1
+            End If
+            If cmd(i) = "V" Then VComStr = System.Text.Encoding.ASCII.GetString(rBuf, 0, rBuf.Length - 1)
+        Next
+        OPEN_SQ = False : CANEnable = True
+        CANConnectState = 1 : btnCANConnect.Text = BTN_CONNECT_TTL(1) : tssCANConnect.Text = TSS_CONNECT_TTL(1)
+        Return 0
+    End Function
+
+    ''' <summary>CAN バスから切り離し（C）、ポートを閉じる</summary>
+    Public Sub CANCutsub()
+        CANPortWrite("C" & vbCr) : GetPacketResponse()
+        CANPortClose()
+        CANConnectState = 0 : btnCANConnect.Text = BTN_CONNECT_TTL(0) : tssCANConnect.Text = TSS_CONNECT_TTL(0)
+    End Sub
+
+    ''' <summary>USB-CAN インターフェースのステータス（F）を読む（Maintenance の処理をモード 0 で使う）</summary>
+    Public Function CANUSBStatus(ByRef st() As Byte) As Integer
+        Return Maintenance.CANUSBStatus(0, st)
+    End Function
+
+    ''' <summary>ID 1～14 の接続を調べる</summary>
+    Public Sub ScanID()
+        For ID As Integer = 1 To 14
+            CheckConnectID(ID)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' ID の接続を確認する：ファームウェア・バージョン（固定情報 03）を SCAN_TIME_OVER で読み、
+    ''' 応答があれば接続とし、新たに接続したユニットは固定情報（機種・バージョン）を読む。
+    ''' </summary>
+    Public Sub CheckConnectID(ByVal ID As Integer)
+        Dim Packet As String = ""
+        Dim rBuf() As Byte = Nothing
+        Dim stem As Double = TIME_OVER
+        Dim Old As Integer = ConnectedID(ID - 1)
+        Dim s As String
+        If Not (COMEnable And CANEnable) Then Exit Sub
+        ScriptClass.CANHeaderSetting(ID, Packet, 6)
+        ConnectedID(ID - 1) = UNCONNECTED_
+        CANPortDiscared()
+        If CANPortWrite(Packet & "400303000000" & vbCr) = 0 AndAlso GetPacketResponse() = 13 Then
+            TIME_OVER = SCAN_TIME_OVER
+            Do While CANPortPacketRead(rBuf, 0, 256) > 0
+                s = GetPacketString(rBuf)
+                ' 応答は "<ID>F 00 03 <版数 10 桁>"
+                If s.Length >= 16 AndAlso Convert.ToInt32(s.Substring(0, 1), 16) = ID AndAlso s.Substring(4, 2) = "03" Then
+                    FVerTbl(ID - 1) = Convert.ToUInt64(s.Substring(6, 10), 16)
+                    ConnectedID(ID - 1) = CONNECT.OK
+                    Exit Do
+                End If
+            Loop
+            TIME_OVER = stem
+        End If
+        If ConnectedID(ID - 1) = CONNECT.OK And Old <> CONNECT.OK Then
+            FixParamRead(ID)
+            RenewModelFromModelStr(ID, CommonClass.SEED(ID - 1).FSet.Model)
+        ElseIf ConnectedID(ID - 1) <> CONNECT.OK And Old = CONNECT.OK Then
+            StatusDisplay(String.Format(ERR_MSG_VERGET_TIMEOUT(), ID, SCAN_TIME_OVER))
+        End If
+        IndicateIDLabel(ID)
+    End Sub
+
+    ''' <summary>切断時：全 ID を未接続にして ID 表示を戻す</summary>
+    Public Sub ResetConnectedStatus()
+        For ID As Integer = 1 To 14
+            ConnectedID(ID - 1) = UNCONNECTED_
+            IndicateIDLabel(ID)
+        Next
+    End Sub
+
+    ''' <summary>機種名文字列（固定情報 01）から ModelName(ID-1) を更新する</summary>
+    Public Sub RenewModelFromModelStr(ByVal ID As Integer, ByVal model As String)
+        Dim m As MODEL_NAME
+        If [Enum].TryParse(Of MODEL_NAME)(Trim(model), m) Then ModelName(ID - 1) = m
+    End Sub
+
+    ''' <summary>
+    ''' バージョン文字列（例 "Ver0.706"）を版数値にする：主版数 × 10000h ＋ 小数部 4 桁（16進）
+    ''' </summary>
+    Public Function ConvertVerTxtToInt64(ByVal s As String) As Long
+        Dim v() As String = s.TrimStart("V"c, "e"c, "r"c, " "c).Split("."c)
+        ConvertVerTxtToInt64 = Convert.ToInt64(v(0), 16) << 16
+        If v.Length > 1 Then ConvertVerTxtToInt64 += Convert.ToInt64(v(1).PadRight(4, "0"c).Substring(0, 4), 16)
+    End Function
+
+    ''' <summary>ユニットが求めるエディタ版数（固定情報 04）が本エディタに適合するか（設定ファイルと同じ比較）</summary>
+    Public Function isFirmEditorVersion(ByVal ID As Integer) As Boolean
+        Return (CommonClass.SEED(ID - 1).FSet.EditorVer.Ver And &HFFFF000000L) = (EditorVersion And &HFFFF000000L)
+    End Function
 
     ''' <summary>
     ''' Same contract as GetRingBuff: one byte per call, 1 on success, 0 on timeout or an empty
@@ -551,7 +853,7 @@ Partial Public Class EditorMain
         Dim wrColor As Integer
 
         If sw Then    ''処理中の表示設定
-            If ConnectedID(DispFixedID - 1) <= UNCONNECTED_ Then
+            If ConnectedID(DispFixedID - 1) <> UNCONNECTED_ Then
                 If (TargetPosToMonit) Then  '次の目的地情報切り替え
                     lblTargetData.Text = TPosTbl(DispFixedID - 1).ToString
                 End If
@@ -645,7 +947,7 @@ Partial Public Class EditorMain
 
 
         If (sw = True) Then    ''処理中の表示設定
-            If (ConnectedID(DispFixedID - 1) <= UNCONNECTED_) Then
+            If (ConnectedID(DispFixedID - 1) <> UNCONNECTED_) Then
                 For ad_ptr = 0 To 3
                     lblADData(ad_ptr).Text = ADdtTbl(DispFixedID - 1, ad_ptr)
                 Next
@@ -677,6 +979,83 @@ Partial Public Class EditorMain
             lblIOBank3Data.Text = ""
             lblIOBank4Data.Text = ""
         End If
+    End Sub
+
+    ''' <summary>
+    ''' 情報取得コマンド(0x41～0x48)を送り、応答の値(24bit符号付)を Value に返す。
+    ''' 要求 "CC ID SEL 000000"、応答 "IDF 00 CC SEL 値(3byte) 00"。0:正常 -1:エラー(Value は変えない)
+    ''' </summary>
+    Public Function GetInfoData(ByVal ID As Integer, ByVal Cmd As Integer, ByVal Sel As Integer, ByRef Value As Integer) As Integer
+        Dim CANLine As String = "" : Dim RBuf(256) As Byte : Dim RStr As String : Dim Ret As Integer : Dim i As Integer : Dim t As Integer
+        ScriptClass.CANHeaderSetting(ID, CANLine, 6)
+        CANLine = CANLine & ZeroPlus(Hex(Cmd), 2) & ZeroPlus(Hex(ID), 2) & ZeroPlus(Hex(Sel), 2) & "000000" & vbCr
+        CANPortDiscared()
+        For i = 0 To OVER_LIMIT
+            If CANPortWrite(CANLine) <> 0 Then Return -1
+            If GetPacketResponse() <> 13 Then Return -1
+            Ret = CANPortPacketRead(RBuf, 0, 256)
+            If Ret > 0 Then
+                ' 最後の "t" からの応答パケットを見る
+                RStr = System.Text.Encoding.ASCII.GetString(RBuf, 0, Ret)
+                t = RStr.LastIndexOf("t"c)
+                If t >= 0 AndAlso RStr.Length >= t + 19 AndAlso RStr.Substring(t + 5, 1) = Hex(ID) AndAlso
+                        Convert.ToInt32(RStr.Substring(t + 9, 2), 16) = Cmd AndAlso Convert.ToInt32(RStr.Substring(t + 11, 2), 16) = Sel Then
+                    Value = Convert.ToInt32(RStr.Substring(t + 13, 6), 16)
+                    If Value > &H7FFFFF Then Value = Value Or &HFF000000
+                    Return 0
+                End If
+            End If
+        Next
+        Return -1
+    End Function
+
+    ''' <summary>
+    ''' スクリプト状態 0:停止 1:実行中 2:デバッグ 3:一時停止/強制停止 -1:CANエラー
+    ''' </summary>
+    Public Function IsScriptState(ByVal ID As Integer) As Integer
+        Dim Sts As Integer
+        If GetInfoData(ID, &H44, 1, Sts) <> 0 Then Return ERROR_BUFFER
+        Return Sts
+    End Function
+
+    ''' <summary>
+    ''' モータ状態を MTStTbl に読み込む。駆動中(1)・異常(11以上)はその値、それ以外は NORMAL_CHECK、-1:CANエラー
+    ''' </summary>
+    Public Function IsMotorState(ByVal ID As Integer, ByVal mode As Integer) As Integer
+        If GetInfoData(ID, &H44, 0, MTStTbl(ID - 1)) <> 0 Then Return ERROR_BUFFER
+        If (MTStTbl(ID - 1) = Define.MotorState.MOTOR_ON) Or (MTStTbl(ID - 1) >= Define.MotorState.TMPR_ERROR) Then Return MTStTbl(ID - 1)
+        Return NORMAL_CHECK
+    End Function
+
+    ''' <summary>
+    ''' モータ状態・制御状態を読み込み、制御状態が変わった時(または CtrlStatusDispOn の時)停止ボタン表示を、毎回IDラベルを更新する
+    ''' </summary>
+    Public Sub MotionStateDisp(ByVal ID As Integer, ByVal mode As Integer)
+        Dim OldSt As Integer = MTStTbl(ID - 1) : Dim OldCtrl As Integer = CtrlTbl(ID - 1)
+        If GetInfoData(ID, &H44, 0, MTStTbl(ID - 1)) <> 0 Then Exit Sub
+        If MTStTbl(ID - 1) <> OldSt Then MTStDtTbl(ID - 1) = DateTime.Now
+        If GetInfoData(ID, &H44, 5, CtrlTbl(ID - 1)) <> 0 Then Exit Sub
+        If CtrlStatusDispOn(ID - 1) Or (CtrlTbl(ID - 1) <> OldCtrl) Then
+            CtrlStatusDispOn(ID - 1) = False : ControlStatusDisp(ID)
+        End If
+        IndicateIDLabel(ID)
+    End Sub
+
+    ''' <summary>
+    ''' 現在位置を NPosTbl に読み込み、表示中のIDならモニタに表示する。0:正常 -1:エラー
+    ''' </summary>
+    Public Function NowPosDisp(ByVal ID As Integer) As Integer
+        If GetInfoData(ID, &H42, 0, NPosTbl(ID - 1)) <> 0 Then Return -1
+        If (ID = DispFixedID) And cbxMonitorON.Checked Then lblNowPosData.Text = NPosTbl(ID - 1).ToString
+        Return 0
+    End Function
+
+    ''' <summary>
+    ''' 目標位置を TPosTbl に読み込み、表示中のIDならモニタに表示する
+    ''' </summary>
+    Public Sub TrgPosDisp(ByVal ID As Integer)
+        If GetInfoData(ID, &H41, 0, TPosTbl(ID - 1)) <> 0 Then Exit Sub
+        If (ID = DispFixedID) And cbxMonitorON.Checked And TargetPosToMonit Then lblTargetData.Text = TPosTbl(ID - 1).ToString
     End Sub
 
     ''' <summary>

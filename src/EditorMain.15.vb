@@ -613,7 +613,7 @@ Partial Public Class EditorMain
         ConvertDispParamTitleToPrintForm = mat
     End Function
 
-    Private Sub PrintDoc_PrintPage(ByVal sender As Object, ByVal ev As System.Drawing.Printing.PrintPageEventArgs)
+    Private Sub PrintDoc_PrintPage(ByVal sender As Object, ByVal ev As System.Drawing.Printing.PrintPageEventArgs) Handles pdScriptPDoc.PrintPage
         Dim linesPerPage As Single = 0
         Dim yPos As Single = 0
         Dim count As Integer = 0
@@ -716,7 +716,7 @@ Partial Public Class EditorMain
         SetTextPoint = 0
     End Sub
 
-    Private Sub pdSetupPDoc_PrintPage(ByVal sender As Object, ByVal ev As System.Drawing.Printing.PrintPageEventArgs)
+    Private Sub pdSetupPDoc_PrintPage(ByVal sender As Object, ByVal ev As System.Drawing.Printing.PrintPageEventArgs) Handles pdSetupPDoc.PrintPage
         Dim linesPerPage As Single = 0
         Dim yPos As Single = 0
         Dim count As Integer = 0
@@ -757,4 +757,41 @@ Partial Public Class EditorMain
         Return result
     End Function
 
+
+    ''' <summary>
+    ''' 1 パラメータの解析：para（PickUpSequenceData が取り出した 16 進文字列）を表示値にする。
+    ''' paraNum &gt; 0（リスト選択）はリストの位置（該当無しは ""）、それ以外は値（3 バイトと &amp;H81 の 2 バイトは符号付き、
+    ''' &amp;H77 と &amp;H91 の 5 バイトは文字列、&amp;H91 の 1 バイト項目は 16 進のまま）
+    ''' </summary>
+    Public Function ProgramAnalysisItem(ByVal ID As Integer, ByVal StepNo As Integer, ByRef cmd As Integer, ByRef listNo As Integer,
+                                        ByRef paraNum As Integer, ByRef data As String, ByRef para As String) As String
+        Dim value As Long
+        Dim cnt As Integer
+
+        If para = "" Then Return ""
+        If paraNum > 0 Then
+            value = DefineClass.GetComboListIndexFromCode(ID, cmd, listNo + 1, Convert.ToInt32(para, 16))
+            If value < 0 Then Return ""
+            Return value.ToString
+        End If
+        If cmd = &H77 Or cmd = &H91 And para.Length = 10 Then
+            ProgramAnalysisItem = ""
+            For cnt = 0 To para.Length - 2 Step 2
+                ProgramAnalysisItem &= Chr(Convert.ToInt32(para.Substring(cnt, 2), 16))
+            Next
+            Return ProgramAnalysisItem.TrimEnd()
+        End If
+        If cmd = &H91 Then Return para
+        value = Convert.ToInt64(para, 16)
+        If para.Length = 6 And value > &H7FFFFF Then value -= &H1000000
+        If cmd = &H81 And para.Length = 4 And value > &H7FFF Then value -= &H10000
+        Return value.ToString
+    End Function
+
+    ''' <summary>
+    ''' リスト項目 "XX:名称" の先頭コード "XX:" を取り除く
+    ''' </summary>
+    Public Function CutSelCode(ByVal s As String) As String
+        Return s.Substring(s.IndexOf(":") + 1)
+    End Function
 End Class

@@ -188,6 +188,10 @@ Partial Public Class EditorMain
 
     End Sub
 
+    Private Sub CAN通信ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CAN通信ToolStripMenuItem.Click
+        SetConfig.ShowDialog()
+    End Sub
+
     Private Sub バージョン適合確認VToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles バージョン適合確認VToolStripMenuItem.Click
         ConformVersionDlg.ShowDialog()
     End Sub
@@ -261,4 +265,206 @@ Partial Public Class EditorMain
 
     End Sub
 
+
+    ''' <summary>
+    ''' アンドゥバッファを一面進める：表示中の面を次の面へ複写し、それを表示面・最新面にする（古い面は UNDO_SIZE 面まで）
+    ''' </summary>
+    Public Sub ProgressUndoBuff()
+        Dim nxt As Integer = (UndoDisp + 1) Mod UNDO_SIZE
+        For i As Integer = 0 To DefineClass.MaxLineNo(DispFixedID - 1) - 2
+            SPDUndo(nxt, i) = SPDUndo(UndoDisp, i)
+        Next
+        UndoDisp = nxt
+        UndoSet = nxt
+        If nxt = UndoStart Then UndoStart = (UndoStart + 1) Mod UNDO_SIZE
+        UndoCount = (UndoSet - UndoStart + UNDO_SIZE) Mod UNDO_SIZE
+    End Sub
+
+    ''' <summary>
+    ''' 編集後の更新：ラベル表を作り直し、装置との一致フラグを落として表示とボタンを更新
+    ''' </summary>
+    Public Sub ScriptEditRenew()
+        Dim scr As Integer = CInt(nudScriptNo.Value)
+        LabelClass.MakeLabelTable(0, DispFixedID, scr, LabelClass.LabelTable(DispFixedID - 1, scr - 1))
+        StepModifyFlag(DispFixedID - 1, scr - 1) = 0
+        ProgramDisplay(DispFixedID, scr, gStepNo, gStepNo + DefineClass.DispLines - 1, StepProgramData, 0)
+        ScriptButton()
+    End Sub
+
+    ''' <summary>
+    ''' StartLine～EndLine 行を記憶行 ClipBoard に記憶
+    ''' </summary>
+    Private Sub MemoryLines(ByVal StartLine As Integer, ByVal EndLine As Integer)
+        Cpy_StartLine = StartLine
+        Cpy_EndLine = EndLine
+        Cpy_Count = EndLine - StartLine + 1
+        ReDim ClipBoard(Cpy_Count - 1)
+        For i As Integer = 0 To Cpy_Count - 1
+            ClipBoard(i) = SPDUndo(UndoDisp, StartLine - 1 + i)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' 行の移動：Line 行目から -Count 行を削除（Count &lt; 0、後ろの行は上へ）または Line 行目の手前に Count 行の空白行を
+    ''' 挿入（末尾から溢れた行は消える）。ラベル行と分岐先は ScriptLabel で移動後の行番号に合わせ、消えたラベルへの分岐は 0 にする
+    ''' </summary>
+    Public Sub ScriptLineShift(ByVal Line As Integer, ByVal Count As Integer)
+        Dim last As Integer = DefineClass.MaxLineNo(DispFixedID - 1) - 1
+        Dim buf(last - 1) As String
+        Dim tbl() As ScriptLabel.LABEL_TABLE = Nothing
+        Dim xr As List(Of ScriptLabel.XREF_TABLE)
+        Dim i, n As Integer
+
+        LabelClass.MakeLabelTable(0, DispFixedID, CInt(nudScriptNo.Value), tbl)
+        For i = 1 To last
+            buf(i - 1) = SPDUndo(UndoDisp, i - 1)
+            SPDUndo(UndoDisp, i - 1) = DefineClass.BlankCommand
+        Next
+        For i = 1 To last
+            n = ShiftedLine(i, Line, Count, last)
+            If n <> 0 Then SPDUndo(UndoDisp, n - 1) = buf(i - 1)
+        Next
+        For k As Integer = 0 To tbl.Length - 1
+            xr = New List(Of ScriptLabel.XREF_TABLE)
+            For Each x As ScriptLabel.XREF_TABLE In tbl(k).XRTb
+                x.Line = ShiftedLine(x.Line, Line, Count, last)
+                If x.Line <> 0 Then xr.Add(x)
+            Next
+            tbl(k).XRTb = xr.ToArray()
+            tbl(k).XrCt = xr.Count
+            LabelClass.LabelCorrect(ShiftedLine(tbl(k).Line, Line, Count, last), tbl(k))
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' ScriptLineShift での old 行の移動先（消える行は 0）
+    ''' </summary>
+    Private Function ShiftedLine(ByVal old As Integer, ByVal Line As Integer, ByVal Count As Integer, ByVal last As Integer) As Integer
+        If old < Line Then Return old
+        If old < Line - Count Or old + Count > last Then Return 0
+        Return old + Count
+    End Function
+
+    ''' <summary>
+    ''' StartLine～EndLine 行の削除（確認、記憶行へ記憶、後ろの行を上へ詰める）。Input の削除からも呼ばれる
+    ''' </summary>
+    Public Function CutLine(ByVal StartLine As Integer, ByVal EndLine As Integer) As DialogResult
+        Dim msg As String
+        If StartLine = EndLine Then
+            msg = CNF_MSG_CUT_ONE()
+        Else
+            msg = String.Format(CNF_MSG_CUT_LINES(), StartLine, EndLine) & CNF_MSG_CONF()
+        End If
+        CutLine = MessageBx(msg, TTL_CUT_LINES(), MessageBoxButtons.OKCancel, MessageBoxIcon.Question)
+        If CutLine = DialogResult.OK Then
+            ProgressUndoBuff()
+            MemoryLines(StartLine, EndLine)
+            ScriptLineShift(StartLine, StartLine - EndLine - 1)
+            ScriptEditRenew()
+        End If
+    End Function
+
+    Private Sub 直前に戻すZToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles 直前に戻すZToolStripMenuItem.Click, 直前に戻すUToolStripMenuItem.Click
+        If UndoDisp = UndoStart Then Exit Sub
+        UndoDisp = (UndoDisp + UNDO_SIZE - 1) Mod UNDO_SIZE
+        ScriptEditRenew()
+    End Sub
+
+    Private Sub やり直しToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles やり直しToolStripMenuItem.Click, やり直しRToolStripMenuItem.Click
+        If UndoDisp = UndoSet Then Exit Sub
+        UndoDisp = (UndoDisp + 1) Mod UNDO_SIZE
+        ScriptEditRenew()
+    End Sub
+
+    Private Sub コピーTToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles コピーTToolStripMenuItem.Click, コピーCToolStripMenuItem.Click
+        MemoryLines(Sel_StartLine, Sel_EndLine)
+    End Sub
+
+    Private Sub 切り取りCToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles 切り取りCToolStripMenuItem.Click, 削除DToolStripMenuItem1.Click
+        CutLine(Sel_StartLine, Sel_EndLine)
+    End Sub
+
+    ''' <summary>
+    ''' 貼り付け：記憶行を選択開始行から上書き（末尾を越える行は捨てる）
+    ''' </summary>
+    Private Sub 貼り付けPToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles 貼り付けPToolStripMenuItem.Click, 貼り付けPToolStripMenuItem1.Click
+        Dim cnt As Integer = Math.Min(Cpy_Count, DefineClass.MaxLineNo(DispFixedID - 1) - Sel_StartLine)
+        Dim msg As String = String.Format(CNF_MSG_PASTE_LINES(), Sel_StartLine, Sel_StartLine + cnt - 1, Cpy_Count)
+        If cnt < Cpy_Count Then msg &= String.Format(WRN_MSG_PASTE_OVERFLOW_LINES(), Cpy_Count - cnt)
+        If MessageBx(msg & CNF_MSG_CONF(), TTL_PASTE_LINES(), MessageBoxButtons.OKCancel, MessageBoxIcon.Question) = DialogResult.OK Then
+            ProgressUndoBuff()
+            For i As Integer = 0 To cnt - 1
+                SPDUndo(UndoDisp, Sel_StartLine - 1 + i) = ClipBoard(i)
+            Next
+            ScriptEditRenew()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' 挿入：選択開始行の手前に記憶行（無ければ空白行 1 行）を挿入。末尾から溢れる有効行があれば件数を添えて確認
+    ''' </summary>
+    Private Sub 挿入ToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles 挿入ToolStripMenuItem.Click, 挿入IToolStripMenuItem.Click
+        Dim last As Integer = DefineClass.MaxLineNo(DispFixedID - 1) - 1
+        Dim cnt As Integer = Math.Max(Cpy_Count, 1)
+        Dim used As Integer = 0
+        Dim msg As String = String.Format(CNF_MSG_INSERT(), Sel_StartLine, cnt)
+        For i As Integer = Math.Max(last - cnt + 1, Sel_StartLine) To last
+            If SPDUndo(UndoDisp, i - 1) <> DefineClass.BlankCommand Then used += 1
+        Next
+        If used > 0 Then msg &= String.Format(WRN_MSG_OVERFLOW_LINE(), used)
+        If MessageBx(msg & CNF_MSG_CONF(), TTL_INSERT_LINES(), MessageBoxButtons.OKCancel, MessageBoxIcon.Question) = DialogResult.OK Then
+            ProgressUndoBuff()
+            ScriptLineShift(Sel_StartLine, cnt)
+            For i As Integer = 0 To Math.Min(Cpy_Count, last - Sel_StartLine + 1) - 1
+                SPDUndo(UndoDisp, Sel_StartLine - 1 + i) = ClipBoard(i)
+            Next
+            ScriptEditRenew()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' クリア：選択行を記憶してから空白行にする
+    ''' </summary>
+    Private Sub 削除DToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles 削除DToolStripMenuItem.Click, クリアDelToolStripMenuItem.Click
+        If MessageBx(CNF_MSG_SEL_BLANK() & CNF_MSG_CONF(), TTL_CLEAR_LINES(), MessageBoxButtons.OKCancel, MessageBoxIcon.Question) = DialogResult.OK Then
+            ProgressUndoBuff()
+            MemoryLines(Sel_StartLine, Sel_EndLine)
+            For i As Integer = Sel_StartLine To Sel_EndLine
+                SPDUndo(UndoDisp, i - 1) = DefineClass.BlankCommand
+            Next
+            ScriptEditRenew()
+        End If
+    End Sub
+
+    Private Sub 記憶行表示LToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles 記憶行表示LToolStripMenuItem.Click, 記憶行表示LToolStripMenuItem1.Click
+        MemLineDlg.tbxMemLines.Text = ""
+        For i As Integer = 0 To Cpy_Count - 1
+            MemLineDlg.tbxMemLines.Text &= ZeroPlus((Cpy_StartLine + i).ToString, LineNoFig) & " " & ClipBoard(i) & vbCrLf
+        Next
+        MemLineDlg.lblParam.Text = Cpy_Count.ToString & UNT_LINE()
+        MemLineDlg.Show()
+    End Sub
+
+    ''' <summary>
+    ''' 編集メニュー・右クリックメニューの有効／無効を選択行・記憶行・アンドゥ位置から決める
+    ''' </summary>
+    Private Sub cmsEdit_Opened(ByVal sender As Object, ByVal e As EventArgs) Handles cmsEdit.Opened, 編集EToolStripMenuItem.MouseDown
+        Dim sel As Boolean = (Sel_StartLine <> 0)
+        直前に戻すZToolStripMenuItem.Enabled = (UndoDisp <> UndoStart)
+        直前に戻すUToolStripMenuItem.Enabled = (UndoDisp <> UndoStart)
+        やり直しToolStripMenuItem.Enabled = (UndoDisp <> UndoSet)
+        やり直しRToolStripMenuItem.Enabled = (UndoDisp <> UndoSet)
+        コピーTToolStripMenuItem.Enabled = sel
+        コピーCToolStripMenuItem.Enabled = sel
+        切り取りCToolStripMenuItem.Enabled = sel
+        削除DToolStripMenuItem1.Enabled = sel
+        貼り付けPToolStripMenuItem.Enabled = sel And Cpy_Count > 0
+        貼り付けPToolStripMenuItem1.Enabled = sel And Cpy_Count > 0
+        挿入ToolStripMenuItem.Enabled = sel
+        挿入IToolStripMenuItem.Enabled = sel
+        削除DToolStripMenuItem.Enabled = sel
+        クリアDelToolStripMenuItem.Enabled = sel
+        記憶行表示LToolStripMenuItem.Enabled = Cpy_Count > 0
+        記憶行表示LToolStripMenuItem1.Enabled = Cpy_Count > 0
+    End Sub
 End Class

@@ -353,6 +353,222 @@ CancelEnd:
             BasicParamRead = -1
         End If
     End Function
+
+    ' 設定ブロック[First～Last]の読み込み要求(0x40)を送り、ブロック毎の応答パケット文字列を取得する
+    ' Output    :0      = 正常
+    '           :-1     = 送信エラー、-2 = タイムアウト、-3 = 受信エラー
+    Private Function ConfigBlockRead(ByVal ID As Integer, ByVal First As Integer, ByVal Last As Integer, ByRef Blocks() As String) As Integer
+        Dim RecvData(255) As Byte
+        Dim strTemp As String = ""
+        Dim rtn, ndx As Integer
+        Dim MonitorStopback As Boolean = MonitorStop
+
+        MonitorStop = True
+        If (cbxPrgStatus.Checked Or cbxMonitorON.Checked Or cbxIOMonitor.Checked) And MonitorStopback = False Then
+            Thread.Sleep(CInt(nudMonitorTime.Value))
+        End If
+        ReDim Blocks(Last - First)
+        ScriptClass.CANHeaderSetting(ID, strTemp, &H6)
+        strTemp = strTemp & Hex(COM_READ_CNFG) & ZeroPlus(Hex(First), 2) & ZeroPlus(Hex(Last), 2) & "000000" & vbCr
+        rtn = CANPortDiscared()
+        rtn = CANPortWrite(strTemp)
+        If rtn <> -1 Then
+            If GetPacketResponse() = 13 Then
+                ' 要求したブロック数だけ応答パケットを読み込む
+                For ndx = 0 To Last - First
+                    rtn = CANPortPacketRead(RecvData, 0, 256)
+                    If rtn <= 0 Then
+                        If rtn <> -2 Then rtn = -3
+                        Exit For
+                    End If
+                    Blocks(ndx) = GetPacketString(RecvData)
+                    rtn = 0
+                Next
+            Else
+                rtn = -1
+            End If
+        End If
+        MonitorStop = MonitorStopback
+        Return rtn
+    End Function
+
+    ' 固定設定パラメータ読み込み (0x01～0x09)
+    ' Input     :ID     = ユニットID
+    ' Output    :0      = 正常
+    '           :< 0    = エラー
+    Public Function FixParamRead(ByVal ID As Integer) As Integer
+        Dim Blocks() As String = Nothing
+        Dim ndx, k As Integer
+        Dim Model As String
+
+        If ConnectedID(ID - 1) <> 1 Then
+            MessageBx("ID " & ID.ToString & " " & ERR_MSG_NOT_CONNECTED, String.Format(TTL_ERR_PARAM, ""), MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return -1
+        End If
+        FixParamRead = ConfigBlockRead(ID, COM_FIXED_MODEL, COM_FIXED_ENCST, Blocks)
+        If FixParamRead = -2 Then
+            MessageBx(String.Format(ERR_MSG_FIXED_SETUP_READ_TIMEOUT(), ID, TIME_OVER), TTL_ERR_FIXED_PARAM_READ, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return -1
+        ElseIf FixParamRead <> 0 Then
+            MessageBx(String.Format(ERR_MSG_FIXED_SETUP_READ(), ID), TTL_ERR_FIXED_PARAM_READ, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return -1
+        End If
+        Try
+            With CommonClass.SEED(ID - 1).FSet
+                ' 文字4-5がブロック番号、文字6以降が5バイトのデータ (FixedInfo の SEEDへ転送と同じ並び)
+                For ndx = 0 To UBound(Blocks)
+                    Select Case Fnc.ConvertToInt32X(Blocks(ndx).Substring(4, 2))
+                        Case COM_FIXED_MODEL
+                            Model = ""
+                            For k = 0 To 4
+                                Model &= Chr(Fnc.ConvertToInt32X(Blocks(ndx).Substring(6 + k * 2, 2)))
+                            Next
+                            .Model = Model.Trim()
+                        Case COM_FIXED_SRIAL
+                            ReDim .Serial(4)
+                            For k = 0 To 4
+                                .Serial(k) = CByte(Fnc.ConvertToInt32X(Blocks(ndx).Substring(6 + k * 2, 2)))
+                            Next
+                        Case COM_FIXED_FARMV
+                            .FirmVer.Ver = Fnc.ConvertToUInt64X(Blocks(ndx).Substring(6, 10))
+                        Case COM_FIXED_EDITV
+                            .EditorVer.Ver = Fnc.ConvertToUInt64X(Blocks(ndx).Substring(6, 10))
+                        Case COM_FIXED_MTTYP
+                            .MtrType.Type = Fnc.ConvertToInt32X(Blocks(ndx).Substring(6, 6))
+                            .MtrType.Voltage = Fnc.ConvertToInt32X(Blocks(ndx).Substring(12, 4))
+                        Case COM_FIXED_MTCTR
+                            .MtrCtrlType.Mode = Fnc.ConvertToInt32X(Blocks(ndx).Substring(6, 2))
+                            .MtrCtrlType.FeadbackMode = Fnc.ConvertToInt32X(Blocks(ndx).Substring(8, 2))
+                        Case COM_FIXED_MTCUR
+                            .MtrCur.MaxDriver = Fnc.ConvertToInt32X(Blocks(ndx).Substring(6, 4))
+                            .MtrCur.MaxMotor = Fnc.ConvertToInt32X(Blocks(ndx).Substring(10, 4))
+                            .MtrCur.MaxADRate = Fnc.ConvertToInt32X(Blocks(ndx).Substring(14, 2))
+                        Case COM_FIXED_MTPKC
+                            .MtrPk.Current = Fnc.ConvertToInt32X(Blocks(ndx).Substring(6, 4))
+                            .MtrPk.Time = Fnc.ConvertToInt32X(Blocks(ndx).Substring(10, 4))
+                        Case COM_FIXED_ENCST
+                            .MtrEnc.Pulse = Fnc.ConvertToInt32X(Blocks(ndx).Substring(6, 4))
+                            .MtrEnc.MaxSpeed = Fnc.ConvertToInt32X(Blocks(ndx).Substring(10, 4))
+                    End Select
+                Next
+            End With
+        Catch ex As Exception
+            MessageBx(String.Format(ERR_MSG_FIXED_SETUP_READ(), ID) + vbCrLf + ex.Message, TTL_ERR_FIXED_PARAM_READ, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return -1
+        End Try
+        RenewModelFromModelStr(ID, CommonClass.SEED(ID - 1).FSet.Model)
+    End Function
+
+    ' モータ初期設定パラメータ読み込み (0x20～0x2A)
+    ' Input     :ID     = ユニットID
+    ' Output    :0      = 正常
+    '           :< 0    = エラー
+    Public Function MotorParamRead(ByVal ID As Integer) As Integer
+        Dim Blocks() As String = Nothing
+        Dim ndx As Integer
+        Dim b As String
+        ' SEED3(モデル3～6)とそれ以外でブロック0x22、0x25の中身が異なる
+        Dim S3 As Boolean = ModelName(ID - 1) >= 3 And ModelName(ID - 1) <= 6
+        Dim Md As Integer = CommonClass.SEED(ID - 1).FSet.MtrCtrlType.Mode
+
+        If ConnectedID(ID - 1) <> 1 Then
+            MessageBx("ID " & ID.ToString & " " & ERR_MSG_NOT_CONNECTED, String.Format(TTL_ERR_PARAM, ""), MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return -1
+        End If
+        MotorParamRead = ConfigBlockRead(ID, COM_MOTOR_CFG_CRLM, COM_MOTOR_CFG_MTLM, Blocks)
+        If MotorParamRead = -2 Then
+            MessageBx(String.Format(ERR_MSG_MOTOR_SETUP_READ_TIMEOUT(), ID, TIME_OVER), TTL_ERR_MOTOR_PARAM_READ, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return -1
+        ElseIf MotorParamRead <> 0 Then
+            MessageBx(String.Format(ERR_MSG_MOTOR_SETUP_READ(), ID), TTL_ERR_MOTOR_PARAM_READ, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return -1
+        End If
+        Try
+            With CommonClass.SEED(ID - 1).MSet
+                ' 並びは MotorParamWrite と同じ
+                For ndx = 0 To UBound(Blocks)
+                    b = Blocks(ndx)
+                    Select Case Fnc.ConvertToInt32X(b.Substring(4, 2))
+                        Case COM_MOTOR_CFG_CRLM
+                            .Curst.CurLmt = Fnc.ConvertToInt32X(b.Substring(6, 4))
+                            .Curst.CurDwn = Fnc.ConvertToInt32X(b.Substring(10, 2))
+                        Case COM_MOTOR_CFG_SPLM
+                            .SpdLmt = Fnc.ConvertToInt32X(b.Substring(6, 4))
+                        Case COM_MOTOR_CFG_CRCF
+                            If Md <> 3 And Md <> 4 Then
+                                .CPS3.CERateA = Fnc.ConvertToInt32X(b.Substring(6, 2))
+                                .CPS3.CERateB = Fnc.ConvertToInt32X(b.Substring(8, 2))
+                                .CPS3.CEDiffSpeed = Fnc.ConvertToInt32X(b.Substring(10, 2))
+                                .CPS3.OC = Fnc.ConvertToInt32X(b.Substring(12, 2))
+                            Else
+                                .IDG3.IGain = Fnc.ConvertToInt32X(b.Substring(6, 2))
+                                .IDG3.DGain = Fnc.ConvertToInt32X(b.Substring(8, 2))
+                                .IDG3.SwThr = Fnc.ConvertToInt32X(b.Substring(10, 2))
+                            End If
+                        Case COM_MOTOR_CFG_INPS
+                            .Inp = Fnc.ConvertToInt32X(b.Substring(6, 4))
+                        Case COM_MOTOR_CFG_SPRT
+                            .AR.Acc = Fnc.ConvertToInt32X(b.Substring(6, 4))
+                            .AR.Dec = Fnc.ConvertToInt32X(b.Substring(10, 4))
+                        Case COM_MOTOR_CFG_ISGN
+                            If S3 Then
+                                .GMS3.StartRate = Fnc.ConvertToInt32X(b.Substring(6, 4))
+                                .GMS3.SpeedGain = Fnc.ConvertToInt32X(b.Substring(10, 2))
+                                .GMS3.ContinueRate = Fnc.ConvertToInt32X(b.Substring(12, 2))
+                            Else
+                                .Gain.Proportion = Fnc.ConvertToInt32X(b.Substring(6, 4))
+                                .Gain.Integral = Fnc.ConvertToInt32X(b.Substring(10, 2))
+                                .Gain.Differential = Fnc.ConvertToInt32X(b.Substring(12, 2))
+                                .Gain.Punch = Fnc.ConvertToInt32X(b.Substring(14, 2))
+                            End If
+                        Case COM_MOTOR_CFG_CWLM
+                            ' 符号付き24ビット
+                            .CwLmt = (Fnc.ConvertToInt32X(b.Substring(6, 6)) << 8) >> 8
+                        Case COM_MOTOR_CFG_CCLM
+                            .CcwLmt = (Fnc.ConvertToInt32X(b.Substring(6, 6)) << 8) >> 8
+                        Case COM_MOTOR_CFG_MTDV
+                            .MtrReso.MicroStepResolution = Fnc.ConvertToInt32X(b.Substring(6, 2))
+                            .MtrReso.EncoderResolutuion = Fnc.ConvertToInt32X(b.Substring(8, 2))
+                            .MtrReso.MotorDirection = Fnc.ConvertToInt32X(b.Substring(10, 2))
+                            .MtrReso.EncoderDirection = Fnc.ConvertToInt32X(b.Substring(12, 2))
+                            .MtrReso.DCMotor2Direction = Fnc.ConvertToInt32X(b.Substring(14, 2))
+                        Case COM_MOTOR_CFG_MTER
+                            .MtrErSt.TimeOut = Fnc.ConvertToInt32X(b.Substring(6, 4))
+                            .MtrErSt.Torelance = Fnc.ConvertToInt32X(b.Substring(10, 6))
+                        Case COM_MOTOR_CFG_MTLM
+                            .MtrCtrEr.Temprature = Fnc.ConvertToInt32X(b.Substring(6, 2))
+                            .MtrCtrEr.LoVoltage = Fnc.ConvertToInt32X(b.Substring(8, 2))
+                            .MtrCtrEr.HiVoltage = Fnc.ConvertToInt32X(b.Substring(10, 2))
+                            .MtrCtrEr.Current = Fnc.ConvertToInt32X(b.Substring(12, 2))
+                    End Select
+                Next
+            End With
+        Catch ex As Exception
+            MessageBx(String.Format(ERR_MSG_MOTOR_SETUP_READ(), ID) + vbCrLf + ex.Message, TTL_ERR_MOTOR_PARAM_READ, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return -1
+        End Try
+    End Function
+
+    ' 設定パラメータ読み込み（固定設定・基本設定・モータ初期設定）
+    ' Input     :ID     = ユニットID
+    '           :mode   = 読み込みモード（NORMAL_READ 等。読み込む内容は同じ）
+    ' Output    :0      = 正常
+    '           :< 0    = エラー
+    Public Function ConfigRead(ByVal ID As Integer, ByVal mode As Integer) As Integer
+        ConfigRead = FixParamRead(ID)
+        If ConfigRead = 0 Then
+            ReadFixedConfigFlag(ID - 1) = ReadFixedConfigFlag(ID - 1) Or 1
+            ConfigRead = BasicParamRead(ID)
+        End If
+        If ConfigRead = 0 Then
+            ReadBasicConfigFlag(ID - 1) = ReadBasicConfigFlag(ID - 1) Or 1
+            ' MS(モデル7,8)にはモータ初期設定なし
+            If ModelName(ID - 1) <> 7 And ModelName(ID - 1) <> 8 Then
+                ConfigRead = MotorParamRead(ID)
+                If ConfigRead = 0 Then ReadMotorConfigFlag(ID - 1) = ReadMotorConfigFlag(ID - 1) Or 1
+            End If
+        End If
+    End Function
 #End Region
 
 End Class

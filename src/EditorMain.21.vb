@@ -49,6 +49,14 @@ Partial Public Class EditorMain
             ERR_MSG_RING_BUFFER_NO_DATA = ERR_MSG_RING_BUFFER_NO_DATA_E
         End If
     End Function
+    Public Function ERR_MSG_UNDER_FLOW_RING_BUFFER_RECEIVE() As String
+
+        If DisplayLanguge = 0 Then
+            ERR_MSG_UNDER_FLOW_RING_BUFFER_RECEIVE = ERR_MSG_UNDER_FLOW_RING_BUFFER_RECEIVE_J
+        Else
+            ERR_MSG_UNDER_FLOW_RING_BUFFER_RECEIVE = ERR_MSG_UNDER_FLOW_RING_BUFFER_RECEIVE_E
+        End If
+    End Function
     Public Function ERR_MSG_CAN_PORT_BUFFER_CLEAR_EX() As String
 
         If DisplayLanguge = 0 Then

@@ -608,6 +608,11 @@ Partial Public Class EditorMain
         End If
     End Sub
 
+    ''' <summary>バージョン情報：エディタ名とバージョンを表示する</summary>
+    Private Sub SEEDEDITORのバージョン情報AToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SEEDEDITORのバージョン情報AToolStripMenuItem.Click
+        MessageBx(lblMainTitle.Text & "  " & lblVersion.Text, TTL_ABOUT_EDITOR(), MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+
     Private Sub SEEDEditor操作マニュアルToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         ' Holds a pattern rather than a file name; the same value feeds both the search and the

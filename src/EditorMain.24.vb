@@ -424,4 +424,192 @@ Partial Public Class EditorMain
             SWx.Close()
         End If
     End Sub
+
+    ''' <summary>
+    ''' スクリプト表示：firstLine 行目からの各行を表示行 StepLabel に描く。列 0 は行番号、列 1 はコマンド名、
+    ''' 列 2 以降はパラメータ。表示中の ID・スクリプトはアンドゥバッファ SPDUndo(UndoDisp) から、それ以外は data から読む
+    ''' </summary>
+    Public Sub ProgramDisplay(ByVal ID As Integer, ByVal ScrNo As Integer, ByVal firstLine As Integer, ByVal lastLine As Integer, ByVal data(,,) As String, ByVal mode As Integer)
+        Dim j, k, line, cmd, ans, lst As Integer
+        Dim str As String
+        Dim para As String = ""
+
+        For j = 0 To StepPanel.Length - 1
+            line = firstLine + j
+            For k = 0 To ScrItemLocation.Length - 1
+                StepLabel(j)(k).Text = ""
+            Next
+            If line > lastLine Or line > DefineClass.MaxLineNo(ID - 1) - 1 Then Continue For
+            If ID = DispFixedID And ScrNo = CInt(nudScriptNo.Value) Then
+                str = SPDUndo(UndoDisp, line - 1)
+            Else
+                str = data(ID - 1, ScrNo - 1, line - 1)
+            End If
+            cmd = Convert.ToInt32(str.Substring(0, 2), 16)
+            StepLabel(j)(0).Text = line.ToString
+            If cmd >= &H41 And cmd <= &H4F Then
+                StepLabel(j)(1).Text = DefineClass.GetInfoElementName(ID, DefineClass.GetInfoParamForm_Find(ID, 0, cmd))
+            Else
+                StepLabel(j)(1).Text = DefineClass.ElementName(ID, DefineClass.ParamForm_Find(ID, 0, cmd))
+            End If
+            ' パラメータ：リスト選択項目はリストの名称（先頭コードを除く）、それ以外は値
+            For k = 0 To Math.Min(5, ScrItemLocation.Length - 3)
+                ans = CommonClass.PickUpSequenceData(ID, cmd, k, Mid(str, 3), para)
+                If ans < 0 Then Exit For
+                StepLabel(j)(k + 2).Text = ProgramAnalysisItem(ID, line, cmd, k, ans, str, para)
+                If ans > 0 And StepLabel(j)(k + 2).Text <> "" Then
+                    If cmd >= &H41 And cmd <= &H4F Then
+                        lst = DefineClass.GetInfoParamForm(ID, DefineClass.GetInfoParamForm_Find(ID, 0, cmd), k + 1)
+                    Else
+                        lst = DefineClass(ID, DefineClass.ParamForm_Find(ID, 0, cmd), k + 1)
+                    End If
+                    StepLabel(j)(k + 2).Text = CutSelCode(DefineClass.ParamComboList(ID, lst, CInt(StepLabel(j)(k + 2).Text)))
+                End If
+            Next
+        Next
+        SelectDisp()
+    End Sub
+
+    ''' <summary>
+    ''' 選択行（Sel_StartLine～Sel_EndLine）の背景を選択色にする
+    ''' </summary>
+    Private Sub SelectDisp()
+        Dim line As Integer
+        For j As Integer = 0 To StepPanel.Length - 1
+            line = gStepNo + j
+            ls_Table(j)(LS_TABLE_ASSIGN.LINE) = line
+            If Sel_StartLine <> 0 And line >= Sel_StartLine And line <= Sel_EndLine Then
+                ls_Table(j)(LS_TABLE_ASSIGN.STATE) = LS_TABLE_STATE.SELECTED
+            Else
+                ls_Table(j)(LS_TABLE_ASSIGN.STATE) = LS_TABLE_STATE.NORMAL
+            End If
+            For k As Integer = 0 To ScrItemLocation.Length - 1
+                If ls_Table(j)(LS_TABLE_ASSIGN.STATE) = LS_TABLE_STATE.SELECTED Then
+                    StepLabel(j)(k).BackColor = BK_SELECT_COLOR
+                Else
+                    StepLabel(j)(k).BackColor = ScrItemBColr(k)
+                End If
+            Next
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' 選択範囲を ls_Start と line の間にする
+    ''' </summary>
+    Private Sub SelectLines(ByVal line As Integer)
+        Sel_StartLine = Math.Min(ls_Start, line)
+        Sel_EndLine = Math.Max(ls_Start, line)
+        SelectDisp()
+    End Sub
+
+    ''' <summary>
+    ''' 送り主（StepPanel または StepLabel）の表示行インデックス
+    ''' </summary>
+    Private Function ScriptRowIndex(ByVal sender As Object) As Integer
+        For j As Integer = 0 To StepPanel.Length - 1
+            If sender Is StepPanel(j) OrElse Array.IndexOf(StepLabel(j), sender) >= 0 Then Return j
+        Next
+        Return -1
+    End Function
+
+    ''' <summary>
+    ''' スクリプト実行ボタン：装置と一致しない（編集された）スクリプトの番号を更新色で示す
+    ''' </summary>
+    Public Sub ScriptButton()
+        For i As Integer = 0 To 7
+            If StepModifyFlag(DispFixedID - 1, i) = 1 Then
+                btnScript(i).ForeColor = TX_NORMAL_COLOR
+            Else
+                btnScript(i).ForeColor = TX_UPDATE_COLOR
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' 行のダブルクリック：その行の編集ダイアログ(Input)を開く
+    ''' </summary>
+    Public Sub ScriptStep_Click(ByVal sender As Object, ByVal e As MouseEventArgs)
+        Dim dlg As Input
+        InputStepNo = ScriptRowIndex(sender)
+        If gStepNo + InputStepNo > DefineClass.MaxLineNo(DispFixedID - 1) - 1 Then Exit Sub
+        dlg = Input.InputDialog
+        If dlg IsNot Nothing Then dlg.ShowDialog(Me)
+    End Sub
+
+    ''' <summary>
+    ''' 行選択の開始（右クリックは選択範囲外の時だけ、その行を選択）
+    ''' </summary>
+    Public Sub Panel1_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+        Dim line As Integer = gStepNo + ScriptRowIndex(sender)
+        If line > DefineClass.MaxLineNo(DispFixedID - 1) - 1 Then Exit Sub
+        If e.Button = MouseButtons.Right And line >= Sel_StartLine And line <= Sel_EndLine Then Exit Sub
+        ls_Start = line
+        ls_Flag = (e.Button = MouseButtons.Left)
+        SelectLines(line)
+    End Sub
+
+    ''' <summary>
+    ''' ドラッグで選択範囲を広げる。表示範囲の上下に出た時は tmScroll で自動スクロール
+    ''' </summary>
+    Public Sub Panel1_MouseMove(ByVal sender As Object, ByVal e As MouseEventArgs)
+        Dim y As Integer
+        If Not ls_Flag Then Exit Sub
+        y = gbxScriptView.PointToClient(Control.MousePosition).Y - ScrPnlLocationBase.Y
+        If y < 0 Then
+            ScrollCtrlFlag = -1
+        ElseIf y >= DefineClass.DispLines * ScrPnlPitch Then
+            ScrollCtrlFlag = 1
+        Else
+            ScrollCtrlFlag = 0
+            SelectLines(Math.Min(gStepNo + y \ ScrPnlPitch, DefineClass.MaxLineNo(DispFixedID - 1) - 1))
+        End If
+        If ScrollCtrlFlag <> 0 And Not tmScroll.Enabled Then tmScroll.Interval = MAX_SCROLL_TIME
+        tmScroll.Enabled = (ScrollCtrlFlag <> 0)
+    End Sub
+
+    Public Sub Panel1_MouseUp(ByVal sender As Object, ByVal e As MouseEventArgs)
+        ls_Flag = False
+        tmScroll.Enabled = False
+    End Sub
+
+    ''' <summary>
+    ''' 行番号列のキー：Enter で編集ダイアログ、Delete で選択行のクリア
+    ''' </summary>
+    Public Sub StepLine1_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+        If e.KeyCode = Keys.Enter Then
+            ScriptStep_Click(sender, Nothing)
+        ElseIf e.KeyCode = Keys.Delete And Sel_StartLine <> 0 Then
+            削除DToolStripMenuItem_Click(sender, e)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' ドラッグ中の自動スクロール：1 行ずつ送り、選択を端の行まで広げ、間隔を MIN_SCROLL_TIME まで縮める
+    ''' </summary>
+    Private Sub tmScroll_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tmScroll.Tick
+        gStepNo = Math.Max(1, Math.Min(DefineClass.MaxLineNo(DispFixedID - 1) - DefineClass.DispLines, gStepNo + ScrollCtrlFlag))
+        vsbScriptScroll.Value = gStepNo
+        ProgramDisplay(DispFixedID, CInt(nudScriptNo.Value), gStepNo, gStepNo + DefineClass.DispLines - 1, StepProgramData, 0)
+        If ScrollCtrlFlag < 0 Then
+            SelectLines(gStepNo)
+        Else
+            SelectLines(gStepNo + DefineClass.DispLines - 1)
+        End If
+        tmScroll.Interval = Math.Max(MIN_SCROLL_TIME, tmScroll.Interval \ 2)
+    End Sub
+
+    Private Sub vsbScriptScroll_Scroll(ByVal sender As Object, ByVal e As ScrollEventArgs) Handles vsbScriptScroll.Scroll
+        gStepNo = Math.Min(e.NewValue, DefineClass.MaxLineNo(DispFixedID - 1) - DefineClass.DispLines)
+        e.NewValue = gStepNo
+        ProgramDisplay(DispFixedID, CInt(nudScriptNo.Value), gStepNo, gStepNo + DefineClass.DispLines - 1, StepProgramData, 0)
+    End Sub
+
+    ''' <summary>
+    ''' スクリプト行以外のクリックで行選択を解除する
+    ''' </summary>
+    Private Sub gbxScriptView_MouseClick(ByVal sender As Object, ByVal e As MouseEventArgs) Handles gbxScriptView.MouseClick, gbxAction.MouseClick, gbxDataInput.MouseClick, gbxIO.MouseClick, gbxJOG.MouseClick, gbxMonitor.MouseClick, gbxProgramStatus.MouseClick
+        Sel_StartLine = 0
+        Sel_EndLine = 0
+        SelectDisp()
+    End Sub
 End Class

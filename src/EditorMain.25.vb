@@ -121,12 +121,13 @@ Partial Public Class EditorMain
     End Enum
 
     ''' <summary>
-    ''' FSet.MtrCtrlType.Mode の値（Define.MotorType と同じ）
+    ''' FSet.MtrCtrlType.Mode の値。Stepmotor と DCmotor が Mode 3, 4（2's の &H25 パラメータ4 は
+    ''' この2つで入力でき、印字も Mode 3, 4 で表示する）
     ''' </summary>
     Public Enum MotorType As Integer
-        Stepmotor = Define.MotorType.STEPPER
-        ServoMotor1 = Define.MotorType.MICRO_STEPPER
-        ServoMotor2 = Define.MotorType.BLUSHLESS
+        Stepmotor = Define.MotorType.BLUSHLESS
+        ServoMotor1 = Define.MotorType.STEPPER
+        ServoMotor2 = Define.MotorType.MICRO_STEPPER
         DCmotor = Define.MotorType.DC
     End Enum
 

@@ -341,4 +341,111 @@ ENDSUB:
         Return ErrorFlg
     End Function
 
+    ''' <summary>
+    ''' ユニットIDのモータ初期設定をコマンド0x20～0x2Aで送信し、MotorParamRomWrite(0x2F)でROMに書き込む。
+    ''' 各ブロックの並びは MotorParamRead と同じ。戻り値 0 = 正常、-1 = エラー。
+    ''' </summary>
+    Public Function MotorParamWrite(ID As Integer) As Integer
+        Dim TempLine As String = ""
+        Dim ErrorFlg As Integer
+        Dim Cmd As Integer
+        Dim SendS() As String
+        Dim gOldMonitorStop As Boolean = MonitorStop
+        Dim dumy = New Byte(255) {}
+        Dim Md As Integer = CommonClass.SEED(ID - 1).FSet.MtrCtrlType.Mode
+        Dim S3 As Boolean = ModelName(ID - 1) >= 3 And ModelName(ID - 1) <= 6
+
+        If ConnectedID(ID - 1) <> 1 Then
+            GoTo EROOR_RETURN_1
+        End If
+        MonitorStop = True
+        If (cbxPrgStatus.Checked Or cbxMonitorON.Checked Or cbxIOMonitor.Checked) And gOldMonitorStop = False Then
+            Thread.Sleep(nudMonitorTime.Value)
+        End If
+
+        Try
+            With CommonClass.SEED(ID - 1).MSet
+                ' 0x20 CRLM ～ 0x2A MTLM の順、各10桁(5バイト)
+                SendS = {
+                    ZeroPlus(Hex(.Curst.CurLmt), 4) & ZeroPlus(Hex(.Curst.CurDwn), 2) & "0000",
+                    ZeroPlus(Hex(.SpdLmt), 4) & "000000",
+                    If((Md <> 3) And (Md <> 4),
+                       ZeroPlus(Hex(.CPS3.CERateA), 2) & ZeroPlus(Hex(.CPS3.CERateB), 2) & ZeroPlus(Hex(.CPS3.CEDiffSpeed), 2) & ZeroPlus(Hex(.CPS3.OC), 2) & "00",
+                       ZeroPlus(Hex(.IDG3.IGain), 2) & ZeroPlus(Hex(.IDG3.DGain), 2) & ZeroPlus(Hex(.IDG3.SwThr), 2) & "0000"),
+                    ZeroPlus(Hex(.Inp), 4) & "000000",
+                    ZeroPlus(Hex(.AR.Acc), 4) & ZeroPlus(Hex(.AR.Dec), 4) & "00",
+                    If(S3,
+                       ZeroPlus(Hex(.GMS3.StartRate), 4) & ZeroPlus(Hex(.GMS3.SpeedGain), 2) & ZeroPlus(Hex(.GMS3.ContinueRate), 2) & "00",
+                       ZeroPlus(Hex(.Gain.Proportion), 4) & ZeroPlus(Hex(.Gain.Integral), 2) & ZeroPlus(Hex(.Gain.Differential), 2) & ZeroPlus(Hex(.Gain.Punch), 2)),
+                    ZeroPlus(Hex(.CwLmt), 6) & "0000",
+                    ZeroPlus(Hex(.CcwLmt), 6) & "0000",
+                    ZeroPlus(Hex(.MtrReso.MicroStepResolution), 2) & ZeroPlus(Hex(.MtrReso.EncoderResolutuion), 2) & ZeroPlus(Hex(.MtrReso.MotorDirection), 2) &
+                        ZeroPlus(Hex(.MtrReso.EncoderDirection), 2) & ZeroPlus(Hex(.MtrReso.DCMotor2Direction), 2),
+                    ZeroPlus(Hex(.MtrErSt.TimeOut), 4) & ZeroPlus(Hex(.MtrErSt.Torelance), 6),
+                    ZeroPlus(Hex(.MtrCtrEr.Temprature), 2) & ZeroPlus(Hex(.MtrCtrEr.LoVoltage), 2) & ZeroPlus(Hex(.MtrCtrEr.HiVoltage), 2) & ZeroPlus(Hex(.MtrCtrEr.Current), 2) & "00"}
+            End With
+            For Cmd = 0 To UBound(SendS)
+                ScriptClass.CANHeaderSetting(ID, TempLine, 6)
+                TempLine += Hex(Define.COM_MOTOR_CFG_CRLM + Cmd) & SendS(Cmd) & vbCr
+                ErrorFlg = CANPortWrite(TempLine)
+                If ErrorFlg = -1 Then
+                    GoTo ENDSUB
+                End If
+                ErrorFlg = GetPacketResponse()
+                If ErrorFlg = 7 Then
+                    StatusDisplay(ERR_MSG_CANUSB_ERROR_RESPONSE)
+                    GoTo EROOR_RETURN_1
+                End If
+                If CommonClass.SEED(ID - 1).BSet.RespMd = 1 Then
+                    CANPortPacketRead(dumy, 0, 256)
+                End If
+            Next
+        Catch ex As Exception
+            'error Trap
+            MessageBx(ERR_MSG_FX_MOTOR_PARAM_SEND_EX + ex.Message, TTL_ERR_PARAM_SEND, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            GoTo EROOR_RETURN_1
+        End Try
+        ErrorFlg = MotorParamRomWrite(ID)
+        GoTo ENDSUB
+
+EROOR_RETURN_1:
+        MessageBx(String.Format(ERR_MSG_SEND_MOTOR_SETUP_ABORTED, ID.ToString) & vbCrLf & ERR_MSG_NOT_COMPLETE_RENEW_ROM & vbCrLf & CNF_MSG_CON_MSG_RECONECT,
+        TTL_WRN_MOTOR_SETUP_RENEW_FAIL, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        ErrorFlg = -1
+
+ENDSUB:
+        MonitorStop = gOldMonitorStop
+        Return ErrorFlg
+    End Function
+
+    ''' <summary>
+    ''' ユニットIDのRAM上のモータ初期設定をROMに書き込む(0x2F)。BEL(7)以外の応答は成功とする。
+    ''' 戻り値 0 = 正常、-1 = エラー。
+    ''' </summary>
+    Public Function MotorParamRomWrite(ID As Integer) As Integer
+        Dim TempLine As String = ""
+        Dim gOldMonitorStop As Boolean = MonitorStop
+        Dim dumy = New Byte(255) {}
+
+        MonitorStop = True
+        If (cbxPrgStatus.Checked Or cbxMonitorON.Checked Or cbxIOMonitor.Checked) And gOldMonitorStop = False Then
+            Thread.Sleep(nudMonitorTime.Value)
+        End If
+        MotorParamRomWrite = 0
+        ScriptClass.CANHeaderSetting(ID, TempLine, 6)
+        TempLine += Hex(Define.COM_MOTOR_CFG_RMWR) & "0000000000" & vbCr
+        CANPortDiscared()
+        If CANPortWrite(TempLine) = -1 Then
+            MotorParamRomWrite = -1
+        ElseIf GetPacketResponse() = 7 Then
+            StatusDisplay(ERR_MSG_CANUSB_ERROR_RESPONSE)
+            MessageBx(String.Format(ERR_MSG_RENEW_MOTOR_SETUP_ROM_FAIL, ID.ToString) & vbCrLf & CNF_MSG_CON_MSG_RECONECT_CONFIRM,
+            TTL_WRN_MOTOR_SETUP_RENEW_FAIL, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            MotorParamRomWrite = -1
+        ElseIf CommonClass.SEED(ID - 1).BSet.RespMd = 1 Then
+            CANPortPacketRead(dumy, 0, 256)
+        End If
+        MonitorStop = gOldMonitorStop
+    End Function
+
 End Class

@@ -80,6 +80,73 @@ Partial Public Class EditorMain
     End Sub
 
     ''' <summary>
+    ''' 固定設定表示メニュー選択時の処理
+    ''' </summary>
+    Private Sub 固定設定表示BToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 固定設定表示BToolStripMenuItem.Click
+
+        ' 未接続の時は保持している設定（又はファイルから開いた設定）の表示のみ
+        If ConnectedID(DispFixedID - 1) = 0 Then
+            If MessageBx(WRN_MSG_NO_CONNECT() & vbCrLf & WRN_MSG_DISP_ONLY(), TTL_FIXED_SETUP(),
+                         MessageBoxButtons.OK, MessageBoxIcon.Exclamation) <> DialogResult.OK Then Exit Sub
+        ElseIf SetupConfigReadCheck() = False Then
+            Exit Sub
+        End If
+
+        FixedConfTempFlg = False
+        FixedInfo.ShowDialog()
+
+    End Sub
+
+    ''' <summary>
+    ''' 基本設定メニュー選択時の処理
+    ''' </summary>
+    Private Sub 基本設定MToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 基本設定MToolStripMenuItem.Click
+
+        ' 未接続の時はファイルの読み書きのみ
+        If ConnectedID(DispFixedID - 1) = 0 Then
+            If MessageBx(WRN_MSG_NO_CONNECT() & vbCrLf & CNF_MSG_FILE_ONLY(), TTL_BASIC_SETUP(),
+                         MessageBoxButtons.OKCancel, MessageBoxIcon.Exclamation) <> DialogResult.OK Then Exit Sub
+        ElseIf SetupConfigReadCheck() = False Then
+            Exit Sub
+        End If
+
+        BasicConfTempFlg = False
+        BasicConfig.ShowDialog()
+
+    End Sub
+
+    ''' <summary>
+    ''' 設定画面を開く前に、未読み込みならば表示IDの設定を読み込む（モータ設定メニューと同じ判定）
+    ''' False の時は画面を開かない
+    ''' </summary>
+    Private Function SetupConfigReadCheck() As Boolean
+        Dim rtn As Integer
+
+        If ReadConfigFlag(DispFixedID - 1) <> 0 Then Return True
+        If IsReceiveMotorCont() Then
+            MessageBx(CNF_MSG_MS_MOTOR_CONT_RECEIVE_NOT_ACCESS_SETUP_DATA(), TTL_SCRP_EDIT(), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Return False
+        End If
+        rtn = IsScriptState(DispFixedID)
+        If rtn = NORMAL_WRITE Or rtn = NORMAL_READ Then
+            MessageBx(WRN_MSG_ACTIVE_NOTREAD_SCRP(), TTL_WRN(), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Return False
+        ElseIf rtn = ERROR_BUFFER Then
+            MessageBx(ERR_MSG_CAN_NOTREAD_SETUP_FOR_EDIT() & vbCrLf & WRN_MSG_CABL_CONNECT(), TTL_WRN(), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Return False
+        ElseIf rtn < NORMAL_CHECK Then
+            Return False
+        End If
+        If IsMotorState(DispFixedID, NORMAL_CHECK) = NORMAL_CHECK Then
+            Me.Cursor = Cursors.WaitCursor
+            ConfigRead(DispFixedID, NORMAL_READ)
+            ReadConfigFlag(DispFixedID - 1) = ReadConfigFlag(DispFixedID - 1) Or (1 << (NORMAL_READ - 1))
+            Me.Cursor = Cursors.Default
+        End If
+        Return True
+    End Function
+
+    ''' <summary>
     ''' メモリロック設定メニューを選択した時の処理
     ''' </summary>
     Private Sub メモリロック設定LToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles メモリロック設定LToolStripMenuItem.Click
@@ -169,6 +236,13 @@ Partial Public Class EditorMain
             PasswordMaintenance.ShowDialog()
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' 一括 読み/書きメニューを選択した時の処理
+    ''' </summary>
+    Private Sub ファイル一括読み書きAToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ファイル一括読み書きAToolStripMenuItem.Click
+        FileBatDlg.ShowDialog()
     End Sub
 
     ''' <summary>
@@ -379,8 +453,9 @@ Partial Public Class EditorMain
                 ' below handles only ParamForm_Check results.
                 If cmd >= &H41 And cmd <= &H4F Then
                     '情報取得系コマンド帯
+                    ' _Check は見つかった行+1、無い時は0を返す
                     intTemp = DefineClass.GetInfoParamForm_Check(Id, cmd)
-                    If intTemp = NORMAL_CHECK Then
+                    If intTemp > 0 Then
                         Continue For
                     Else
                         MessageBx(String.Format(ERR_MSG_SCRP_CMD_NO(), strDispFileName, (i + 1).ToString()),
@@ -392,7 +467,7 @@ Partial Public Class EditorMain
                     intTemp = DefineClass.ParamForm_Check(Id, cmd)
                 End If
 
-                If intTemp = NORMAL_CHECK Then
+                If intTemp > 0 Then
                     Continue For
                 Else
                     MessageBx(String.Format(ERR_MSG_SCRP_CMD_NO(), strDispFileName, (i + 1).ToString()),
@@ -572,5 +647,176 @@ Partial Public Class EditorMain
 
     End Function
 
+    ''' <summary>
+    ''' ポイントデータをSEEDから全点読み込み（0x3A）
+    ''' </summary>
+    ''' <param name="ID">IDのインデックス（１〜）</param>
+    ''' <returns>0 = 正常, -1 = エラー（PointData は変更しない）</returns>
+    Public Function AllPointRead(ByVal ID As Integer) As Integer
+        Dim CanComm As String
+        Dim Header As String
+        Dim argElement(5) As String
+        Dim rcvBuf(255) As Byte
+        Dim PData(DefineClass.MaxPoint - 1, 1) As Integer
+        Dim pkt As String
+        Dim RetSt As Integer
+        Dim RcvID As Integer
+        Dim point As Integer
+        Dim seqseg As Integer
 
+        ' 要求 58 (開始点1, 終了点 MaxPoint)、応答は1点1フレーム
+        argElement(0) = "1"
+        argElement(1) = DefineClass.MaxPoint.ToString
+        CommonClass.ResistSequenceDataLine(ID, CanComm, 58, argElement, 0)
+        ScriptClass.CANHeaderSetting(ID, Header, 6)
+        CANPortDiscared()
+        If CANPortWrite(Header & CanComm & vbCr) <> 0 Then Return -1
+        RetSt = GetPacketResponse()
+        If RetSt = 7 Then
+            StatusDisplay(String.Format(ERR_MSG_CANUSB_RESP_ERR(), ID.ToString) + "[AllPointRead()]")
+            Return -1
+        ElseIf RetSt <> 13 Then
+            StatusDisplay(String.Format(ERR_MSG_NO_RESPONSE_SEC(), TIME_OVER.ToString) + "[AllPointRead()]")
+            Return -1
+        End If
+
+        For point = 1 To DefineClass.MaxPoint
+            If CANPortPacketRead(rcvBuf, 0, 256) <= 0 Then
+                StatusDisplay(String.Format(ERR_MSG_NO_RESPONSE_SEC(), TIME_OVER.ToString) + "[AllPointRead()]")
+                Return -1
+            End If
+            ' b0 = ID/F, b1 = 点番号, b3..b4 = 速度(時間), b5..b7 = 位置(符号付24bit)
+            pkt = GetPacketString(rcvBuf)
+            RcvID = Convert.ToInt32(pkt.Substring(0, 1), 16)
+            seqseg = Convert.ToInt32(pkt.Substring(2, 2), 16)
+            If RcvID <> ID Then
+                StatusDisplay(String.Format(ERR_MSG_DIFFERENT_ID_RESP(), ID.ToString, RcvID.ToString))
+                Return -1
+            ElseIf seqseg <> point Then
+                StatusDisplay(String.Format(ERR_MSG_DIFFERENT_POINT_RESP(), ID.ToString, point.ToString, seqseg.ToString) + "[AllPointRead()]")
+                Return -1
+            End If
+            PData(point - 1, 1) = Convert.ToInt32(pkt.Substring(6, 4), 16)
+            PData(point - 1, 0) = Convert.ToInt32(pkt.Substring(10, 6), 16)
+            If (PData(point - 1, 0) And &H800000) <> 0 Then PData(point - 1, 0) -= &H1000000
+            If PointDispOn Then PointDataDlg.pgbPointData.Value = point * PointDataDlg.pgbPointData.Maximum \ DefineClass.MaxPoint
+        Next
+
+        For point = 0 To DefineClass.MaxPoint - 1
+            PointData(ID - 1, point, 0) = PData(point, 0)
+            PointData(ID - 1, point, 1) = PData(point, 1)
+        Next
+        Return 0
+
+    End Function
+
+    ''' <summary>
+    ''' ポイントデータをSEEDへ書き込み（0x3B 開始点,終了点 の後に1点1フレーム、最後にROM書き込み 0x3F）
+    ''' </summary>
+    ''' <param name="ID">IDのインデックス（１〜）</param>
+    ''' <returns>0 = 正常, -1 = エラー</returns>
+    Public Function AllPointWrite(ByVal ID As Integer, Optional ByVal StartP As Integer = 1, Optional ByVal EndP As Integer = 0) As Integer
+        Dim CanComm As String
+        Dim Header As String
+        Dim argElement(5) As String
+        Dim rcvBuf(255) As Byte
+        Dim TDT(5) As Byte
+        Dim point As Integer
+
+        If EndP = 0 Then EndP = DefineClass.MaxPoint
+        argElement(0) = StartP.ToString
+        argElement(1) = EndP.ToString
+        CommonClass.ResistSequenceDataLine(ID, CanComm, 59, argElement, 0)
+        ScriptClass.CANHeaderSetting(ID, Header, 6)
+        CANPortDiscared()
+        If CANPortWrite(Header & CanComm & vbCr) <> 0 Then Return -1
+        If GetPacketResponse() <> 13 Then Return -1
+        If CommonClass.SEED(ID - 1).BSet.RespMd = 1 Then CANPortPacketRead(rcvBuf, 0, 256)
+
+        ' 点データフレームは 0x3A 応答と同じ並び: b1 = 点番号, 3B, 速度(2), 位置(3)
+        For point = StartP To EndP
+            TDT(0) = &H3B
+            TDT(1) = (PointData(ID - 1, point - 1, 1) >> 8) And &HFF
+            TDT(2) = PointData(ID - 1, point - 1, 1) And &HFF
+            TDT(3) = (PointData(ID - 1, point - 1, 0) >> 16) And &HFF
+            TDT(4) = (PointData(ID - 1, point - 1, 0) >> 8) And &HFF
+            TDT(5) = PointData(ID - 1, point - 1, 0) And &HFF
+            If ScriptClass.ProgramWrite(ID, point, TDT, 0) <> 0 Then Return -1
+            If PointDispOn Then PointDataDlg.pgbPointData.Value = (point - StartP + 1) * PointDataDlg.pgbPointData.Maximum \ (EndP - StartP + 1)
+        Next
+
+        If ScriptClass.ScriptROMWrite(ID) < 0 Then Return -1
+        Return 0
+
+    End Function
+
+    ''' <summary>
+    ''' ポイントデータ1点をSEEDへ書き込み（POS SET）
+    ''' </summary>
+    Public Sub OnePointWrite(ByVal ID As Integer, ByVal pointNo As Integer)
+        If AllPointWrite(ID, pointNo, pointNo) = 0 Then
+            OrgPointData(ID - 1, pointNo - 1, 0) = PointData(ID - 1, pointNo - 1, 0)
+            OrgPointData(ID - 1, pointNo - 1, 1) = PointData(ID - 1, pointNo - 1, 1)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' SEEDと一致したポイントデータを比較用の元データに写す
+    ''' </summary>
+    Public Sub RenewOrgPointData(ByVal ID As Integer)
+        For i As Integer = 0 To DefineClass.MaxPoint - 1
+            OrgPointData(ID - 1, i, 0) = PointData(ID - 1, i, 0)
+            OrgPointData(ID - 1, i, 1) = PointData(ID - 1, i, 1)
+        Next
+    End Sub
+
+
+    ''' <summary>
+    ''' 新規作成：確認の上、表示中のスクリプトを全行空白にする
+    ''' </summary>
+    Private Sub 新規作成NToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles 新規作成NToolStripMenuItem.Click
+        If MessageBx(CNF_MSG_DAT_LOST() & vbCrLf & CNF_MSG_CONF(), TTL_NEW(), MessageBoxButtons.OKCancel, MessageBoxIcon.Question) = DialogResult.OK Then
+            ProgressUndoBuff()
+            For i As Integer = 0 To DefineClass.MaxLineNo(DispFixedID - 1) - 2
+                SPDUndo(UndoDisp, i) = DefineClass.BlankCommand
+            Next
+            ScriptEditRenew()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' ファイルから開く：上書きの確認の上、スクリプトファイルを表示中のスクリプトへ読み込む
+    ''' </summary>
+    Private Sub ファイルから読込みRToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ファイルから読込みRToolStripMenuItem.Click
+        If MessageBx(CNF_MSG_DAT_OVR_LOST(), TTL_SCRP_FILE_READ(), MessageBoxButtons.OKCancel, MessageBoxIcon.Question) <> DialogResult.OK Then Exit Sub
+        OpenFileDialog.Title = TTL_SCRP_FILE_READ()
+        OpenFileDialog.Filter = OPEN_FILE_FILTER()
+        If OpenFileDialog.ShowDialog() = DialogResult.OK Then
+            ProgressUndoBuff()
+            If ScriptFileRead(DispFixedID, CInt(nudScriptNo.Value), OpenFileDialog.FileName) = NORMAL_CHECK Then ScriptEditRenew()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' ファイルへ保存：1 番目の種類はスクリプトファイル、2～4 番目は印刷形式のタブ／スペース／カンマ区切りテキスト（読み込み不可）
+    ''' </summary>
+    Private Sub ファイルへ保存WToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ファイルへ保存WToolStripMenuItem.Click
+        Dim sep As String = PRINT_SEPERATOR
+        SaveFileDialog.Title = String.Format(TTL_SCRP_FILE_SAVE(), DispFixedID, nudScriptNo.Value)
+        SaveFileDialog.Filter = SAVE_SCRP_FILE_FILTER()
+        If SaveFileDialog.ShowDialog() <> DialogResult.OK Then Exit Sub
+        If SaveFileDialog.FilterIndex = 1 Then
+            ScriptFileWrite(DispFixedID, CInt(nudScriptNo.Value), SaveFileDialog.FileName)
+        Else
+            PRINT_SEPERATOR = {vbTab, " ", ","}(SaveFileDialog.FilterIndex - 2)
+            PrintTextForm(DispFixedID, CInt(nudScriptNo.Value), 1, DefineClass.MaxLineNo(DispFixedID - 1) - 1)
+            PRINT_SEPERATOR = sep
+            File.WriteAllLines(SaveFileDialog.FileName, ScrText)
+        End If
+    End Sub
+
+    ''' <summary>終了：フォームを閉じる（ポートは FormClosed で閉じる）</summary>
+    Private Sub 終了XToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles 終了XToolStripMenuItem.Click
+        Me.Close()
+    End Sub
 End Class

@@ -340,6 +340,139 @@ CloseFile:
         Return RtnStatus
     End Function
 
+    ''' <summary>
+    ''' MotorConfigFileWrite で保存したファイルを SEED(id - 1).MSet に読み込む。項目は名前（日本語・英語・旧名称）で
+    ''' 探すので行の順序は問わない。ファイルを開けない、または読めない時は -4、それ以外は 0 を返す。
+    ''' 値が正しくない行はメッセージを表示し、その設定を変えずに次の行へ進む。
+    ''' </summary>
+    Public Function MotorConfigFileRead(id As Integer, filename As String) As Integer
+        Dim rd As StreamReader
+        Dim dt() As String
+        Dim j, k, saveLang As Integer
+        Dim res As Boolean
+        Dim vrs As ULong
+        Dim S3 As Boolean = ModelName(id - 1) >= 3 And ModelName(id - 1) <= 6
+        Dim Md As Integer = CommonClass.SEED(id - 1).FSet.MtrCtrlType.Mode
+
+        Try
+            rd = New StreamReader(filename)
+        Catch ex As Exception
+            StatusDisplay(String.Format(ERR_MSG_MOTOR_SETUP_FILE_EX, filename, ex.Message))
+            Return -4
+        End Try
+
+        MotorConfigFileRead = 0
+        Do Until rd.EndOfStream
+            Try
+                dt = rd.ReadLine().Split(SEPERATOR)
+            Catch ex As Exception
+                StatusDisplay(String.Format(ERR_MSG_MOTOR_SETUP_FILE_EX, filename, ex.Message))
+                MotorConfigFileRead = -4
+                Exit Do
+            End Try
+            If UBound(dt) < 1 Then Continue Do
+
+            ' 項目名を日本語・英語の両方で照合し、無ければ旧名称で照合する
+            res = False
+            saveLang = DisplayLanguge
+            For j = 0 To UBound(My.Forms.MotorConfig.MotorConfigItems)
+                For k = 0 To 1
+                    DisplayLanguge = k
+                    If My.Forms.MotorConfig.MotorConfigItems(j).Equals(dt(0)) Then res = True : Exit For
+                Next
+                If res Then Exit For
+            Next
+            DisplayLanguge = saveLang
+            If res = False And My.Forms.MotorConfig.OldItemsName IsNot Nothing Then
+                For k = 0 To UBound(My.Forms.MotorConfig.OldItemsName)
+                    If My.Forms.MotorConfig.OldItemsName(k).Name.Equals(dt(0)) Then
+                        res = True
+                        j = My.Forms.MotorConfig.OldItemsName(k).No
+                        Exit For
+                    End If
+                Next
+            End If
+            If res = False Then Continue Do
+
+            Try
+                With CommonClass.SEED(id - 1).MSet
+                    Select Case j
+                        Case 0
+                            ' ファームウェアバージョン（上位）が異なる時は中断を問い合わせる
+                            vrs = Convert.ToUInt64(dt(1), 16)
+                            If (vrs And &HFFFF000000L) <> (CommonClass.SEED(id - 1).FSet.FirmVer.Ver And &HFFFF000000L) Then
+                                If MessageBx(WRN_MSG_DIFFER_FIRM_VERSION & vbCrLf & vbCrLf & CNF_MSG_MOTOR_SETUP_FILE_READ_ABORT_YN,
+                                             TTL_MOTOR_SETUP, MessageBoxButtons.YesNo, MessageBoxIcon.Error) = DialogResult.Yes Then Exit Do
+                            End If
+                        Case 1
+                            vrs = If(dt(1).Length > 0, ConvertVerTxtToInt64(dt(1)), 0)
+                            If (vrs And &HFFFF000000L) <> (EditorVersion And &HFFFF000000L) Then
+                                If MessageBx(WRN_MSG_DIFFER_EDITOR_VERSION & vbCrLf & vbCrLf & CNF_MSG_MOTOR_SETUP_FILE_READ_ABORT_YN,
+                                             TTL_MOTOR_SETUP, MessageBoxButtons.YesNo, MessageBoxIcon.Error) = DialogResult.Yes Then Exit Do
+                            End If
+                        Case 2
+                            .Curst.CurLmt = Convert.ToInt32(dt(1))
+                            .Curst.CurDwn = Convert.ToInt32(dt(2))
+                        Case 3
+                            .SpdLmt = Convert.ToInt32(dt(1))
+                        Case 4
+                            If (Md <> 3) And (Md <> 4) Then
+                                .CPS3.CERateA = Convert.ToInt32(dt(1))
+                                .CPS3.CERateB = Convert.ToInt32(dt(2))
+                                .CPS3.CEDiffSpeed = Convert.ToInt32(dt(3))
+                                .CPS3.OC = Convert.ToInt32(dt(4))
+                            Else
+                                .IDG3.IGain = Convert.ToInt32(dt(1))
+                                .IDG3.DGain = Convert.ToInt32(dt(2))
+                                .IDG3.SwThr = Convert.ToInt32(dt(3))
+                            End If
+                        Case 5
+                            .Inp = Convert.ToInt32(dt(1))
+                        Case 6
+                            .AR.Acc = Convert.ToInt32(dt(1))
+                            .AR.Dec = Convert.ToInt32(dt(2))
+                        Case 7
+                            ' 保存時と同じく SEED3(モデル3～6)は初期起動速度、それ以外は比例ゲイン
+                            If S3 Then .GMS3.StartRate = Convert.ToInt32(dt(1)) Else .Gain.Proportion = Convert.ToInt32(dt(1))
+                        Case 8
+                            .GMS3.SpeedGain = Convert.ToInt32(dt(1))
+                        Case 9
+                            .Gain.Proportion = Convert.ToInt32(dt(1))
+                        Case 10
+                            .Gain.Integral = Convert.ToInt32(dt(1))
+                        Case 11
+                            .Gain.Differential = Convert.ToInt32(dt(1))
+                        Case 12
+                            If S3 Then .GMS3.StartRate = Convert.ToInt32(dt(1)) Else .Gain.Punch = Convert.ToInt32(dt(1))
+                        Case 13
+                            .GMS3.ContinueRate = Convert.ToInt32(dt(1))
+                        Case 14
+                            .CwLmt = Convert.ToInt32(dt(1))
+                        Case 15
+                            .CcwLmt = Convert.ToInt32(dt(1))
+                        Case 16
+                            .MtrReso.MicroStepResolution = Convert.ToInt32(dt(1))
+                            .MtrReso.EncoderResolutuion = Convert.ToInt32(dt(2))
+                            .MtrReso.MotorDirection = Convert.ToInt32(dt(3))
+                            .MtrReso.EncoderDirection = Convert.ToInt32(dt(4))
+                            .MtrReso.DCMotor2Direction = Convert.ToInt32(dt(5))
+                        Case 17
+                            .MtrErSt.TimeOut = Convert.ToInt32(dt(1))
+                            .MtrErSt.Torelance = Convert.ToInt32(dt(2))
+                        Case 18
+                            .MtrCtrEr.Temprature = Convert.ToInt32(dt(1))
+                            .MtrCtrEr.LoVoltage = Convert.ToInt32(dt(2))
+                            .MtrCtrEr.HiVoltage = Convert.ToInt32(dt(3))
+                            .MtrCtrEr.Current = Convert.ToInt32(dt(4))
+                    End Select
+                End With
+            Catch ex As Exception
+                MessageBx(String.Format(ERR_MSG_PARAM_NOT_RIGHT, dt(0)), TTL_ERR_PARAM_FILE_READ, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End Try
+        Loop
+        rd.Close()
+    End Function
+
 #End Region 'Motor Configuration Save/Load File Write/Read Function
 
 #End Region 'Master Configuration File Handling

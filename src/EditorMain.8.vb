@@ -382,6 +382,22 @@ Partial Public Class EditorMain
         LockComSend = ReadVal
         MonitorStop = monStop
     End Function
+    ''' <summary>
+    ''' プログラムメモリーのロック確認。ロック中(問い合わせ応答が 1 以外)はメッセージを出して Cancel を返す
+    ''' </summary>
+    Public Function PrgLockCheck(ByVal ID As Integer) As DialogResult
+        If LockComSend(ID, 2, 2, 0) = 1 Then Return DialogResult.OK
+        MessageBx(CNF_MSG_PRG_LOCK(), TTL_CNF_MEM_LOCK(), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        Return DialogResult.Cancel
+    End Function
+    ''' <summary>
+    ''' パスワード入力画面(Password)を表示し、item(Common.PasswordSet)の領域のパスワードを照合する。
+    ''' 一致した時のみ PasswordResult = True とし OK を返す。mode は Define.PasswordMode（入力画面は共通）。
+    ''' </summary>
+    Public Function ConfigPassword(mode As Integer, item As Integer) As DialogResult
+        PasswordSel = item
+        Return Password.ShowDialog()
+    End Function
     Public Function UnlockCommandCall(id As Integer, sel As Integer, lock As Integer, Code As Integer)
 
         Exit Function

@@ -644,8 +644,8 @@ Partial Public Class EditorMain
     Public Const ERR_MSG_NOT_COMPLETE_RENEW_ROM_E As String = "It's not Complete to Renew ROM."
     Public Const ERR_MSG_NOT_CONNECTED_J As String = "SEED は接続されていません。　"
     Public Const ERR_MSG_NOT_CONNECTED_E As String = "SEED is not connected.  "
-    Public Const ERR_MSG_RENEW_MOTOR_SETUP_ROM_FAIL_J As String = "ID {0} の基本設定のROM更新が失敗した可能性があります。"
-    Public Const ERR_MSG_RENEW_MOTOR_SETUP_ROM_FAIL_E As String = "The Renew of the ID {0} Basic Setup might fail."
+    Public Const ERR_MSG_RENEW_MOTOR_SETUP_ROM_FAIL_J As String = "ID {0} のモータ初期設定のROM更新が失敗した可能性があります。"
+    Public Const ERR_MSG_RENEW_MOTOR_SETUP_ROM_FAIL_E As String = "The Renew of the ID {0} Motor Initial Setup might fail."
     Public Const ERR_MSG_SEND_MOTOR_SETUP_ABORTED_J As String = "ID {0} のモータ初期設定の送信は中断されました。"
     Public Const ERR_MSG_SEND_MOTOR_SETUP_ABORTED_E As String = "The Sending of the ID {0} Motor Initial Setup  was aborted."
 
@@ -986,6 +986,8 @@ Partial Public Class EditorMain
     Public Const ERR_MSG_NOT_GET_RECEIVE_DATA_SECOND_BUSY_J As String = "秒間リング・バッファがビジーのため、受信データを取り出せなかった。"
     Public Const ERR_MSG_NOT_GET_RECEIVE_DATA_SECOND_BUSY_E As String = "Seconds Ring Buffer Busy, could not get recieved data."
 
+    Public Const ERR_MSG_UNDER_FLOW_RING_BUFFER_RECEIVE_J As String = "リング・バッファ・アンダー・フロー、受信："
+    Public Const ERR_MSG_UNDER_FLOW_RING_BUFFER_RECEIVE_E As String = "Ring buffer underflow, received : "
     Public Const ERR_MSG_RING_BUFFER_NO_DATA_J As String = "CAN 受信リング・バッファ　データなし"
     Public Const ERR_MSG_RING_BUFFER_NO_DATA_E As String = "There are no data in the CAN Receive Ring Buffer."
 
@@ -2874,6 +2876,10 @@ Partial Public Class EditorMain
     Public z_Flag As Integer
     Public z_Point As Integer
     Public z_Counter As Integer
+    ''' <summary>
+    ''' 受信処理が読み捨てた z+CR（t 送信の受付）の数。GetPacketResponse が数える
+    ''' </summary>
+    Public z_AckCount As Integer
     ''' <summary>
     ''' Result codes: NORMAL is 0 and every failure code shown is negative, so any result below
     ''' NORMAL marks an error. Adding a code means picking the next unused negative number.

@@ -54,7 +54,7 @@ Partial Public Class ExtendedIO
         End If
 
     End Sub
-    Private Sub ExtendedIO_Load(sender As Object, e As EventArgs)
+    Private Sub ExtendedIO_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Language only assigns texts, so calling it again after the setting changes refreshes
         ' every caption without side effects.
         Language()

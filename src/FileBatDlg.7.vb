@@ -113,6 +113,84 @@ Partial Public Class FileBatDlg
     End Sub
 
 
+    ''' <summary>
+    ''' 1項目の読み取り終了(OneReadEnd)で次のチェック項目へ進み、tmInterval を再起動する。
+    ''' 全項目終了または中断でボタン等を元に戻す。FileReadControl_Handler と同じ進め方。
+    ''' </summary>
+    Private Sub ReadControl_Handler()
+        Dim ID As Integer, ScrID As Integer
+        If BatAbortFlag = False Then
+            ID = ReadID
+            ScrID = ReadScr
+            Do While ID <= 14
+                ScrID += 1
+                If ScrID > 11 Then
+                    ScrID = 1 : ID += 1
+                    If ID > 14 Then
+                        Exit Do
+                    End If
+                End If
+
+                If ScrID <= 2 Then
+                    If cbxCnf(ID - 1, ScrID - 1).Checked Then
+                        ReadID = ID : ReadScr = ScrID
+                        Exit Do
+                    End If
+                Else
+                    If cbxScr(ID - 1, (ScrID - 2) - 1).Checked Then
+                        ReadID = ID : ReadScr = ScrID
+                        Exit Do
+                    End If
+                End If
+            Loop
+        End If
+
+        If ID <= 14 And BatAbortFlag = False Then
+            AccFlag = 1 : tmInterval.Enabled = True
+            Exit Sub
+        Else
+            'end of batch operations
+            If BatAbortFlag = False Then
+                tsslbStatus.Text = R_INFO(1)
+                If EditorMain.Debug_Mode <> 0 Then
+                    TimeLapEnd = Now
+                    TimeLapTime = TimeLapEnd - TimeLapStart
+                    tsslbStatus.Text = R_INFO(1) & " " & TimeLapTime.ToString
+                End If
+            Else
+                tsslbStatus.Text = R_INFO(2)
+                BatAbortFlag = False
+            End If
+
+            If EditorMain.CANConnectState = 0 Or ConnectCount = 0 Then
+                btnBatRead.Enabled = False : btnBatWrite.Enabled = False
+            Else
+                btnBatRead.Enabled = True : btnBatWrite.Enabled = True
+            End If
+            btnBatRead.BackColor = Color.LightCyan
+            btnAbort.Enabled = False : btnClose.Enabled = True
+
+            Me.Cursor = Cursors.Default : pbRD.Visible = False
+
+            ' 固定・基本・モータ設定が全て読めたIDは設定読み取り済み
+            For ReadID = 1 To 14
+                If EditorMain.ModelName(ReadID - 1) <> 7 And EditorMain.ModelName(ReadID - 1) <> 8 Then
+                    If (EditorMain.ReadFixedConfigFlag(ReadID - 1) And &H1) = &H1 And
+                        (EditorMain.ReadBasicConfigFlag(ReadID - 1) And &H1) = &H1 And
+                        (EditorMain.ReadMotorConfigFlag(ReadID - 1) And &H1) = &H1 Then
+                        EditorMain.ReadConfigFlag(ReadID - 1) = &H1
+                    End If
+                Else
+                    If (EditorMain.ReadFixedConfigFlag(ReadID - 1) And &H1) = &H1 And
+                        (EditorMain.ReadBasicConfigFlag(ReadID - 1) And &H1) = &H1 Then
+                        EditorMain.ReadConfigFlag(ReadID - 1) = &H1
+                    End If
+                End If
+            Next
+        End If
+
+    End Sub
+
     Private Sub bwRead_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bwRead.DoWork
         Dim proc1 As New MsgBxDelegate(AddressOf MsgBx_sub)
         Dim proc2 As New BasicConfigReadDelegate(AddressOf BasicConfigRead_Sub)

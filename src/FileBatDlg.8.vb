@@ -47,6 +47,80 @@ Partial Public Class FileBatDlg
     Private Sub bwWrite_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles bwWrite.RunWorkerCompleted
         RaiseEvent OneWriteEnd()
     End Sub
+    ''' <summary>
+    ''' 1項目の書き込み終了(OneWriteEnd)で次のチェック項目へ進み、tmInterval を再起動する。
+    ''' 全項目終了または中断でモニタとボタン等を元に戻す。FileWriteControl_Handler と同じ進め方。
+    ''' </summary>
+    Private Sub WriteControl_Handler()
+        Dim ID As Integer, ScrID As Integer
+        If BatAbortFlag = False Then
+            ID = WriteID
+            ScrID = WriteScr
+            Do While ID <= 14
+                ScrID += 1
+                If ScrID > 11 Then
+                    ScrID = 1 : ID += 1
+                    If ID > 14 Then
+                        Exit Do
+                    End If
+                End If
+
+                If ScrID <= 2 Then
+                    If cbxCnf(ID - 1, ScrID - 1).Checked Then
+                        WriteID = ID : WriteScr = ScrID
+                        Exit Do
+                    End If
+                Else
+                    If cbxScr(ID - 1, (ScrID - 2) - 1).Checked Then
+                        WriteID = ID : WriteScr = ScrID
+                        Exit Do
+                    End If
+                End If
+            Loop
+        End If
+
+        If ID <= 14 And BatAbortFlag = False Then
+            AccFlag = 2 : tmInterval.Enabled = True
+            Exit Sub
+        Else
+            'end of batch operations
+            If BatAbortFlag = False Then
+                tsslbStatus.Text = W_INFO(1)
+            Else
+                BatAbortFlag = False
+                tsslbStatus.Text = W_INFO(2)
+            End If
+
+            '=====monitor on !!=========================================
+            EditorMain.MonitorStop = False
+            If EditorMain.CANConnectState = 0 Or ConnectCount = 0 Then
+                btnBatRead.Enabled = False : btnBatWrite.Enabled = False
+            Else
+                btnBatRead.Enabled = True : btnBatWrite.Enabled = True
+            End If
+            btnBatWrite.BackColor = Color.PeachPuff
+            btnAbort.Enabled = False : btnClose.Enabled = True
+
+            Me.Cursor = Cursors.Default : pbRD.Visible = False
+
+            ' 固定・基本・モータ設定が全て書けたIDは設定書き込み済み
+            For WriteID = 1 To 14
+                If EditorMain.ModelName(WriteID - 1) <> 7 And EditorMain.ModelName(WriteID - 1) <> 8 Then
+                    If (EditorMain.ReadFixedConfigFlag(WriteID - 1) And &H2) = &H2 And
+                        (EditorMain.ReadBasicConfigFlag(WriteID - 1) And &H2) = &H2 And
+                        (EditorMain.ReadMotorConfigFlag(WriteID - 1) And &H2) = &H2 Then
+                        EditorMain.ReadConfigFlag(WriteID - 1) = &H2
+                    End If
+                Else
+                    If (EditorMain.ReadFixedConfigFlag(WriteID - 1) And &H2) = &H2 And
+                        (EditorMain.ReadBasicConfigFlag(WriteID - 1) And &H2) = &H2 Then
+                        EditorMain.ReadConfigFlag(WriteID - 1) = &H2
+                    End If
+                End If
+            Next
+        End If
+
+    End Sub
     Private Sub MsgBx_sub(ByVal msg As String)
         EditorMain.MessageBx(msg, EditorMain.TTL_UNEXPECTED_ERR, MessageBoxButtons.OK, MessageBoxIcon.Error)
     End Sub

@@ -124,6 +124,93 @@ Partial Public Class FileBatDlg
         pbRD.Value += 1
     End Sub
 
+    ''' <summary>
+    ''' Reads one file, chosen by ReadScr, for device ReadID from the ID&lt;n&gt;_SNo.* folder under
+    ''' AccessFolder (the layout OneFileWrite_Sub writes): 1 basic setup, 2 motor setup, 3 to 10
+    ''' scripts 1 to 8, any other value point data. The fixed setup file is read once per device,
+    ''' and only for a device that is not connected.
+    ''' </summary>
+    Private Sub OneFileRead_Sub()
+        Dim f_fld As String
+        Dim ret As Integer
+
+        'IDのフォルダ検索（複数あれば選択）
+        If ReadFolder = "" Then
+            tmpIDPath = Directory.GetDirectories(AccessFolder, "ID" & ReadID.ToString & "_SNo.*")
+            IDPathCount = tmpIDPath.Length
+            If IDPathCount = 0 Then
+                EditorMain.MessageBx(EditorMain.CNF_MSG_UNFOUND_FOLDER & AccessFolder & "\ID" & ReadID.ToString & "_SNo.*", EditorMain.TTL_READ_FOLDER_ERROR, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                Exit Sub
+            ElseIf IDPathCount > 1 Then
+                SelFileTitle = EditorMain.TTL_SEL_READ_FOLDER
+                SelFileMessage = EditorMain.CNF_MSG_FOUND_MULTI_FILE
+                SelFolder.ShowDialog()
+                If SelFolder.ky <> DialogResult.OK Then Exit Sub
+                ReadFolder = tmpIDPath(SelFolder.SelectedFolderNo)
+            Else
+                ReadFolder = tmpIDPath(0)
+            End If
+        End If
+        '固定設定ファイルの読み込み（未接続のIDのみ）
+        If ReadID <> LastID Then
+            LastID = ReadID
+            If EditorMain.ConnectedID(ReadID - 1) = 0 Then
+                f_fld = ReadFolder & "\ID" & ReadID.ToString & "_FixParam"
+                If File.Exists(f_fld) = False Then
+                    EditorMain.MessageBx(EditorMain.CNF_MSG_FIXED_FILE_UNFOUND, EditorMain.TTL_SEL_READ_FILE, MessageBoxButtons.OK, MessageBoxIcon.Information)
+                ElseIf EditorMain.FixedConfigFileRead(ReadID, f_fld) <> -4 Then
+                    EditorMain.ReadFixedConfigFlag(ReadID - 1) = EditorMain.ReadFixedConfigFlag(ReadID - 1) Or 4
+                End If
+            End If
+        End If
+        '実データの読み込み
+        If ReadScr = 1 Then
+            f_fld = ReadFolder & "\ID" & ReadID.ToString & "_BaseParam"
+            If File.Exists(f_fld) = False Then
+                EditorMain.MessageBx(EditorMain.CNF_MSG_UNFOUND_BASIC_CONFIG_FILE, EditorMain.TTL_SEL_READ_FILE, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                Exit Sub
+            End If
+            If EditorMain.BasicConfigFileRead(ReadID, f_fld) <> -4 Then
+                EditorMain.ReadBasicConfigFlag(ReadID - 1) = EditorMain.ReadBasicConfigFlag(ReadID - 1) Or 4
+            End If
+            cbxCnf(ReadID - 1, ReadScr - 1).BackColor = COMPLETE_COLOR
+        ElseIf ReadScr = 2 Then
+            f_fld = ReadFolder & "\ID" & ReadID.ToString & "_MotorParam"
+            If EditorMain.MotorConfigFileRead(ReadID, f_fld) <> -4 Then
+                EditorMain.ReadMotorConfigFlag(ReadID - 1) = EditorMain.ReadMotorConfigFlag(ReadID - 1) Or 4
+            End If
+            cbxCnf(ReadID - 1, ReadScr - 1).BackColor = COMPLETE_COLOR
+        ElseIf ReadScr >= 3 And ReadScr <= 10 Then
+            ' ラベル付きのファイル名 ID<n>_Sc<k>_<label> も対象。同じ番号が複数あれば選択
+            tmpIDPath = Directory.GetFiles(ReadFolder, "ID" & ReadID.ToString & "_Sc" & (ReadScr - 2).ToString & "*")
+            IDPathCount = tmpIDPath.Length
+            If IDPathCount = 0 Then
+                EditorMain.MessageBx(EditorMain.CNF_MSG_UNFOUND_SCRIPT_FILE, EditorMain.TTL_SEL_READ_FILE, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                Exit Sub
+            ElseIf IDPathCount > 1 Then
+                SelFileTitle = EditorMain.TTL_SEL_SCRIPT
+                SelFileMessage = EditorMain.CNF_MSG_FOUND_SAME_SCRIPT
+                SelFolder.ShowDialog()
+                If SelFolder.ky <> DialogResult.OK Then Exit Sub
+                f_fld = tmpIDPath(SelFolder.SelectedFolderNo)
+            Else
+                f_fld = tmpIDPath(0)
+            End If
+            ret = EditorMain.ScriptFileRead(ReadID, ReadScr - 2, f_fld)
+            If ret = EditorMain.NORMAL_CHECK Then
+                EditorMain.StepModifyFlag(ReadID - 1, ReadScr - 2 - 1) = 0
+            End If
+            cbxScr(ReadID - 1, ReadScr - 3).BackColor = COMPLETE_COLOR
+        Else
+            f_fld = ReadFolder & "\ID" & ReadID.ToString & "_PointData"
+            If EditorMain.PointFileRead(ReadID, f_fld) = EditorMain.NORMAL_CHECK Then
+                EditorMain.RenewOrgPointData(ReadID)
+            End If
+            cbxScr(ReadID - 1, ReadScr - 3).BackColor = COMPLETE_COLOR
+        End If
+        pbRD.Value += 1
+    End Sub
+
     Delegate Sub OneFileWriteDelegate()
     Private Sub bwFileWrite_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bwFileWrite.DoWork
         Dim MsgBx As New MsgBxDelegate(AddressOf MsgBx_sub)

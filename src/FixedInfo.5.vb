@@ -168,6 +168,26 @@ Partial Public Class FixedInfo
 
     End Sub
 
+    Private Sub OpenOToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OpenOToolStripMenuItem.Click
+        With OpenFileDialog
+            .Filter = EditorMain.OPEN_FILE_FILTER()
+            .Title = String.Format(EditorMain.CNF_MSG_OPEN_FIXED_FILE, DispId.ToString)
+            .FileName = ""
+
+            If (.ShowDialog() = DialogResult.OK) Then
+                ' -4 以外はファイルから読み込んだ印 4 を立てる（モータ設定の開くと同じ）
+                If EditorMain.FixedConfigFileRead(DispId, .FileName) <> -4 Then
+                    EditorMain.ReadFixedConfigFlag(DispId - 1) = EditorMain.ReadFixedConfigFlag(DispId - 1) Or 4
+                End If
+                DispFixParam(DispId)
+                If Not CompFixedParam(DispId, EditorMain.FixedConfTempDt) Then
+                    EditorMain.FixedConfigModifyFlag(EditorMain.DispFixedID - 1) = 1
+                End If
+                btnRead_Color()
+            End If
+        End With
+    End Sub
+
     Private Sub SaveSToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SaveSToolStripMenuItem.Click
         Dim MsgResult As DialogResult
 

@@ -522,6 +522,35 @@ Partial Public Class Input
         End If
     End Sub
 
+    ''' <summary>
+    ''' 変更／挿入：入力値を検査・符号化し、アンドゥを進めて nudDataBox1 行へ書く（挿入はその行の手前に空白行を入れてから）
+    ''' </summary>
+    Private Sub btnCange_Click(ByVal sender As System.Object, _
+        ByVal e As System.EventArgs) Handles btnCange.Click, btnInsert.Click
+        Dim Line As Integer = CInt(nudDataBox1.Value)
+        Dim Com As Integer = EditorMain.DefineClass(EditorMain.DispFixedID, DataBox2.SelectedIndex, 0)
+        Dim Start As Integer = 0
+        Dim Data As String = ""
+        Dim ErrMsg As String
+
+        ErrMsg = ParameterNumericCheck(Com, DataInputBox_1)
+        If ErrMsg <> "" Then
+            EditorMain.MessageBx(ErrMsg, EditorMain.TTL_ERR_EDIT, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
+        ' 情報取得系は先頭のリストで選んだ項目が実際のコマンドで、パラメータは 2 番目の枠から
+        If Com = &H41 Then
+            Com = EditorMain.DefineClass.GetInfoParamForm(EditorMain.DispFixedID, DataInputBox_2(0).SelectedIndex, 0)
+            Start = 1
+        End If
+        EditorMain.CommonClass.ResistSequenceData(EditorMain.DispFixedID, Data, Com, Line, DataInputBox_1, Start)
+        EditorMain.ProgressUndoBuff()
+        If sender Is btnInsert Then EditorMain.ScriptLineShift(Line, 1)
+        EditorMain.SPDUndo(EditorMain.UndoDisp, Line - 1) = Data
+        EditorMain.ScriptEditRenew()
+        Me.Close()
+    End Sub
+
 #End Region
 
     Private Sub nudDataBox1_ValueChanged(ByVal sender As System.Object, _

@@ -221,6 +221,45 @@ Partial Public Class MotorConfig
         End If
     End Sub
 
+    Private Sub btnROMWrite_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnROMWrite.Click
+        Dim ChkFlg As Integer
+
+        If EditorMain.IsReceiveMotorCont = True Then
+            EditorMain.MessageBx(EditorMain.CNF_MSG_MS_MOTOR_CONT_RECEIVE_ACCESS_NOT_ONLY_FOUCED_OUTAGE, EditorMain.TTL_COM_PORT, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Exit Sub
+        End If
+        ' SEEDのRAM上に転送済みのモータ初期設定をROMに書き込む
+        If EditorMain.MessageBx(EditorMain.CNF_MSG_SETUP_WRITE_ROM, EditorMain.TTL_MOTOR_SETUP, MessageBoxButtons.OKCancel, MessageBoxIcon.Question) <> Windows.Forms.DialogResult.OK Then
+            Exit Sub
+        End If
+
+        Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
+        gbxConfig.Enabled = False
+        btnRomRead.Enabled = False
+        btnROMWrite.Enabled = False
+        btnSend.Enabled = False
+
+        ChkFlg = EditorMain.IsScriptState(SelectedID)
+        If ChkFlg = 1 Or ChkFlg = 2 Then
+            EditorMain.MessageBx(EditorMain.WRN_MSG_SCRP_ACSS, EditorMain.TTL_WRN, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        ElseIf ChkFlg = -1 Then
+            EditorMain.MessageBx(EditorMain.WRN_MSG_CAN_ERROR, EditorMain.TTL_WRN, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        ElseIf ChkFlg >= 0 AndAlso EditorMain.IsMotorState(SelectedID, 0) = 0 Then
+            ' 設定書き込みと同じくモータ初期設定のパスワードを照合する
+            EditorMain.PasswordResult = False
+            If EditorMain.ConfigPassword(0, 2) = Windows.Forms.DialogResult.OK AndAlso EditorMain.PasswordResult = True Then
+                EditorMain.PasswordResult = False
+                EditorMain.MotorParamRomWrite(SelectedID)
+            End If
+        End If
+
+        Me.Cursor = System.Windows.Forms.Cursors.Default
+        gbxConfig.Enabled = True
+        btnRomRead.Enabled = True
+        btnROMWrite.Enabled = True
+        btnSend.Enabled = True
+    End Sub
+
     Private Sub 終了XToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 終了XToolStripMenuItem.Click
 
         UpdateAllData()

@@ -4,7 +4,7 @@ Public Class MotorStatusDlg
     ''' Each row maps a motor state to an LED index; the {-1, -1} row ends the table and must stay
     ''' last. Example: state 11 lights LED 4.
     ''' </summary>
-    Dim StateLEDTbl(,) As Integer = {{0, 0}, {1, 1}, {2, 2}, {3, 3}, {11, 4}, {12, 5}, {13, 7}, {14, 8}, {20, 9}, {-1, -1}}
+    Dim StateLEDTbl(,) As Integer = {{0, 0}, {1, 1}, {2, 2}, {3, 3}, {11, 4}, {12, 5}, {13, 6}, {14, 7}, {20, 8}, {-1, -1}}
     ''' <summary>
     ''' Returns -1 when the state is not in the table, so unknown states light no lamp.
     ''' </summary>

@@ -281,6 +281,23 @@ Partial Public Class PointDataDlg
         Next
 
     End Sub
+    '―――――――――――――――――――――――――――――――――――――――――――――――――――――――――――――
+    Public Sub PointPanelOn(ByVal ID As Integer)
+
+        lblNPt(ID - 1).ForeColor = Color.Black
+
+        btnRd(ID - 1).Enabled = True
+        btnWr(ID - 1).Enabled = True
+
+        gbxJOG(ID - 1).Enabled = True
+
+        ' Script Set Button
+        lblPDScript(ID - 1).Enabled = True
+        For i As Integer = 0 To 7
+            btnPDScript(ID - 1, i).Enabled = True
+        Next
+
+    End Sub
     '＊＊＊＊＊＊＊＊＊＊＊＊＊＊＊＊＊＊＊＊＊＊＊＊＊＊＊＊＊＊＊＊＊＊
     Private Sub btnPosSet_Click(sender As Object, e As EventArgs) Handles btnPosSet.Click
 

@@ -309,6 +309,10 @@ Partial Public Class PointDataDlg
         End If
     End Sub
 
+    Private Sub 一括読み書きＡToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 一括読み書きＡToolStripMenuItem.Click
+        FileBatDlg.ShowDialog()
+    End Sub
+
     Private Sub 終了XToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 終了XToolStripMenuItem.Click
         Me.Close()
     End Sub

@@ -660,6 +660,155 @@ AllWrite_End_label:
         End If
     End Sub
 
+    '―――――――――――――――――――――――――――――――――――――――――――――――――――――
+    ' ポイントGO : 選択されている ID で nudPtNo のポイントへ移動
+    '   ﾊﾟｿｺﾝ実行 : パソコンのポイントデータ位置へ絶対位置移動 (PTP)
+    '   それ以外   : SEED内のポイントデータでポイントGO (0x5D)
+    '   終了ポイント有効時は tmContPGO で終了ポイントまで連続実行
+    '―――――――――――――――――――――――――――――――――――――――――――――――――――――
+    Private Sub btnPointGo_Click(sender As Object, e As EventArgs) Handles btnPointGo.Click
+
+        Dim ID As Integer
+        Dim SelNo As Integer = 0
+        Dim ContGo As Boolean = EditorMain.ContinuousPointGO And BtnEndFlag
+
+        If EditorMain.IsReceiveMotorCont() Then
+            EditorMain.MessageBx(EditorMain.CNF_MSG_MS_MOTOR_CONT_RECEIVE_ACCESS_NOT_ONLY_FOUCED_OUTAGE, EditorMain.TTL_COM_PORT, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Exit Sub
+        End If
+
+        If nudPtNo.Value < 1 Or nudPtNo.Value > EditorMain.DefineClass.MaxPoint Then
+            EditorMain.MessageBx(String.Format(EditorMain.WRN_MSG_BTNPTGO_PNO, 1, EditorMain.DefineClass.MaxPoint), EditorMain.TTL_WRN_ASSIGN_POINT_NO, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
+
+        For ID = 1 To 14
+            If SelIDf(ID - 1) = 1 Then SelNo += 1
+        Next
+        If SelNo = 0 Then
+            EditorMain.MessageBx(EditorMain.CNF_MSG_NOT_SELECTED_ID, EditorMain.TTL_POINT_GO, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
+
+        If ContGo Then
+            If nudEndPtNo.Value <= nudPtNo.Value Then
+                EditorMain.MessageBx(EditorMain.ERR_MSG_END_POINT, EditorMain.TTL_CONT_POINT_GO, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                Exit Sub
+            End If
+            If ckbPCExecute.Checked AndAlso EditorMain.MessageBx(EditorMain.CNF_MSG_ON_BOARD_OFF, EditorMain.TTL_CONT_POINT_GO, MessageBoxButtons.OKCancel, MessageBoxIcon.Question) <> DialogResult.OK Then
+                Exit Sub
+            End If
+            EPoint_no = CInt(nudEndPtNo.Value)
+        End If
+
+        If ConfirmMotorOffToOn() <> DialogResult.OK Then Exit Sub
+
+        For ID = 1 To 14
+            If SelIDf(ID - 1) = 1 AndAlso EditorMain.ConnectedID(ID - 1) = 1 Then
+                If PointGoSend(ID, CInt(nudPtNo.Value)) = 0 AndAlso ContGo Then
+                    ' 実行中のポイント番号は各 ID のタイマーの Tag に持つ
+                    tmContPGO(ID - 1).Tag = CInt(nudPtNo.Value)
+                    tmContPGO(ID - 1).Interval = CInt(EditorMain.nudMonitorTime.Value)
+                    tmContPGO(ID - 1).Enabled = True
+                End If
+            End If
+        Next
+
+    End Sub
+    '―――――――――――――――――――――――――――――――――――――――――――――――――――――
+    ' NEXT : ポイント番号を +1 し、ポイントGO
+    '―――――――――――――――――――――――――――――――――――――――――――――――――――――
+    Private Sub btnNext_Click(sender As Object, e As EventArgs) Handles btnNext.Click
+
+        If nudPtNo.Value + 1 > EditorMain.DefineClass.MaxPoint Or nudPtNo.Value + 1 > nudPtNo.Maximum Then
+            EditorMain.MessageBx(String.Format(EditorMain.WRN_MSG_BTNNEXT_PNO, 1, EditorMain.DefineClass.MaxPoint), EditorMain.TTL_WRN_ASSIGN_POINT_NO, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
+        nudPtNo.Value += 1
+        Call btnPointGo_Click(sender, e)
+
+    End Sub
+    '―――――――――――――――――――――――――――――――――――――――――――――――――――――
+    ' 連続ポイントGO : 移動が終わったら次のポイントへ、終了ポイントで停止
+    '―――――――――――――――――――――――――――――――――――――――――――――――――――――
+    Private Sub tmContPGO_Tick(sender As Object, e As EventArgs)
+
+        Dim ID As Integer
+
+        For ID = 1 To 14
+            If sender.Equals(tmContPGO(ID - 1)) Then Exit For
+        Next
+        tmContPGO(ID - 1).Enabled = False
+        If EditorMain.IsMotorState(ID, 0) <> 0 Then
+            tmContPGO(ID - 1).Enabled = True
+            Exit Sub
+        End If
+        tmContPGO(ID - 1).Tag += 1
+        If tmContPGO(ID - 1).Tag <= EPoint_no AndAlso PointGoSend(ID, tmContPGO(ID - 1).Tag) = 0 Then
+            tmContPGO(ID - 1).Enabled = True
+        Else
+            PointGoTbl(ID) = 0
+        End If
+
+    End Sub
+    '―――――――――――――――――――――――――――――――――――――――――――――――――――――
+    ' 1 ID のポイントGO 送信 (btnPDGo_Click と同じ手順) 0 = 送信完了
+    '―――――――――――――――――――――――――――――――――――――――――――――――――――――
+    Private Function PointGoSend(ByVal ID As Integer, ByVal Pt As Integer) As Integer
+
+        Dim ndat(6) As String
+        Dim buf As String
+        Dim Hbuf As String
+        Dim bufB(255) As Byte
+        Dim waitFlg As Boolean
+        Dim Status As Integer
+
+        Status = EditorMain.IsScriptState(ID)
+        If Status = 0 Then
+            If EditorMain.MTStTbl(ID - 1) >= 11 Then Return -1
+            Call EditorMain.StatusDisplayClear()
+            waitFlg = EditorMain.MonitorStop
+            EditorMain.MonitorStop = True
+            If ckbPCExecute.Checked Then
+                If rbtPDSelSpeed1(ID - 1).Checked Then
+                    ndat(0) = CInt(nudPDJOGSpeed1(ID - 1).Value).ToString
+                Else
+                    ndat(0) = CInt(nudPDJOGSpeed2(ID - 1).Value).ToString
+                End If
+                ndat(1) = EditorMain.PointData(ID - 1, Pt - 1, 0).ToString
+                Call EditorMain.CommonClass.ResistSequenceDataLine(ID, buf, 102, ndat, 0)
+            Else
+                ndat(0) = ID.ToString
+                ndat(1) = Pt.ToString
+                Call EditorMain.CommonClass.ResistSequenceDataLine(ID, buf, EditorMain.DefineClass.COM_PTGO_STRT, ndat, 0)
+            End If
+            Call EditorMain.ScriptClass.CANHeaderSetting(ID, Hbuf, 6)
+            Call EditorMain.CANPortDiscared()
+            Status = EditorMain.CANPortWrite(Hbuf & buf & vbCr)
+            If Status = 0 Then
+                If EditorMain.GetPacketResponse() = 13 Then
+                    If EditorMain.CommonClass.SEED(ID - 1).BSet.RespMd = 1 Then
+                        Call EditorMain.CANPortPacketRead(bufB, 0, 256)
+                    End If
+                    PointGoTbl(0) = 1
+                    PointGoTbl(ID) = 1
+                    EditorMain.MotionEndFlag(ID - 1) = True
+                Else
+                    Status = -1
+                End If
+            End If
+            EditorMain.MonitorStop = waitFlg
+        ElseIf Status = 1 Or Status = 2 Then
+            Call EditorMain.MessageBx(EditorMain.WRN_MSG_SCRP_ACSS, EditorMain.TTL_WRN, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        ElseIf Status = 3 Then
+            Call EditorMain.MessageBx(EditorMain.WRN_MSG_FOUT_ACSS, EditorMain.TTL_WRN, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        Else
+            Call EditorMain.MessageBx(EditorMain.WRN_MSG_CAN_ERROR, EditorMain.TTL_WRN, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+        End If
+        Return Status
+
+    End Function
+
     Private Sub vsbAllPoint_Scroll(sender As Object, e As ScrollEventArgs) Handles vsbAllPoint.Scroll
 
         Dim Differ As Integer

@@ -159,6 +159,39 @@ ExitGetRegister:
 
 #Region "Form Control Event"
 
+    Private Sub RegisterDlg_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If EditorMain.Mainte_Mode = 1 Then
+            Me.Icon = My.Resources.SEED2ndMaintenance
+        End If
+        lblReg(0) = lblRegAData : lblReg(1) = lblRegBData : lblReg(2) = lblRegCData
+        lblReg(3) = lblRegDData : lblReg(4) = lblRegEData : lblReg(5) = lblRegFData
+        Language()
+        Call btnReRead_Click(sender, e)
+    End Sub
+
+    ''' <summary>
+    ''' 表示中IDのレジスタ 1～6 を読み込んで表示する
+    ''' </summary>
+    Private Sub btnReRead_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim i As Integer
+        Dim OldStop As Boolean
+
+        If EditorMain.ConnectedID(EditorMain.DispFixedID - 1) = 0 Then
+            EditorMain.MessageBx(EditorMain.WRN_MSG_REG_NOT_CONNECT, EditorMain.TTL_NOT_CONNECT, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
+        OldStop = EditorMain.MonitorStop
+        EditorMain.MonitorStop = True
+        For i = 1 To 6
+            If ReadRegister(i, RegResult(i - 1)) = 0 Then lblReg(i - 1).Text = RegResult(i - 1).ToString
+        Next i
+        EditorMain.MonitorStop = OldStop
+    End Sub
+
+    Private Sub tmRegMonit_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Call btnReRead_Click(sender, e)
+    End Sub
+
     Private Sub BtnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
         ' Close form
         Me.Close()

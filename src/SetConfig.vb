@@ -197,6 +197,8 @@ Public Class SetConfig
         ' rather than after it.
         Dim ports() As String = SerialPort.GetPortNames().OrderBy(Function(s) s.Length).ThenBy(Function(s) s).ToArray()
         cbxPortSelect.Items.AddRange(ports)
+        ' INI で指定したポート（例：pty）が一覧に無くても選べるようにする
+        If Not ports.Contains(EditorMain.CommonClass.CANPortName) Then cbxPortSelect.Items.Add(EditorMain.CommonClass.CANPortName)
 
         ' The lists are filled before the stored values are applied below. A DropDownList box can
         ' only show text that matches one of its items.
@@ -305,6 +307,8 @@ Public Class SetConfig
         cbxPortSelect.Items.Clear()
         Dim ports() As String = SerialPort.GetPortNames().OrderBy(Function(s) s.Length).ThenBy(Function(s) s).ToArray()
         cbxPortSelect.Items.AddRange(ports)
+        ' INI で指定したポート（例：pty）が一覧に無くても選べるようにする
+        If Not ports.Contains(EditorMain.CommonClass.CANPortName) Then cbxPortSelect.Items.Add(EditorMain.CommonClass.CANPortName)
     End Sub
 
     'ボーレート コンボボックス

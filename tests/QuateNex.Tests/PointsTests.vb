@@ -1,0 +1,132 @@
+Imports QuateNex
+
+''' <summary>
+''' ポイント: 書き込み→読み戻し、ポイントGO/NEXT、一括読み取り→一括書き込み（スタンドインのユニット 1, 3 相手）
+''' </summary>
+Public Class PointsTests
+    Implements IClassFixture(Of EditorFixture)
+    Private ReadOnly F As EditorFixture
+    Private ReadOnly M As EditorMain
+    Private Shared StandinDir As String
+
+    Public Sub New(fx As EditorFixture)
+        F = fx
+        M = fx.Main
+    End Sub
+
+    ' スタンドイン（ユニット 1, 3）を起動して接続する
+    Private Sub Connect()
+        If StandinDir Is Nothing Then
+            StandinDir = Path.Combine(Path.GetTempPath(), "qn-points-" & Process.GetCurrentProcess().Id)
+            Dim p = Process.Start(New ProcessStartInfo("bash", "../../../../../stubs/start-standin.sh " & StandinDir) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            p.StandardOutput.ReadToEnd() : p.WaitForExit()
+        End If
+        If M.ConnectedID(0) <> 1 Then
+            M.CommonClass.CANPortName = Path.Combine(StandinDir, "com")
+            M.btnCANConnect.PerformClick()
+        End If
+        Assert.Equal(1, M.ConnectedID(0))
+    End Sub
+
+    Private Sub Wait(ms As Integer)
+        Dim t = DateTime.Now.AddMilliseconds(ms)
+        Do While DateTime.Now < t : Application.DoEvents() : Threading.Thread.Sleep(10) : Loop
+    End Sub
+
+    <Fact>
+    Public Sub PointsWrittenReadBackEqualAndFileOpensAgain()
+        F.Ui(Sub()
+                 Connect()
+                 For p = 1 To 5
+                     M.PointData(0, p - 1, 0) = p * 1000 - 3500 : M.PointData(0, p - 1, 1) = 100 + p
+                 Next
+                 Assert.Equal(0, M.AllPointWrite(1))
+                 For p = 1 To 5 : M.PointData(0, p - 1, 0) = 0 : M.PointData(0, p - 1, 1) = 0 : Next
+                 Assert.Equal(0, M.AllPointRead(1))
+                 Dim file = Path.GetTempFileName()
+                 M.PointFileWrite(1, file)
+                 For p = 1 To 5 : M.PointData(0, p - 1, 0) = 0 : Next
+                 Assert.Equal(0, M.PointFileRead(1, file))
+                 For p = 1 To 5
+                     Assert.Equal(p * 1000 - 3500, M.PointData(0, p - 1, 0))
+                     Assert.Equal(100 + p, M.PointData(0, p - 1, 1))
+                 Next
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PointGoMovesToThePointAndNextToTheFollowingOne()
+        F.Ui(Sub()
+                 Connect()
+                 M.PointData(0, 1, 0) = 1500 : M.PointData(0, 1, 1) = 20000
+                 M.PointData(0, 2, 0) = -700 : M.PointData(0, 2, 1) = 20000
+                 Assert.Equal(0, M.AllPointWrite(1))
+                 Dim d = Global.QuateNex.My.MyProject.Forms.PointDataDlg
+                 d.Show()
+                 d.SelIDf(0) = 1
+                 d.ckbPCExecute.Checked = False
+                 d.nudPtNo.Value = 2
+                 F.Press(Global.QuateNex.My.MyProject.Forms.MessageBoxDlg.BTN_TTL_OK)   ' モータ OFF なら ON の確認
+                 d.btnPointGo.PerformClick()
+                 Wait(800)
+                 M.NowPosDisp(1)
+                 Assert.Equal(1500, M.NPosTbl(0))
+                 d.btnNext.PerformClick()
+                 Wait(800)
+                 M.NowPosDisp(1)
+                 Assert.Equal(3, CInt(d.nudPtNo.Value))
+                 Assert.Equal(-700, M.NPosTbl(0))
+                 d.Close()
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PointGoWithNoUnitSelectedIsRefused()
+        F.Ui(Sub()
+                 Dim d = Global.QuateNex.My.MyProject.Forms.PointDataDlg
+                 d.Show()
+                 Dim shown As String = Nothing
+                 Dim t As New System.Windows.Forms.Timer With {.Interval = 50}
+                 AddHandler t.Tick, Sub()
+                                        For Each fm As Form In Application.OpenForms
+                                            If TypeOf fm Is MessageBoxDlg AndAlso fm.Visible Then
+                                                t.Stop() : shown = fm.Text : fm.Close() : Return
+                                            End If
+                                        Next
+                                    End Sub
+                 t.Start()
+                 d.btnPointGo.PerformClick()
+                 Assert.Equal(M.TTL_POINT_GO, shown)
+                 d.Close()
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BatchReadThenWriteLeavesUnitsEqualToTheData()
+        F.Ui(Sub()
+                 Connect()
+                 For p = 1 To 3 : M.PointData(0, p - 1, 0) = 40 * p : M.PointData(0, p - 1, 1) = 7 : Next
+                 Assert.Equal(0, M.AllPointWrite(1))
+                 For p = 1 To 3 : M.PointData(0, p - 1, 0) = 0 : Next
+                 Dim b = Global.QuateNex.My.MyProject.Forms.FileBatDlg
+                 b.Show()
+                 b.cbxID1.Checked = True : b.cbxID3.Checked = True
+                 M.cbxContRead.Checked = True
+                 F.Press(Global.QuateNex.My.MyProject.Forms.MessageBoxDlg.BTN_TTL_OK)
+                 b.btnBatRead.PerformClick()
+                 Do While b.btnClose.Enabled = False : Wait(50) : Loop
+                 Assert.Equal(80, M.PointData(0, 1, 0))
+                 Assert.Equal(b.COMPLETE_COLOR, b.cbxPoint3.BackColor)
+                 ' 一括書き込み: 変更したポイントがユニットに入る
+                 M.PointData(0, 1, 0) = -123
+                 F.Press(Global.QuateNex.My.MyProject.Forms.MessageBoxDlg.BTN_TTL_OK)
+                 b.btnBatWrite.PerformClick()
+                 Do While b.btnClose.Enabled = False : Wait(50) : Loop
+                 F.Press(Global.QuateNex.My.MyProject.Forms.MessageBoxDlg.BTN_TTL_OK)   ' 再起動の案内
+                 b.Close()
+                 M.PointData(0, 1, 0) = 0
+                 Assert.Equal(0, M.AllPointRead(1))
+                 Assert.Equal(-123, M.PointData(0, 1, 0))
+             End Sub)
+    End Sub
+End Class
