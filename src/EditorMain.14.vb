@@ -561,7 +561,10 @@ Partial Public Class EditorMain
     ''' <summary>機種名文字列（固定情報 01）から ModelName(ID-1) を更新する</summary>
     Public Sub RenewModelFromModelStr(ByVal ID As Integer, ByVal model As String)
         Dim m As MODEL_NAME
-        If [Enum].TryParse(Of MODEL_NAME)(Trim(model), m) Then ModelName(ID - 1) = m
+        If Not [Enum].TryParse(Of MODEL_NAME)(Trim(model), m) Then Exit Sub
+        ModelName(ID - 1) = m
+        ' スクリプト行数は機種毎
+        DefineClass.MaxLineNo(ID - 1) = If(m <= MODEL_NAME.SEED2, Define.MaxScriptSEED2, If(m >= MODEL_NAME.MS1A, Define.MaxScriptMS, Define.MaxScriptSEED3))
     End Sub
 
     ''' <summary>

@@ -2,7 +2,7 @@
 ' adapter (LAWICEL-style ASCII: S8/O/C/F/V/Z/t) and as SEED units 1..14, per shared/notes/protocol.md
 ' §2-§4 ([PROPOSED] layouts where the program's code does not decide). Every reply is computed from
 ' the frames received and the state each unit holds; nothing is canned.
-' Usage: mono Standin.exe <pty> <ID>=<MODEL>[:<firm 10 hex>[:<editor 10 hex>]] ... [--ack cr] [--strict]
+' Usage: mono Standin.exe <pty> <ID>=<MODEL>[:<firm 10 hex>[:<editor 10 hex>]] ...
 ' Standard input: "off N" = unit N stops answering (power off), "on N" = power on again (a pending ID
 ' change takes effect then).
 Imports System.IO
@@ -29,14 +29,11 @@ Module Standin
     Dim Units As New List(Of Unit)
     Dim OutS As FileStream
     Dim Lk As New Object
-    Dim AckCR, Strict, IsOpen, Stamp As Boolean
+    Dim IsOpen, Stamp As Boolean
     Dim Flags As Integer
 
     Sub Main(args() As String)
         For Each a As String In args.Skip(1)
-            If a = "--ack" Then Continue For
-            If a = "cr" Then AckCR = True : Continue For
-            If a = "--strict" Then Strict = True : Continue For
             Dim p() As String = a.Split("="c, ":"c)
             Dim u As New Unit With {.ID = CInt(p(0)), .Model = Array.IndexOf(ModelNames, p(1))}
             If u.Model < 1 Then Console.Error.WriteLine("unknown model " & p(1)) : Environment.Exit(2)
@@ -111,7 +108,7 @@ Module Standin
             Case "O"c
                 Send(If(IsOpen, BEL, vbCr)) : IsOpen = True
             Case "C"c
-                Send(If(Strict And Not IsOpen, BEL, vbCr)) : IsOpen = False
+                Send(vbCr) : IsOpen = False
             Case "F"c
                 If IsOpen Then Send("F" & Flags.ToString("X2") & vbCr) : Flags = 0 Else Send(BEL)
             Case "V"c
@@ -123,7 +120,7 @@ Module Standin
             Case "t"c
                 Dim d() As Byte = Nothing
                 If Not IsOpen OrElse Not ParseFrame(c, d) Then Send(BEL) : Return
-                Send(If(AckCR, vbCr, "z" & vbCr))
+                Send("z" & vbCr)
                 Thread.Sleep(1)
                 Dim canID As Integer = Convert.ToInt32(c.Substring(1, 3), 16)
                 If d.Length = 8 AndAlso (d(0) >> 4) = 15 Then

@@ -26,7 +26,10 @@ Public Class DeviceFixture
     End Sub
 
     Public Sub Unit(cmd As String)
-        File.AppendAllText(Path.Combine(Dir, "ctl"), cmd & vbLf)
+        Dim b() As Byte = Text.Encoding.ASCII.GetBytes(cmd & vbLf)
+        Using f As New FileStream(Path.Combine(Dir, "ctl"), FileMode.Open, FileAccess.Write)
+            f.Write(b, 0, b.Length)
+        End Using
         Threading.Thread.Sleep(100)
     End Sub
 

@@ -58,7 +58,7 @@ Public Class EditorTests
     Private ReadOnly F As EditorFixture
     Private ReadOnly M As EditorMain
     Private Const L1 As String = "660064FFFC18"
-    Private Const L2 As String = "7F0000000000"
+    Private Const L2 As String = "7001F4000000"
     Private Const LBL As String = "774142434445"
 
     Public Sub New(fx As EditorFixture)

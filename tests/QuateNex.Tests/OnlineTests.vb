@@ -3,36 +3,22 @@ Imports System.Threading
 Imports QuateNex
 
 ''' <summary>
-''' 装置の代役（stubs/start-standin.sh、ユニット 1=MC1A3, 3=SEED2）を起動し、その pty を ComPort にした
-''' QuateNex.ini のフォルダで主画面を起動（AppFixture.Start）して CAN 接続する。テストは LD_PRELOAD に stubs/ptyshim.c を
-''' ビルドした .so を指定して実行する。
+''' 装置の代役（DeviceFixture、ユニット 1=MC1A3, 3=SEED2）の pty を ComPort にした QuateNex.ini のフォルダで
+''' 主画面を起動（AppFixture.Start）して CAN 接続する。LD_PRELOAD に stubs/ptyshim.c の .so を付けて実行する。
 ''' </summary>
 Public Class OnlineFixture
     Implements IDisposable
+    Public Device As New DeviceFixture()
     Public Main As EditorMain
-    Private ReadOnly Dir As String = Path.Combine(Path.GetTempPath(), "qn-online-" & Process.GetCurrentProcess().Id.ToString)
 
     Public Sub New()
-        Dim repo As String = AppDomain.CurrentDomain.BaseDirectory
-        Do Until File.Exists(Path.Combine(repo, "stubs", "start-standin.sh")) : repo = Path.GetDirectoryName(repo) : Loop
-        Directory.CreateDirectory(Dir)
-        Dim psi As New ProcessStartInfo("bash", """" & Path.Combine(repo, "stubs", "start-standin.sh") & """ """ & Dir & """") With {.UseShellExecute = False, .RedirectStandardOutput = True}
-        Dim p As Process = Process.Start(psi)
-        Dim port As String = "", l As String
-        Do
-            l = p.StandardOutput.ReadLine()
-            If l Is Nothing OrElse l.StartsWith("stop with") Then Exit Do
-            If l.StartsWith("ComPort=") Then port = l.Substring(8)
-        Loop
-        Main = AppFixture.Start(AppFixture.NewFolder("[CAN Port]" & vbCrLf & "ComPort=" & port & vbCrLf))
-        Main.Invoke(Sub() Main.btnCANConnect.PerformClick())
+        Main = AppFixture.Start(AppFixture.NewFolder("[CAN Port]" & vbCrLf & "ComPort=" & Device.Port & vbCrLf))
+        OnlineTests.Ui(Main, Sub() Main.btnCANConnect.PerformClick())
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Try : Main.Invoke(Sub() Main.Close()) : Catch : End Try
-        For Each f As String In {"standin.pid", "socat.pid"}
-            Try : Process.GetProcessById(CInt(File.ReadAllText(Path.Combine(Dir, f)).Trim())).Kill() : Catch : End Try
-        Next
+        Try : Main.BeginInvoke(Sub() Main.Close()) : Catch : End Try
+        Device.Dispose()
     End Sub
 End Class
 
@@ -45,7 +31,21 @@ Public Class OnlineTests
     End Sub
 
     Private Sub Ui(a As Action)
-        M.Invoke(a)
+        Ui(M, a)
+    End Sub
+
+    ' 主画面の UI スレッドで実行する。60 秒で終わらなければ（閉じられないダイアログ）開いているダイアログを閉じて失敗にする
+    Public Shared Sub Ui(main As EditorMain, a As Action)
+        Dim r As IAsyncResult = main.BeginInvoke(a)
+        If Not r.AsyncWaitHandle.WaitOne(60000) Then
+            main.BeginInvoke(Sub()
+                                 For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                     If f IsNot main Then f.Close()
+                                 Next
+                             End Sub)
+            Throw New TimeoutException()
+        End If
+        main.EndInvoke(r)
     End Sub
 
     ' 次に開くメッセージボックスのボタン（caption）を押す

@@ -18,8 +18,7 @@ Public Class PointsTests
     Private Sub Connect()
         If StandinDir Is Nothing Then
             StandinDir = Path.Combine(Path.GetTempPath(), "qn-points-" & Process.GetCurrentProcess().Id)
-            Dim p = Process.Start(New ProcessStartInfo("bash", "../../../../../stubs/start-standin.sh " & StandinDir) With {.UseShellExecute = False, .RedirectStandardOutput = True})
-            p.StandardOutput.ReadToEnd() : p.WaitForExit()
+            Process.Start(New ProcessStartInfo("bash", "../../../../../stubs/start-standin.sh " & StandinDir) With {.UseShellExecute = False}).WaitForExit()
         End If
         If M.ConnectedID(0) <> 1 Then
             M.CommonClass.CANPortName = Path.Combine(StandinDir, "com")
