@@ -300,7 +300,7 @@ Partial Public Class EditorMain
         EditorVersion = ConvertVerTxtToInt64(lblVersion.Text)
         '=== 表示中の ID・スクリプト行
         DispFixedID = 1 : gStepNo = 1 : ExSel = -1 : LastExSel = -1 : MonitorStop = True
-        LineNoFig = (DefineClass.MaxLineNo(DispFixedID - 1) - 1).ToString.Length
+        LineNoFig = (DefineClass.MaxLineNo(DispFixedID - 1) - 1).ToString.Length : Print_StartLine = 1 : Print_EndLine = DefineClass.MaxLineNo(DispFixedID - 1) - 1   ' 印刷範囲：全て
         ' スクリプト行の配置（最小サイズのフォームで 10 行、スクロールバーの左に収める）
         MainSizeBase = Me.Size
         ScrGbxBlankHeight = 25 : ScrPnlLocationBase = New Point(6, 16) : ScrPnlSizeBase = New Size(782, 30) : ScrPnlPitch = 30
@@ -308,7 +308,7 @@ Partial Public Class EditorMain
         ScrItemSize = {New Size(50, 24), New Size(152, 24), New Size(92, 24), New Size(92, 24), New Size(92, 24), New Size(92, 24), New Size(92, 24), New Size(92, 24)}
         ScrItemDefTxt = {"", "", "", "", "", "", "", ""}
         ScrItemFColr = {Color.Black, Color.Black, Color.Black, Color.Black, Color.Black, Color.Black, Color.Black, Color.Black}
-        ScrItemBColr = {Color.WhiteSmoke, Color.White, Color.White, Color.White, Color.White, Color.White, Color.White, Color.White}
+        ScrItemBColr = {Color.WhiteSmoke, Color.White, Color.White, Color.White, Color.White, Color.White, Color.White, Color.White} : BK_SELECT_COLOR = Color.LightSteelBlue
         StepPanel = New Panel() {} : StepLabel = New TextBox()() {} : ls_Table = New Integer()() {}
         DefineClass.DispLines = 0 : FormInit = True
         AddHandler Me.Resize, AddressOf EditorMain_Resize
@@ -324,6 +324,8 @@ Partial Public Class EditorMain
         ScriptTollTip()
         IndicateIDLabel()
         SelLamp(DispFixedID)
+        ' 表示中の ID・スクリプトをアンドゥバッファへ読み込む
+        UndoBuffLoad()
         MonitorDisp(False) : IODisp(False) : ProgramStatusDisp(False)
     End Sub
 

@@ -2978,207 +2978,207 @@ Partial Public Class EditorMain
     Public MotorParamPrint As Boolean
     Public ParamSeparator_ As String
     Public ParamTtlSpacer_ As String
-    Public FixedPrmTitle___J As String
-    Public FixedPrmModel___J As String
-    Public FixedPrmSeril___J As String
-    Public FixedPrmFVers___J As String
-    Public FixedPrmEVers___J As String
-    Public FixedPrmMtTyp___J As String
-    Public FixedPrmMtVol___J As String
-    Public FixedPrmMtMod___J As String
-    Public FixedPrmMtFbk___J As String
-    Public FixedPrmMCuDr___J As String
-    Public FixedPrmMCuRs___J As String
-    Public FixedPrmMCuMx___J As String
-    Public FixedPrmPCuMx___J As String
-    Public FixedPrmPCuTm___J As String
-    Public FixedPrmMDvid___J As String
-    Public FixedPrmEDvid___J As String
-    Public FixedPrmTitle___E As String
-    Public FixedPrmModel___E As String
-    Public FixedPrmSeril___E As String
-    Public FixedPrmFVers___E As String
-    Public FixedPrmEVers___E As String
-    Public FixedPrmMtTyp___E As String
-    Public FixedPrmMtVol___E As String
-    Public FixedPrmMtMod___E As String
-    Public FixedPrmMtFbk___E As String
-    Public FixedPrmMCuDr___E As String
-    Public FixedPrmMCuRs___E As String
-    Public FixedPrmMCuMx___E As String
-    Public FixedPrmPCuMx___E As String
-    Public FixedPrmPCuTm___E As String
-    Public FixedPrmMDvid___E As String
-    Public FixedPrmEDvid___E As String
-    Public BasicPrmTitle___J As String
-    Public BasicPrmExtCmTl_J As String
-    Public BasicPrmRespM___J As String
-    Public BasicPrmEStpM___J As String
-    Public BasicPrmEStpS___J As String
-    Public BasicPrmEMtCm___J As String
-    Public BasicPrmEIOCm___J As String
-    Public BasicPrmErSetTl_J As String
-    Public BasicPrmEFStp___J As String
-    Public BasicPrmEFSIO___J As String
-    Public BasicPrmIORst___J As String
-    Public BasicPrmIONo____J As String
-    Public BasicPrmIOLg____J As String
-    Public BasicPrmErTmp___J As String
-    Public BasicPrmErMtr___J As String
-    Public BasicPrmErOT____J As String
-    Public BasicPrmErVol___J As String
-    Public BasicPrmErScr___J As String
-    Public BasicPrmOvrTr___J As String
-    Public BasicPrmOvrTM___J As String
-    Public BasicPrmOvrTP___J As String
-    Public BasicPrmOvrTMNo_J As String
-    Public BasicPrmOvrTPNo_J As String
-    Public BasicPrmScrStTl_J As String
-    Public BasicPrmAutSt___J As String
-    Public BasicPrmEnScT___J As String
-    Public BasicPrmEnScSet_J As String
-    Public BasicPrmStdIOTl_J As String
-    Public BasicPrmIOSetTl_J As String
-    Public BasicPrmIO0_____J As String
-    Public BasicPrmIO1_____J As String
-    Public BasicPrmIO2_____J As String
-    Public BasicPrmIO3_____J As String
-    Public BasicPrmADSetTl_J As String
-    Public BasicPrmAD0_____J As String
-    Public BasicPrmAD1_____J As String
-    Public BasicPrmAD2_____J As String
-    Public BasicPrmAD3_____J As String
-    Public BasicPrmExpIOTl_J As String
-    Public BasicPrmExBk1___J As String
-    Public BasicPrmExBk2___J As String
-    Public BasicPrmExBk3___J As String
-    Public BasicPrmExBk4___J As String
-    Public BasicPrmTitle___E As String
-    Public BasicPrmExtCmTl_E As String
-    Public BasicPrmRespM___E As String
-    Public BasicPrmEStpM___E As String
-    Public BasicPrmEStpS___E As String
-    Public BasicPrmEMtCm___E As String
-    Public BasicPrmEIOCm___E As String
-    Public BasicPrmErSetTl_E As String
-    Public BasicPrmEFStp___E As String
-    Public BasicPrmEFSIO___E As String
-    Public BasicPrmIORst___E As String
-    Public BasicPrmIONo____E As String
-    Public BasicPrmIOLg____E As String
-    Public BasicPrmErTmp___E As String
-    Public BasicPrmErMtr___E As String
-    Public BasicPrmErOT____E As String
-    Public BasicPrmErVol___E As String
-    Public BasicPrmErScr___E As String
-    Public BasicPrmOvrTr___E As String
-    Public BasicPrmOvrTM___E As String
-    Public BasicPrmOvrTP___E As String
-    Public BasicPrmOvrTMNo_E As String
-    Public BasicPrmOvrTPNo_E As String
-    Public BasicPrmScrStTl_E As String
-    Public BasicPrmAutSt___E As String
-    Public BasicPrmEnScT___E As String
-    Public BasicPrmEnScSet_E As String
-    Public BasicPrmStdIOTl_E As String
-    Public BasicPrmIOSetTl_E As String
-    Public BasicPrmIO0_____E As String
-    Public BasicPrmIO1_____E As String
-    Public BasicPrmIO2_____E As String
-    Public BasicPrmIO3_____E As String
-    Public BasicPrmADSetTl_E As String
-    Public BasicPrmAD0_____E As String
-    Public BasicPrmAD1_____E As String
-    Public BasicPrmAD2_____E As String
-    Public BasicPrmAD3_____E As String
-    Public BasicPrmExpIOTl_E As String
-    Public BasicPrmExBk1___E As String
-    Public BasicPrmExBk2___E As String
-    Public BasicPrmExBk3___E As String
-    Public BasicPrmExBk4___E As String
-    Public MotorPrmTitle___J As String
-    Public MotorPrmSetupTl_J As String
-    Public MotorPrmMxCur___J As String
-    Public MotorPrmCurDn___J As String
-    Public MotorPrmSwThr___J As String
-    Public MotorPrmMxVel___J As String
-    Public MotorPrmCurCERA_J As String
-    Public MotorPrmCurCERB_J As String
-    Public MotorPrmCurCEDS_J As String
-    Public MotorPrmCurOC___J As String
-    Public MotorPrmIGain___J As String
-    Public MotorPrmDGain___J As String
-    Public MotorPrmInpos___J As String
-    Public MotorPrmADCel___J As String
-    Public MotorPrmStVel___J As String
-    Public MotorPrmPGain___J As String
-    Public MotorPrmGain____J As String
-    Public MotorPrmPunch___J As String
-    Public MotorPrmCont____J As String
-    Public MotorPrmLmtPl___J As String
-    Public MotorPrmLmtMn___J As String
-    Public MotorPrmPlsDv___J As String
-    Public MotorPrmRoTat___J As String
-    Public MotorPrmRotWs___J As String
-    Public MotorPrmErSetTl_J As String
-    Public MotorPrmErEncTm_J As String
-    Public MotorPrmErMgn___J As String
-    Public MotorPrmErTemp__J As String
-    Public MotorPrmErVol___J As String
-    Public MotorPrmErCur___J As String
-    Public MotorPrmTitle___E As String
-    Public MotorPrmSetupTl_E As String
-    Public MotorPrmMxCur___E As String
-    Public MotorPrmCurDn___E As String
-    Public MotorPrmSwThr___E As String
-    Public MotorPrmMxVel___E As String
-    Public MotorPrmCurCERA_E As String
-    Public MotorPrmCurCERB_E As String
-    Public MotorPrmCurCEDS_E As String
-    Public MotorPrmCurOC___E As String
-    Public MotorPrmIGain___E As String
-    Public MotorPrmDGain___E As String
-    Public MotorPrmInpos___E As String
-    Public MotorPrmADCel___E As String
-    Public MotorPrmStVel___E As String
-    Public MotorPrmPGain___E As String
-    Public MotorPrmGain____E As String
-    Public MotorPrmPunch___E As String
-    Public MotorPrmCont____E As String
-    Public MotorPrmLmtPl___E As String
-    Public MotorPrmLmtMn___E As String
-    Public MotorPrmPlsDv___E As String
-    Public MotorPrmRoTat___E As String
-    Public MotorPrmRotWs___E As String
-    Public MotorPrmErSetTl_E As String
-    Public MotorPrmErEncTm_E As String
-    Public MotorPrmErMgn___E As String
-    Public MotorPrmErTemp__E As String
-    Public MotorPrmErVol___E As String
-    Public MotorPrmErCur___E As String
-    Public stHi___ As String
-    Public stLo___ As String
-    Public stMtr___J As String
-    Public stEnc___J As String
-    Public stCW____J() As String
-    Public stDsEn__J() As String
-    Public stMtr___E As String
-    Public stEnc___E As String
-    Public stCW____E() As String
-    Public stDsEn__E() As String
-    Public uMTVolt As String
-    Public umsTime As String
-    Public uPLen__ As String
-    Public uPercnt As String
-    Public uPPS___ As String
-    Public uPPSPS_ As String
-    Public uVolt__ As String
-    Public uPGain_ As String
-    Public uIGain_ As String
-    Public uDGain_ As String
-    Public uCDgree_J As String
-    Public uCDgree_E As String
-    Public uPunch_ As String
+    Public FixedPrmTitle___J As String = "固定設定 ID:_ "
+    Public FixedPrmModel___J As String = "形番 : "
+    Public FixedPrmSeril___J As String = "シリアル : "
+    Public FixedPrmFVers___J As String = "ファームバージョン : "
+    Public FixedPrmEVers___J As String = "適応エディタバージョン : "
+    Public FixedPrmMtTyp___J As String = "適応モータ 種類 : "
+    Public FixedPrmMtVol___J As String = "適応モータ 電圧 : "
+    Public FixedPrmMtMod___J As String = "モータ制御種別 モード : "
+    Public FixedPrmMtFbk___J As String = "モータ制御種別 フィードバック : "
+    Public FixedPrmMCuDr___J As String = "モータ電流 ドライバ最大 : "
+    Public FixedPrmMCuRs___J As String = "モータ電流 モータ最大 : "
+    Public FixedPrmMCuMx___J As String = "モータ電流 実電流変換 : "
+    Public FixedPrmPCuMx___J As String = "モータ瞬時電流 許容最大 : "
+    Public FixedPrmPCuTm___J As String = "モータ瞬時電流 許容時間 : "
+    Public FixedPrmMDvid___J As String = "モータエンコーダ モータパルス数 : "
+    Public FixedPrmEDvid___J As String = "モータエンコーダ エンコーダパルス数 : "
+    Public FixedPrmTitle___E As String = "Fixed Setup ID:_ "
+    Public FixedPrmModel___E As String = "Model No. : "
+    Public FixedPrmSeril___E As String = "Serial : "
+    Public FixedPrmFVers___E As String = "Firmware Version : "
+    Public FixedPrmEVers___E As String = "Compatible Editor Version : "
+    Public FixedPrmMtTyp___E As String = "Support Motor Type : "
+    Public FixedPrmMtVol___E As String = "Support Motor Voltage : "
+    Public FixedPrmMtMod___E As String = "Motor Control Type Mode : "
+    Public FixedPrmMtFbk___E As String = "Motor Control Type Feedback : "
+    Public FixedPrmMCuDr___E As String = "Motor Current Driver Max. : "
+    Public FixedPrmMCuRs___E As String = "Motor Current Motor Max. : "
+    Public FixedPrmMCuMx___E As String = "Motor Current Convert Actual Current : "
+    Public FixedPrmPCuMx___E As String = "Motor Peak Current Max.Allowable : "
+    Public FixedPrmPCuTm___E As String = "Motor Peak Current Allowable Time : "
+    Public FixedPrmMDvid___E As String = "Motor Encoder Motor Pulse : "
+    Public FixedPrmEDvid___E As String = "Motor Encoder Encoder Pulse : "
+    Public BasicPrmTitle___J As String = "基本設定 ID:_ "
+    Public BasicPrmExtCmTl_J As String = "外部コマンド設定"
+    Public BasicPrmRespM___J As String = "レスポンス : "
+    Public BasicPrmEStpM___J As String = "停止モード受付 モータ : "
+    Public BasicPrmEStpS___J As String = "停止モード受付 スクリプト : "
+    Public BasicPrmEMtCm___J As String = "モータ動作コマンド : "
+    Public BasicPrmEIOCm___J As String = "I/O操作コマンド : "
+    Public BasicPrmErSetTl_J As String = "エラー設定"
+    Public BasicPrmEFStp___J As String = "強制停止受付モード : "
+    Public BasicPrmEFSIO___J As String = "強制停止 I/O : "
+    Public BasicPrmIORst___J As String = "I/Oリセット時動作 : "
+    Public BasicPrmIONo____J As String = "強制停止 I/O No. : "
+    Public BasicPrmIOLg____J As String = "I/O 設定 : "
+    Public BasicPrmErTmp___J As String = "エラー時動作 温度 : "
+    Public BasicPrmErMtr___J As String = "エラー時動作 モータ : "
+    Public BasicPrmErOT____J As String = "エラー時動作 OT : "
+    Public BasicPrmErVol___J As String = "エラー時動作 電圧 : "
+    Public BasicPrmErScr___J As String = "エラー処理スクリプト番号 : "
+    Public BasicPrmOvrTr___J As String = "オーバートラベル : "
+    Public BasicPrmOvrTM___J As String = "オーバートラベル マイナス方向 : "
+    Public BasicPrmOvrTP___J As String = "オーバートラベル プラス方向 : "
+    Public BasicPrmOvrTMNo_J As String = "マイナス方向 I/O No. : "
+    Public BasicPrmOvrTPNo_J As String = "プラス方向 I/O No. : "
+    Public BasicPrmScrStTl_J As String = "スクリプト動作設定"
+    Public BasicPrmAutSt___J As String = "自動起動 : "
+    Public BasicPrmEnScT___J As String = "1 2 3 4 5 6 7 8   ポイントGo"
+    Public BasicPrmEnScSet_J As String = "有効動作"
+    Public BasicPrmStdIOTl_J As String = "標準I/O設定"
+    Public BasicPrmIOSetTl_J As String = "I/O 設定"
+    Public BasicPrmIO0_____J As String = "I/O 0 : "
+    Public BasicPrmIO1_____J As String = "I/O 1 : "
+    Public BasicPrmIO2_____J As String = "I/O 2 : "
+    Public BasicPrmIO3_____J As String = "I/O 3 : "
+    Public BasicPrmADSetTl_J As String = "AD 設定"
+    Public BasicPrmAD0_____J As String = "AD 0 : "
+    Public BasicPrmAD1_____J As String = "AD 1 : "
+    Public BasicPrmAD2_____J As String = "AD 2 : "
+    Public BasicPrmAD3_____J As String = "AD 3 : "
+    Public BasicPrmExpIOTl_J As String = "MS拡張I/O"
+    Public BasicPrmExBk1___J As String = "BANK1 : "
+    Public BasicPrmExBk2___J As String = "BANK2 : "
+    Public BasicPrmExBk3___J As String = "BANK3 : "
+    Public BasicPrmExBk4___J As String = "BANK4 : "
+    Public BasicPrmTitle___E As String = "Basic Setup ID:_ "
+    Public BasicPrmExtCmTl_E As String = "Command Input Setting"
+    Public BasicPrmRespM___E As String = "Response : "
+    Public BasicPrmEStpM___E As String = "Accept Stop Mode Motor : "
+    Public BasicPrmEStpS___E As String = "Accept Stop Mode Script : "
+    Public BasicPrmEMtCm___E As String = "Motor Command : "
+    Public BasicPrmEIOCm___E As String = "Input Signal : "
+    Public BasicPrmErSetTl_E As String = "Error Setting"
+    Public BasicPrmEFStp___E As String = "Accept Forced Outage : "
+    Public BasicPrmEFSIO___E As String = "Forced Outage I/O : "
+    Public BasicPrmIORst___E As String = "Action of I/O Reset : "
+    Public BasicPrmIONo____E As String = "Forced Outage I/O No. : "
+    Public BasicPrmIOLg____E As String = "I/O Setting : "
+    Public BasicPrmErTmp___E As String = "Error Action Temperature : "
+    Public BasicPrmErMtr___E As String = "Error Action Motor : "
+    Public BasicPrmErOT____E As String = "Error Action OT : "
+    Public BasicPrmErVol___E As String = "Error Action Voltage : "
+    Public BasicPrmErScr___E As String = "Error Service Script No. : "
+    Public BasicPrmOvrTr___E As String = "Over Travel : "
+    Public BasicPrmOvrTM___E As String = "Over Travel Minus Direction : "
+    Public BasicPrmOvrTP___E As String = "Over Travel Plus Direction : "
+    Public BasicPrmOvrTMNo_E As String = "Minus Direction I/O No. : "
+    Public BasicPrmOvrTPNo_E As String = "Plus Direction I/O No. : "
+    Public BasicPrmScrStTl_E As String = "Script Setting"
+    Public BasicPrmAutSt___E As String = "Automatic Run : "
+    Public BasicPrmEnScT___E As String = "1 2 3 4 5 6 7 8   Point Go"
+    Public BasicPrmEnScSet_E As String = "Program Enable to Run"
+    Public BasicPrmStdIOTl_E As String = "Standard I/O Setting"
+    Public BasicPrmIOSetTl_E As String = "I/O Setting"
+    Public BasicPrmIO0_____E As String = "I/O 0 : "
+    Public BasicPrmIO1_____E As String = "I/O 1 : "
+    Public BasicPrmIO2_____E As String = "I/O 2 : "
+    Public BasicPrmIO3_____E As String = "I/O 3 : "
+    Public BasicPrmADSetTl_E As String = "AD Setting"
+    Public BasicPrmAD0_____E As String = "AD 0 : "
+    Public BasicPrmAD1_____E As String = "AD 1 : "
+    Public BasicPrmAD2_____E As String = "AD 2 : "
+    Public BasicPrmAD3_____E As String = "AD 3 : "
+    Public BasicPrmExpIOTl_E As String = "MS Extended I/O"
+    Public BasicPrmExBk1___E As String = "BANK1 : "
+    Public BasicPrmExBk2___E As String = "BANK2 : "
+    Public BasicPrmExBk3___E As String = "BANK3 : "
+    Public BasicPrmExBk4___E As String = "BANK4 : "
+    Public MotorPrmTitle___J As String = "モータ初期設定 ID:_ "
+    Public MotorPrmSetupTl_J As String = "設定パラメータ"
+    Public MotorPrmMxCur___J As String = "モータ最大電流 : "
+    Public MotorPrmCurDn___J As String = "オート・カレント・ダウン : "
+    Public MotorPrmSwThr___J As String = "制御切り替え : "
+    Public MotorPrmMxVel___J As String = "モータ最大速度 : "
+    Public MotorPrmCurCERA_J As String = "逆起係数Ａ : "
+    Public MotorPrmCurCERB_J As String = "逆起係数Ｂ : "
+    Public MotorPrmCurCEDS_J As String = "逆起変化速度 : "
+    Public MotorPrmCurOC___J As String = "ＯＣ : "
+    Public MotorPrmIGain___J As String = "積分（I）ゲイン : "
+    Public MotorPrmDGain___J As String = "微分（D）ゲイン : "
+    Public MotorPrmInpos___J As String = "インポジション : "
+    Public MotorPrmADCel___J As String = "加減速レート(加速，減速) : "
+    Public MotorPrmStVel___J As String = "初期起動速度 : "
+    Public MotorPrmPGain___J As String = "比例（P）ゲイン : "
+    Public MotorPrmGain____J As String = "ゲイン : "
+    Public MotorPrmPunch___J As String = "パンチ : "
+    Public MotorPrmCont____J As String = "連続補正 : "
+    Public MotorPrmLmtPl___J As String = "ソフトウェアリミット（ﾌﾟﾗｽ方向） : "
+    Public MotorPrmLmtMn___J As String = "ソフトウェアリミット（ﾏｲﾅｽ方向） : "
+    Public MotorPrmPlsDv___J As String = "パルス分割数 : "
+    Public MotorPrmRoTat___J As String = "モータ回転"
+    Public MotorPrmRotWs___J As String = "回転方向 : "
+    Public MotorPrmErSetTl_J As String = "エラー設定"
+    Public MotorPrmErEncTm_J As String = "エンコーダ非動作時間 : "
+    Public MotorPrmErMgn___J As String = "許容誤差 : "
+    Public MotorPrmErTemp__J As String = "温度リミット 最大温度 : "
+    Public MotorPrmErVol___J As String = "電圧リミット : "
+    Public MotorPrmErCur___J As String = "電流リミット : "
+    Public MotorPrmTitle___E As String = "Motor Initial Setup ID:_ "
+    Public MotorPrmSetupTl_E As String = "Setting Parameter"
+    Public MotorPrmMxCur___E As String = "Motor Maximum Current : "
+    Public MotorPrmCurDn___E As String = "Automatic Current Down : "
+    Public MotorPrmSwThr___E As String = "Switch Control : "
+    Public MotorPrmMxVel___E As String = "Motor Maximum Speed : "
+    Public MotorPrmCurCERA_E As String = "Counter EMF Coef A : "
+    Public MotorPrmCurCERB_E As String = "Counter EMF Coef B : "
+    Public MotorPrmCurCEDS_E As String = "Differential Speed : "
+    Public MotorPrmCurOC___E As String = "OC(Over Current) : "
+    Public MotorPrmIGain___E As String = "Integral Gain : "
+    Public MotorPrmDGain___E As String = "Differential Gain : "
+    Public MotorPrmInpos___E As String = "Inposition : "
+    Public MotorPrmADCel___E As String = "Acceleration, Deceleration : "
+    Public MotorPrmStVel___E As String = "Starting Speed : "
+    Public MotorPrmPGain___E As String = "Proportional Gain : "
+    Public MotorPrmGain____E As String = "Gain : "
+    Public MotorPrmPunch___E As String = "Punch : "
+    Public MotorPrmCont____E As String = "Continuous Correction : "
+    Public MotorPrmLmtPl___E As String = "Software Limit (Plus) : "
+    Public MotorPrmLmtMn___E As String = "Software Limit (Minus) : "
+    Public MotorPrmPlsDv___E As String = "Dividing No. : "
+    Public MotorPrmRoTat___E As String = "Motor Rotate"
+    Public MotorPrmRotWs___E As String = "Rotate Direction : "
+    Public MotorPrmErSetTl_E As String = "Error Setting"
+    Public MotorPrmErEncTm_E As String = "Encoder non-work time : "
+    Public MotorPrmErMgn___E As String = "Tolerances pulse : "
+    Public MotorPrmErTemp__E As String = "Temperature Limit Maximum : "
+    Public MotorPrmErVol___E As String = "Voltage Limit : "
+    Public MotorPrmErCur___E As String = "Current Limit : "
+    Public stHi___ As String = "Hi."
+    Public stLo___ As String = "Lo."
+    Public stMtr___J As String = "モータ"
+    Public stEnc___J As String = "エンコーダ"
+    Public stCW____J() As String = {"正転", "反転"}
+    Public stDsEn__J() As String = {"無効", "有効"}
+    Public stMtr___E As String = "Motor"
+    Public stEnc___E As String = "Encoder"
+    Public stCW____E() As String = {"Normal", "Reverse"}
+    Public stDsEn__E() As String = {"Disable", "Enable"}
+    Public uMTVolt As String = "(x0.1)V"
+    Public umsTime As String = "ms"
+    Public uPLen__ As String = PULSE_UNIT_STR
+    Public uPercnt As String = "%"
+    Public uPPS___ As String = "(×10)pps"
+    Public uPPSPS_ As String = "(×10)pps/s"
+    Public uVolt__ As String = "V"
+    Public uPGain_ As String = "(/1000)"
+    Public uIGain_ As String = "(/100)"
+    Public uDGain_ As String = "(/100)"
+    Public uCDgree_J As String = "℃"
+    Public uCDgree_E As String = "cent."
+    Public uPunch_ As String = "(/10)%"
     Public PointData(,,) As Integer
     Public OrgPointData(,,) As Integer
     Public PointModifyFlag() As Integer

@@ -3,8 +3,8 @@
 ' §2-§4 ([PROPOSED] layouts where the program's code does not decide). Every reply is computed from
 ' the frames received and the state each unit holds; nothing is canned.
 ' Usage: mono Standin.exe <pty> <ID>=<MODEL>[:<firm 10 hex>[:<editor 10 hex>]] ...
-' Standard input: "off N" = unit N stops answering (power off), "on N" = power on again (a pending ID
-' change takes effect then).
+' Standard input: "off N" = unit N stops answering (power off), "on N" = power on again (settings come
+' back from ROM: only those committed with 0F/1F/2F survive, and an ID change committed with 1F takes effect).
 Imports System.IO
 Imports System.Threading
 
@@ -12,7 +12,7 @@ Module Standin
     Class Unit
         Public ID, PendingID, Model As Integer
         Public Powered As Boolean = True
-        Public Blocks(&H2F)() As Byte                       ' 設定ブロック 01～2F（各 5 バイト）
+        Public Blocks(&H2F)(), Rom(&H2F)() As Byte          ' 設定ブロック 01～2F（各 5 バイト）の RAM と ROM
         Public Locked(2) As Boolean, LockCode(2) As Integer ' 0 基本 / 1 モータ / 2 プログラム
         Public Script(8, 255)() As Byte                     ' スクリプト 1～8、行 1～255（6 バイト）
         Public PtSpd(2047), PtPos(2047) As Integer
@@ -55,6 +55,7 @@ Module Standin
             u.Blocks(&H25) = {0, 100, 0, 0, 0}
             For s As Integer = 1 To 8 : For l As Integer = 1 To 255 : u.Script(s, l) = {255, 255, 255, 255, 255, 255} : Next : Next
             u.PendingID = u.ID
+            u.Rom = u.Blocks.Select(Function(b) b?.ToArray()).ToArray()
             Units.Add(u)
         Next
         Dim InS As New FileStream(args(0), FileMode.Open, FileAccess.Read, FileShare.ReadWrite, 1)
@@ -87,7 +88,7 @@ Module Standin
             SyncLock Lk
                 For Each u As Unit In Units.Where(Function(x) x.ID = CInt(p(1)))
                     u.Powered = (p(0) = "on")
-                    If u.Powered Then u.ID = u.PendingID : u.Blocks(&H10)(0) = CByte(u.ID)
+                    If u.Powered Then u.Blocks = u.Rom.Select(Function(b) b?.ToArray()).ToArray() : u.ID = u.Blocks(&H10)(0) : u.PendingID = u.ID ' 電源投入：ROM から
                 Next
             End SyncLock
         Loop
@@ -182,6 +183,7 @@ Module Standin
             Select Case l(0)
                 Case &H63, &H66 : Move(u, (CInt(l(1)) << 8) Or l(2), S24(l, 3), l(0) = &H66)
                 Case &H79 : u.WaitUntil = DateTime.Now.AddMilliseconds((CInt(l(1)) << 8) Or l(2))
+                Case &H80 : u.Reg(l(1) And 15) = If(l(2) = &HFF, S24(l, 3), u.Reg(l(2) And 15))   ' 代入（代入先, 代入元 / FF = 値）
                 Case &H7F, &HFF, 0 : u.ScrSt = 0 : u.ScrNo = 0 : u.ScrLine = 0
             End Select
         Loop
@@ -211,7 +213,10 @@ Module Standin
         End If
         u.PendCount = 0
         Select Case cmd
-            Case &HF, &H1F, &H2F, &H3F                        ' ROM 書き込み（状態は RAM と同じ）
+            Case &HF, &H1F, &H2F                              ' ROM 書き込み：その領域の RAM を ROM へ（ID 変更は 1F で確定）
+                For c As Integer = Math.Max(1, cmd - &HF) To cmd - 1 : u.Rom(c) = u.Blocks(c).ToArray() : Next
+                If cmd = &H1F Then u.Rom(&H10)(0) = CByte(u.PendingID)
+            Case &H3F                                         ' スクリプト・ポイントの ROM 書き込み（RAM のみ保持）
             Case &H1E, &H2E, &H3E                             ' ロック / アンロック
                 Dim a As Integer = (cmd >> 4) - 1, code As Integer = (p4 << 8) Or p5
                 If p3 = 0 Then u.Locked(a) = True : u.LockCode(a) = code

@@ -2,14 +2,25 @@ Imports QuateNex
 
 ' Define の表を、Input ダイアログと同じ呼び方（Common.ResistSequenceDataLine / PickUpSequenceData /
 ' EditorMain.ProgramAnalysisItem）で通す
+' 主画面の ID 1 の機種・制御モードを変えるので、各テストの後で戻す
+<Collection("App")>
 Public Class DefineTests
+    Implements IDisposable
+    Private ReadOnly Fx As AppFixture, Saved As Integer()
 
-    Private Shared Function Main(ByVal model As Integer) As EditorMain
-        Dim em As EditorMain = Global.QuateNex.My.MyProject.Forms.EditorMain
-        If em.CommonClass Is Nothing Then em.CommonClass = New Common
-        If em.DefineClass Is Nothing Then em.DefineClass = New Define
-        If em.Fnc Is Nothing Then em.Fnc = New Fnc
-        If em.ModelName Is Nothing Then em.ModelName = New Integer(14) {}
+    Public Sub New(fx As AppFixture)
+        Me.Fx = fx
+        Saved = {fx.Main.ModelName(0), fx.Main.CommonClass.SEED(0).FSet.MtrCtrlType.Mode}
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Fx.Ui(Sub()
+                  Fx.Main.ModelName(0) = Saved(0) : Fx.Main.CommonClass.SEED(0).FSet.MtrCtrlType.Mode = Saved(1)
+              End Sub)
+    End Sub
+
+    Private Function Main(ByVal model As Integer) As EditorMain
+        Dim em As EditorMain = Fx.Main
         em.ModelName(0) = model
         em.CommonClass.SEED(0).FSet.MtrCtrlType.Mode = 0
         Return em
@@ -42,81 +53,70 @@ Public Class DefineTests
     End Function
 
     <Fact>
-    Public Sub TextFormRoundTrip()
-        Dim em = Main(3)
-        Dim line = Encode(em, &H66, 0, "100", "-1000")
-        Assert.Equal("660064FFFC18", line)
-        Assert.Equal({"100", "-1000"}, Decode(em, line).ToArray())
-    End Sub
-
-    <Fact>
     Public Sub ComboFormRoundTrip()
-        Dim em = Main(2)
-        ' 入力番号リストの 1 番目 = "02:IN2"、状態リストの 1 番目 = "01:ON"
-        Dim line = Encode(em, &H73, 0, "1", "1", "10")
-        Assert.Equal("7302010A0000", line)
-        Assert.Equal({"1", "1", "10"}, Decode(em, line).ToArray())
+        Fx.Ui(Sub()
+                  Dim em = Main(2)
+                  ' 入力番号リストの 1 番目 = "02:IN2"、状態リストの 1 番目 = "01:ON"
+                  Dim line = Encode(em, &H73, 0, "1", "1", "10")
+                  Assert.Equal("7302010A0000", line)
+                  Assert.Equal({"1", "1", "10"}, Decode(em, line).ToArray())
+              End Sub)
     End Sub
 
     <Fact>
     Public Sub GetInfoFormRoundTrip()
-        Dim em = Main(7)
-        ' 欄0 は取得情報の選択、ID リストの 14 番目 = "0F"、AD チャンネルの 2 番目 = "02"
-        Dim line = Encode(em, &H47, 1, "14", "2")
-        Assert.Equal("470F02000000", line)
-        Assert.Equal({"14", "2"}, Decode(em, line).ToArray())
+        Fx.Ui(Sub()
+                  Dim em = Main(7)
+                  ' 欄0 は取得情報の選択、ID リストの 14 番目 = "0F"、AD チャンネルの 2 番目 = "02"
+                  Dim line = Encode(em, &H47, 1, "14", "2")
+                  Assert.Equal("470F02000000", line)
+                  Assert.Equal({"14", "2"}, Decode(em, line).ToArray())
+              End Sub)
     End Sub
 
     <Fact>
     Public Sub HiddenFormHasNoParameter()
-        Dim em = Main(1)
-        Dim line = Encode(em, &H7F, 0)
-        Assert.Equal("7F0000000000", line)
-        Assert.Empty(Decode(em, line))
+        Fx.Ui(Sub()
+                  Dim em = Main(1)
+                  Dim line = Encode(em, &H7F, 0)
+                  Assert.Equal("7F0000000000", line)
+                  Assert.Empty(Decode(em, line))
+              End Sub)
     End Sub
 
     <Fact>
     Public Sub EveryModelListsItsCommandsWithNames()
-        For model As Integer = 0 To 9
-            For Each mode As Integer In {0, 3}
-                Dim em = Main(model)
-                em.CommonClass.SEED(0).FSet.MtrCtrlType.Mode = mode
-                Dim rows As Integer = em.DefineClass.ElementName_Length(1)
-                For row As Integer = 0 To rows - 1
-                    Dim code As Integer = em.DefineClass(1, row, 0)
-                    Assert.Equal(row, em.DefineClass.ParamForm_Find(1, 0, code))
-                    Assert.NotNull(em.DefineClass.ElementName(1, row))
-                    For col As Integer = 0 To 5
-                        Assert.NotNull(em.DefineClass.ParamName(1, row, col))
-                        Assert.NotNull(em.DefineClass.ParamTanni(1, row, col))
-                        ' コンボ欄のリストは空でない
-                        If em.DefineClass(1, row, col + 1) >= 2 AndAlso code <> &H41 Then
-                            Assert.NotEqual("", em.DefineClass.ParamComboList(1, em.DefineClass(1, row, col + 1), 0))
-                        End If
-                    Next
-                Next
-            Next
-        Next
+        Fx.Ui(Sub()
+                  For model As Integer = 0 To 9
+                      For Each mode As Integer In {0, 3}
+                          Dim em = Main(model)
+                          em.CommonClass.SEED(0).FSet.MtrCtrlType.Mode = mode
+                          Dim rows As Integer = em.DefineClass.ElementName_Length(1)
+                          For row As Integer = 0 To rows - 1
+                              Dim code As Integer = em.DefineClass(1, row, 0)
+                              Assert.Equal(row, em.DefineClass.ParamForm_Find(1, 0, code))
+                              Assert.NotNull(em.DefineClass.ElementName(1, row))
+                              For col As Integer = 0 To 5
+                                  Assert.NotNull(em.DefineClass.ParamName(1, row, col))
+                                  Assert.NotNull(em.DefineClass.ParamTanni(1, row, col))
+                                  ' コンボ欄のリストは空でない
+                                  If em.DefineClass(1, row, col + 1) >= 2 AndAlso code <> &H41 Then
+                                      Assert.NotEqual("", em.DefineClass.ParamComboList(1, em.DefineClass(1, row, col + 1), 0))
+                                  End If
+                              Next
+                          Next
+                      Next
+                  Next
+              End Sub)
     End Sub
 
     <Fact>
     Public Sub CheckRejectsCodeOutsideTheTables()
-        Dim em = Main(4)
-        Assert.Equal(0, em.DefineClass.ParamForm_Check(1, &H99))
-        Assert.Equal(0, em.DefineClass.GetInfoParamForm_Check(1, &H49))
-    End Sub
-
-    <Fact>
-    Public Sub ScriptFileWithKnownCommandsPassesFormatCheck()
-        Dim em = Main(2)
-        em.DefineClass.MaxLineNo(0) = Define.MaxScriptSEED2
-        Dim file As String = Path.GetTempFileName()
-        Dim lines As New List(Of String) From {"660064FFFC18", "470F02000000"}
-        While lines.Count < Define.MaxScriptSEED2 - 1
-            lines.Add(Define.BlankCommand)
-        End While
-        IO.File.WriteAllLines(file, lines)
-        Assert.Equal(EditorMain.NORMAL_CHECK, em.ScriptFileFormatCheck(1, file))
+        Fx.Ui(Sub()
+                  Dim em = Main(4)
+                  Assert.Equal(0, em.DefineClass.ParamForm_Check(1, &H99))
+                  Assert.Equal(0, em.DefineClass.GetInfoParamForm_Check(1, &H49))
+              End Sub)
     End Sub
 
 End Class

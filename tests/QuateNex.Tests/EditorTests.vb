@@ -1,67 +1,14 @@
-Imports System.Threading
 Imports QuateNex
 
-''' <summary>
-''' 主画面を専用の UI スレッドで起動する（既定インスタンスはスレッド毎なので、操作は全てこのスレッドで行う）
-''' </summary>
-Public Class EditorFixture
-    Implements IDisposable
-    Public Main As EditorMain
-    Private Failure As Exception
-
-    Public Sub New()
-        Dim ready As New ManualResetEvent(False)
-        Dim ui As New Thread(Sub()
-                                 Try
-                                     AddHandler Application.ThreadException, Sub(o, ev) If Failure Is Nothing Then Failure = ev.Exception
-                                     Main = Global.QuateNex.My.MyProject.Forms.EditorMain
-                                     AddHandler Main.Shown, Sub() ready.Set()
-                                     Application.Run(Main)
-                                 Catch ex As Exception
-                                     Failure = ex
-                                     ready.Set()
-                                 End Try
-                             End Sub)
-        ui.SetApartmentState(ApartmentState.STA)
-        ui.IsBackground = True
-        ui.Start()
-        ready.WaitOne(60000)
-        If Failure IsNot Nothing Then Throw New Exception("EditorMain start", Failure)
-    End Sub
-
-    Public Sub Ui(a As Action)
-        Main.Invoke(a)
-    End Sub
-
-    ''' <summary>次に開くメッセージボックスのボタン（caption）をタイマーで押す</summary>
-    Public Sub Press(caption As String)
-        Dim t As New System.Windows.Forms.Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms
-                                   If TypeOf f Is MessageBoxDlg AndAlso f.Visible Then
-                                       For Each c As Control In f.Controls
-                                           If TypeOf c Is Button AndAlso c.Text = caption Then t.Stop() : CType(c, Button).PerformClick() : Return
-                                       Next
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Main.Invoke(Sub() Main.Close())
-    End Sub
-End Class
-
+<Collection("App")>
 Public Class EditorTests
-    Implements IClassFixture(Of EditorFixture)
-    Private ReadOnly F As EditorFixture
+    Private ReadOnly F As AppFixture
     Private ReadOnly M As EditorMain
     Private Const L1 As String = "660064FFFC18"
     Private Const L2 As String = "7001F4000000"
     Private Const LBL As String = "774142434445"
 
-    Public Sub New(fx As EditorFixture)
+    Public Sub New(fx As AppFixture)
         F = fx
         M = fx.Main
     End Sub
@@ -82,20 +29,11 @@ Public Class EditorTests
     Public Sub EditLineThroughInputChange()
         F.Ui(Sub()
                  Setup({}, 0, 0)
-                 Dim t As New System.Windows.Forms.Timer With {.Interval = 100}
-                 AddHandler t.Tick, Sub()
-                                        For Each fm As Form In Application.OpenForms
-                                            If TypeOf fm Is Input AndAlso fm.Visible Then
-                                                t.Stop()
-                                                Dim dlg = CType(fm, Input)
-                                                dlg.DataBox2.SelectedIndex = M.DefineClass.ParamForm_Find(M.DispFixedID, 0, &H66)
-                                                dlg.DataBox3_1.Text = "100" : dlg.DataBox4_1.Text = "-1000"
-                                                dlg.btnCange.PerformClick()
-                                                Return
-                                            End If
-                                        Next
-                                    End Sub
-                 t.Start()
+                 F.OnForm(Of Input)(Sub(dlg)
+                                        dlg.DataBox2.SelectedIndex = M.DefineClass.ParamForm_Find(M.DispFixedID, 0, &H66)
+                                        dlg.DataBox3_1.Text = "100" : dlg.DataBox4_1.Text = "-1000"
+                                        dlg.btnCange.PerformClick()
+                                    End Sub)
                  M.ScriptStep_Click(M.StepPanel(1), Nothing)
                  Assert.Equal(L1, Ln(M.gStepNo + 1))
                  Assert.Equal("100", M.StepLabel(1)(2).Text)
@@ -194,6 +132,23 @@ Public Class EditorTests
                  Assert.NotEqual(0, M.ScriptFileRead(M.DispFixedID, CInt(M.nudScriptNo.Value), fn))
                  Assert.Equal(L1, Ln(1))
                  Assert.NotEqual("", M.tssCANStatus.Text)
+             End Sub)
+    End Sub
+    <Fact>
+    Public Sub MouseSelectedLinesAreCopied()
+        F.Ui(Sub()
+                 Setup({L1, L2, LBL, L1}, 0, 0)
+                 M.gStepNo = 1 : M.ProgramDisplay(M.DispFixedID, CInt(M.nudScriptNo.Value), 1, M.DefineClass.DispLines, M.StepProgramData, 0)
+                 ' 2 行目で押し、4 行目までドラッグして離す
+                 M.Panel1_MouseDown(M.StepLabel(1)(1), New MouseEventArgs(MouseButtons.Left, 1, 3, 3, 0))
+                 Cursor.Position = M.StepLabel(3)(1).PointToScreen(New System.Drawing.Point(3, 3))
+                 M.Panel1_MouseMove(M.StepLabel(1)(1), New MouseEventArgs(MouseButtons.Left, 0, 3, 63, 0))
+                 M.Panel1_MouseUp(M.StepLabel(1)(1), New MouseEventArgs(MouseButtons.Left, 0, 3, 63, 0))
+                 Assert.Equal(M.BK_SELECT_COLOR, M.StepLabel(2)(1).BackColor)
+                 Assert.NotEqual(M.BK_SELECT_COLOR, M.StepLabel(0)(1).BackColor)
+                 M.コピーTToolStripMenuItem.PerformClick()
+                 Assert.Equal(3, M.Cpy_Count)
+                 Assert.Equal({L2, LBL, L1}, M.ClipBoard.Take(3).ToArray())
              End Sub)
     End Sub
 End Class

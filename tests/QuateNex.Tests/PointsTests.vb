@@ -3,27 +3,18 @@ Imports QuateNex
 ''' <summary>
 ''' ポイント: 書き込み→読み戻し、ポイントGO/NEXT、一括読み取り→一括書き込み（スタンドインのユニット 1, 3 相手）
 ''' </summary>
+<Collection("App")>
 Public Class PointsTests
-    Implements IClassFixture(Of EditorFixture)
-    Private ReadOnly F As EditorFixture
+    Private ReadOnly F As AppFixture
     Private ReadOnly M As EditorMain
-    Private Shared StandinDir As String
 
-    Public Sub New(fx As EditorFixture)
+    Public Sub New(fx As AppFixture)
         F = fx
         M = fx.Main
     End Sub
 
-    ' スタンドイン（ユニット 1, 3）を起動して接続する
     Private Sub Connect()
-        If StandinDir Is Nothing Then
-            StandinDir = Path.Combine(Path.GetTempPath(), "qn-points-" & Process.GetCurrentProcess().Id)
-            Process.Start(New ProcessStartInfo("bash", "../../../../../stubs/start-standin.sh " & StandinDir) With {.UseShellExecute = False}).WaitForExit()
-        End If
-        If M.ConnectedID(0) <> 1 Then
-            M.CommonClass.CANPortName = Path.Combine(StandinDir, "com")
-            M.btnCANConnect.PerformClick()
-        End If
+        F.Connect()
         Assert.Equal(1, M.ConnectedID(0))
     End Sub
 

@@ -3,38 +3,14 @@ Imports QuateNex
 ''' <summary>
 ''' 設定（固定・基本・モータ初期設定、ファイル、パスワード、メモリ・ロック）。装置の代役のユニット 1 (MC1A3) を使う。
 ''' </summary>
+<Collection("App")>
 Public Class SettingsTests
-    Implements IClassFixture(Of OnlineFixture)
-    Private ReadOnly M As EditorMain
+    Private ReadOnly Fx As AppFixture, M As EditorMain
 
-    Public Sub New(fx As OnlineFixture)
-        M = fx.Main
+    Public Sub New(fx As AppFixture)
+        Me.Fx = fx : M = fx.Main
+        fx.Ui(Sub() fx.Connect())
     End Sub
-
-    Private Sub Ui(a As Action)
-        M.Invoke(a)
-    End Sub
-
-    ' 次に開くメッセージボックスの OK を押す
-    Private Sub PressOK()
-        OnForm(Of MessageBoxDlg)(Sub(d)
-                                     For Each c As Control In d.Controls
-                                         If TypeOf c Is Button AndAlso c.Text = "OK" Then CType(c, Button).PerformClick() : Return
-                                     Next
-                                 End Sub)
-    End Sub
-
-    ' 次に開く T のダイアログで act を行う
-    Private Function OnForm(Of T As Form)(act As Action(Of T)) As System.Windows.Forms.Timer
-        Dim tm As New System.Windows.Forms.Timer With {.Interval = 50}
-        AddHandler tm.Tick, Sub()
-                                For Each fm As Form In Application.OpenForms
-                                    If TypeOf fm Is T AndAlso fm.Visible Then tm.Stop() : act(CType(fm, T)) : Return
-                                Next
-                            End Sub
-        tm.Start()
-        Return tm
-    End Function
 
     Private Sub Enter(d As Password, text As String)
         d.tbxPassword.Text = text
@@ -46,9 +22,41 @@ Public Class SettingsTests
         d.btnLock.PerformClick()
     End Sub
 
+    ' 基本設定: ファイルから読んだ SEED2 の設定が画面に出て、閉じても残り、同じ内容で保存される（未接続）
+    <Fact> Public Sub BasicSettingsFileShownAndSavedBackIdentically()
+        Fx.Ui(Sub()
+                 Fx.Connect(False)
+                 M.DispFixedID = 1
+                 M.ModelName(0) = EditorMain.MODEL_NAME.SEED2
+                 Dim b As Common.BasicSetup
+                 b.ID = 1
+                 b.FstpMd.Mode = &H31 : b.FstpMd.IOSet = &H21 : b.FstpMd.ResetMode = &H11
+                 b.StpMd.Motor = 1
+                 b.MtCtrSt.AutoStart = 3 : b.MtCtrSt.ScriptRun = &HA5 : b.MtCtrSt.PointGo = 1 : b.MtCtrSt.Motor = 1
+                 b.OvrMd.Mode = 1 : b.OvrMd.Org = &H12 : b.OvrMd.OT = &H84
+                 b.ErrSnd.Temperature = &H52 : b.ErrSnd.Motor = &H63 : b.ErrSnd.OT = &H14
+                 b.RespMd = 1
+                 b.IOMd.Ch1 = 1 : b.IOMd.Ch2 = 2 : b.IOMd.Ch3 = 3 : b.IOMd.Ch4 = 4
+                 b.ADMd.Ch1 = 5 : b.ADMd.Ch2 = 5 : b.ADMd.Ch3 = 1 : b.ADMd.Ch4 = 3
+                 M.CommonClass.SEED(0).BSet = b
+                 Dim fileA = Path.GetTempFileName(), fileB = Path.GetTempFileName()
+                 M.BasicConfigFileWrite(1, fileA)
+                 M.CommonClass.SEED(0).BSet = New Common.BasicSetup With {.ID = 1}
+                 Assert.Equal(0, M.BasicConfigFileRead(1, fileA))
+                 Dim f = Global.QuateNex.My.MyProject.Forms.BasicConfig
+                 f.Show()
+                 Application.DoEvents()
+                 Assert.Equal(3, f.cbxScrAutoStart.SelectedIndex)
+                 Assert.True(f.rbtCh4OutputD.Checked AndAlso f.ckbFStopH2.Checked AndAlso f.ckbOROTH4.Checked)
+                 f.Close()
+                 M.BasicConfigFileWrite(1, fileB)
+                 Assert.Equal(File.ReadAllText(fileA), File.ReadAllText(fileB))
+             End Sub)
+    End Sub
+
     ' 基本設定: 読み込み → 変更 → 書き込み → 読み込みで変更後の値になる
     <Fact> Public Sub BasicSettingWrittenReadsBack()
-        Ui(Sub()
+        Fx.Ui(Sub()
                  Assert.Equal(0, M.ConfigRead(1, 1))
                  Dim v As Integer = 1 - M.CommonClass.SEED(0).BSet.StpMd.Motor
                  M.CommonClass.SEED(0).BSet.StpMd.Motor = v
@@ -61,7 +69,7 @@ Public Class SettingsTests
 
     ' モータ初期設定: 書き込んだ値（負の24ビットのリミットを含む）が読み戻せる
     <Fact> Public Sub MotorSettingWrittenReadsBack()
-        Ui(Sub()
+        Fx.Ui(Sub()
                  Assert.Equal(0, M.ConfigRead(1, 1))
                  Assert.Equal(4000, M.CommonClass.SEED(0).MSet.SpdLmt)
                  M.CommonClass.SEED(0).MSet.SpdLmt = 3210
@@ -76,7 +84,7 @@ Public Class SettingsTests
 
     ' モータ初期設定ファイル: 保存したファイルを開くと同じ設定に戻る
     <Fact> Public Sub MotorSettingsFileRoundTrip()
-        Ui(Sub()
+        Fx.Ui(Sub()
                  Dim file = Path.GetTempFileName()
                  M.CommonClass.SEED(0).MSet.AR.Acc = 1234
                  M.CommonClass.SEED(0).MSet.CwLmt = -77
@@ -94,14 +102,14 @@ Public Class SettingsTests
 
     ' パスワード: 誤ったパスワードは拒否され、正しいパスワードは通る
     <Fact> Public Sub WrongPasswordIsRefused()
-        Ui(Sub()
+        Fx.Ui(Sub()
                  M.CommonClass.PASSWORD(Common.PasswordSet.KeyMotorPassword) = "m0tor"
-                 Dim t1 = OnForm(Of Password)(Sub(d) Enter(d, "motor"))
-                 PressOK()
+                 Fx.OnForm(Of Password)(Sub(d) Enter(d, "motor"))
+                 Fx.Press()
                  M.PasswordResult = False
                  Assert.NotEqual(DialogResult.OK, M.ConfigPassword(0, 2))
                  Assert.False(M.PasswordResult)
-                 Dim t2 = OnForm(Of Password)(Sub(d) Enter(d, "m0tor"))
+                 Fx.OnForm(Of Password)(Sub(d) Enter(d, "m0tor"))
                  Assert.Equal(DialogResult.OK, M.ConfigPassword(0, 2))
                  Assert.True(M.PasswordResult)
                  M.CommonClass.PASSWORD(Common.PasswordSet.KeyMotorPassword) = Nothing
@@ -110,15 +118,15 @@ Public Class SettingsTests
 
     ' メモリ・ロック: プログラム領域をロックすると、違う解除コードでは解除されず、設定したコードで解除される
     <Fact> Public Sub WrongUnlockCodeIsRefused()
-        Ui(Sub()
+        Fx.Ui(Sub()
                  Dim lockDlg As New LockUnlock With {.FuncName = Global.QuateNex.My.MyProject.Forms.LockSetup.ButtonTitle()(2), .SelectedID = 1}
-                 Dim t1 = OnForm(Of LockUnlock)(Sub(d) Press(d, 4321))
+                 Fx.OnForm(Of LockUnlock)(Sub(d) Press(d, 4321))
                  lockDlg.ShowDialog()
                  Assert.NotEqual(1, M.LockComSend(1, 2, 2, 0))
                  Dim unlockDlg As New LockUnlock With {.FuncName = Global.QuateNex.My.MyProject.Forms.LockSetup.ButtonTitle()(2), .SelectedID = 1}
                  Dim refused As Boolean
-                 Dim t2 = OnForm(Of LockUnlock)(Sub(d)
-                                                    PressOK()
+                 Fx.OnForm(Of LockUnlock)(Sub(d)
+                                                    Fx.Press()
                                                     Press(d, 1)
                                                     refused = d.Visible AndAlso M.LockComSend(1, 2, 2, 0) <> 1
                                                     Press(d, 4321)
@@ -127,6 +135,33 @@ Public Class SettingsTests
                  Assert.True(refused)
                  Assert.Equal(1, M.LockComSend(1, 2, 2, 0))
              End Sub)
+    End Sub
+
+    ' ID変更: ユニット 1 の ID を 5 に変えると、電源を入れ直して再接続した後は ID 5 として接続される（最後に 1 へ戻す）
+    <Fact> Public Sub ChangedIDShowsAfterReconnect()
+        For Each ids As Integer() In {({1, 5}), ({5, 1})}
+            Fx.Ui(Sub()
+                      M.DispFixedID = ids(0)
+                      Fx.OnForm(Of IDChangeDlg)(Sub(d)
+                                                    d.cbxID.SelectedIndex = ids(1) - 1
+                                                    Fx.OnForm(Of Password)(Sub(p)
+                                                                               Enter(p, "")
+                                                                               Fx.OnForm(Of MessageBoxDlg)(Sub(m)
+                                                                                                               m.Controls.OfType(Of Button).First(Function(c) c.Text = "OK").PerformClick()
+                                                                                                               Fx.Press()
+                                                                                                           End Sub)
+                                                                           End Sub)
+                                                    d.OK_Button.PerformClick()
+                                                End Sub)
+                      M.ID変更IToolStripMenuItem.PerformClick()
+                  End Sub)
+            Fx.Unit("off " & ids(0)) : Fx.Unit("on " & ids(0))
+            Fx.Ui(Sub()
+                      Fx.Connect(False) : Fx.Connect()
+                      Assert.Equal(1, M.ConnectedID(ids(1) - 1))
+                      Assert.Equal(0, M.ConnectedID(ids(0) - 1))
+                  End Sub)
+        Next
     End Sub
 
 End Class
