@@ -24,7 +24,7 @@ Public Class PrintTests
                  Dim s = M.CommonClass.SEED(0)
                  s.FSet.Model = "MC1A3" : s.FSet.Serial = New Byte() {1, 2, 3, 4, 5}
                  s.FSet.MtrCur.MaxDriver = 1234 : s.FSet.MtrEnc.Pulse = 4096
-                 s.BSet.ID = 1 : s.BSet.MtCtrSt.ScriptRun = 5
+                 s.BSet.ID = 1 : s.BSet.MtCtrSt.ScriptRun = 5 : s.BSet.ErrSnd = New Common.ErrorSend   ' 前のテストの SEED2 用コードを残さない
                  s.MSet.Curst.CurLmt = 77 : s.MSet.SpdLmt = 4321 : s.MSet.CwLmt = 123456 : s.MSet.CcwLmt = -654321
                  M.CommonClass.SEED(0) = s
                  Dim files = {Path.GetTempFileName(), Path.GetTempFileName(), Path.GetTempFileName()}
