@@ -784,7 +784,7 @@ Partial Public Class Define
     Private Shared ReadOnly CmdBytes As Integer()() = {
         New Integer() {&H14, 1, 1, 1, 1}, New Integer() {&H20, 2, 1}, New Integer() {&H23, 2}, New Integer() {&H24, 2, 2},
         New Integer() {&H25, 2, 1, 1, 1}, New Integer() {&H26, 3}, New Integer() {&H27, 3}, New Integer() {&H30, 1, 1, 1},
-        New Integer() {&H3A, 1, 1}, New Integer() {&H41, 1}, New Integer() {&H42, 1}, New Integer() {&H43, 1},
+        New Integer() {&H3A, 1, 1}, New Integer() {&H3B, 1, 1}, New Integer() {&H41, 1}, New Integer() {&H42, 1}, New Integer() {&H43, 1},
         New Integer() {&H44, 1}, New Integer() {&H45, 1}, New Integer() {&H47, 1, 1}, New Integer() {&H48, 1},
         New Integer() {&H4A, 1, 1}, New Integer() {&H50, 1, 1}, New Integer() {&H51, 1}, New Integer() {&H52, 1},
         New Integer() {&H53, 1, 1}, New Integer() {&H54, 1}, New Integer() {&H55, 1, 1, 1, 1}, New Integer() {&H57, 1, 2, 2},

@@ -664,10 +664,6 @@ Partial Public Class EditorMain
         Dim point As Integer
         Dim seqseg As Integer
 
-        ' 読み込み中はモニタを止める（BasicParamRead と同じ）
-        Dim MonitorStopback As Boolean = MonitorStop
-        MonitorStop = True
-        Try
         ' 要求 58 (開始点1, 終了点 MaxPoint)、応答は1点1フレーム
         argElement(0) = "1"
         argElement(1) = DefineClass.MaxPoint.ToString
@@ -711,9 +707,6 @@ Partial Public Class EditorMain
             PointData(ID - 1, point, 1) = PData(point, 1)
         Next
         Return 0
-        Finally
-            MonitorStop = MonitorStopback
-        End Try
 
     End Function
 
@@ -730,9 +723,6 @@ Partial Public Class EditorMain
         Dim TDT(5) As Byte
         Dim point As Integer
 
-        Dim MonitorStopback As Boolean = MonitorStop
-        MonitorStop = True
-        Try
         If EndP = 0 Then EndP = DefineClass.MaxPoint
         argElement(0) = StartP.ToString
         argElement(1) = EndP.ToString
@@ -757,9 +747,6 @@ Partial Public Class EditorMain
 
         If ScriptClass.ScriptROMWrite(ID) < 0 Then Return -1
         Return 0
-        Finally
-            MonitorStop = MonitorStopback
-        End Try
 
     End Function
 

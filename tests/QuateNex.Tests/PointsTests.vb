@@ -58,11 +58,11 @@ Public Class PointsTests
                  d.nudPtNo.Value = 2
                  F.Press(Global.QuateNex.My.MyProject.Forms.MessageBoxDlg.BTN_TTL_OK)   ' モータ OFF なら ON の確認
                  d.btnPointGo.PerformClick()
-                 Wait(800)
+                 Threading.Thread.Sleep(800)
                  M.NowPosDisp(1)
                  Assert.Equal(1500, M.NPosTbl(0))
                  d.btnNext.PerformClick()
-                 Wait(800)
+                 Threading.Thread.Sleep(800)
                  M.NowPosDisp(1)
                  Assert.Equal(3, CInt(d.nudPtNo.Value))
                  Assert.Equal(-700, M.NPosTbl(0))
