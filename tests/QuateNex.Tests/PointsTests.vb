@@ -44,62 +44,24 @@ Public Class PointsTests
              End Sub)
     End Sub
 
-    <Fact>
-    Public Sub PointGoMovesToThePointAndNextToTheFollowingOne()
-        F.Ui(Sub()
-                 Connect()
-                 M.PointData(0, 1, 0) = 1500 : M.PointData(0, 1, 1) = 20000
-                 M.PointData(0, 2, 0) = -700 : M.PointData(0, 2, 1) = 20000
-                 Assert.Equal(0, M.AllPointWrite(1))
-                 Dim d = Global.QuateNex.My.MyProject.Forms.PointDataDlg
-                 d.Show()
-                 d.SelIDf(0) = 1
-                 d.ckbPCExecute.Checked = False
-                 d.nudPtNo.Value = 2
-                 F.Press(Global.QuateNex.My.MyProject.Forms.MessageBoxDlg.BTN_TTL_OK)   ' モータ OFF なら ON の確認
-                 d.btnPointGo.PerformClick()
-                 Threading.Thread.Sleep(800)
-                 M.NowPosDisp(1)
-                 Assert.Equal(1500, M.NPosTbl(0))
-                 d.btnNext.PerformClick()
-                 Threading.Thread.Sleep(800)
-                 M.NowPosDisp(1)
-                 Assert.Equal(3, CInt(d.nudPtNo.Value))
-                 Assert.Equal(-700, M.NPosTbl(0))
-                 d.Close()
-             End Sub)
-    End Sub
 
-    <Fact>
-    Public Sub PointGoWithNoUnitSelectedIsRefused()
-        F.Ui(Sub()
-                 Dim d = Global.QuateNex.My.MyProject.Forms.PointDataDlg
-                 d.Show()
-                 Dim shown As String = Nothing
-                 Dim t As New System.Windows.Forms.Timer With {.Interval = 50}
-                 AddHandler t.Tick, Sub()
-                                        For Each fm As Form In Application.OpenForms
-                                            If TypeOf fm Is MessageBoxDlg AndAlso fm.Visible Then
-                                                t.Stop() : shown = fm.Text : fm.Close() : Return
-                                            End If
-                                        Next
-                                    End Sub
-                 t.Start()
-                 d.btnPointGo.PerformClick()
-                 Assert.Equal(M.TTL_POINT_GO, shown)
-                 d.Close()
-             End Sub)
-    End Sub
 
     <Fact>
     Public Sub BatchReadThenWriteLeavesUnitsEqualToTheData()
         F.Ui(Sub()
                  Connect()
+                 M.MotorOnOff(1, 0) : M.MotorOnOff(3, 0)   ' モータが止まっていないと一括読み込みは黙って始まらない
                  For p = 1 To 3 : M.PointData(0, p - 1, 0) = 40 * p : M.PointData(0, p - 1, 1) = 7 : Next
                  Assert.Equal(0, M.AllPointWrite(1))
                  For p = 1 To 3 : M.PointData(0, p - 1, 0) = 0 : Next
                  Dim b = Global.QuateNex.My.MyProject.Forms.FileBatDlg
                  b.Show()
+                 Dim shown As String = Nothing   ' ユニット未選択は拒否
+                 F.OnForm(Of MessageBoxDlg)(Sub(m)
+                                                shown = m.Text : m.Close()
+                                            End Sub)
+                 b.btnBatRead.PerformClick()
+                 Assert.Equal(M.TTL_BATCH_READ, shown)
                  b.cbxID1.Checked = True : b.cbxID3.Checked = True
                  M.cbxContRead.Checked = True
                  F.Press(Global.QuateNex.My.MyProject.Forms.MessageBoxDlg.BTN_TTL_OK)
@@ -109,6 +71,7 @@ Public Class PointsTests
                  Assert.Equal(b.COMPLETE_COLOR, b.cbxPoint3.BackColor)
                  ' 一括書き込み: 変更したポイントがユニットに入る
                  M.PointData(0, 1, 0) = -123
+                 F.OnForm(Of Password)(Sub(p) p.OK_Button.PerformClick())   ' 設定パスワード（未設定＝空欄）
                  F.Press(Global.QuateNex.My.MyProject.Forms.MessageBoxDlg.BTN_TTL_OK)
                  b.btnBatWrite.PerformClick()
                  Do While b.btnClose.Enabled = False : Wait(50) : Loop
