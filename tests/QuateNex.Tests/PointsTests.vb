@@ -1,7 +1,7 @@
 Imports QuateNex
 
 ''' <summary>
-''' ポイント: 書き込み→読み戻し、ポイントGO/NEXT、一括読み取り→一括書き込み（スタンドインのユニット 1, 3 相手）
+''' ポイント: 書き込み→読み戻し、一括読み取り→一括書き込み（スタンドインのユニット 1, 3 相手）
 ''' </summary>
 <Collection("App")>
 Public Class PointsTests
