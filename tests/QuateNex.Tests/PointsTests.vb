@@ -1,7 +1,7 @@
 Imports QuateNex
 
 ''' <summary>
-''' ポイント: 書き込み→読み戻し、一括読み取り→一括書き込み（スタンドインのユニット 1, 3 相手）
+''' ポイント: 書き込み→読み戻し、一括読み取り→フォルダ保存→ファイル変更→フォルダから開く→一括書き込み（スタンドインのユニット 1, 3 相手）
 ''' </summary>
 <Collection("App")>
 Public Class PointsTests
@@ -46,8 +46,21 @@ Public Class PointsTests
 
 
 
+    ''' <summary>フォルダ選択（Mono の FolderBrowserDialog のフォーム）に dir を入れて OK を押す</summary>
+    Private Sub ChooseFolder(b As FileBatDlg, dir As String)
+        Dim tm As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler tm.Tick, Sub()
+                                For Each fm As Form In Application.OpenForms
+                                    If fm.Visible AndAlso fm.AcceptButton IsNot Nothing AndAlso fm.GetType().Assembly Is GetType(Form).Assembly Then
+                                        tm.Stop() : b.FolderBrowserDialog1.SelectedPath = dir : CType(fm.AcceptButton, Button).PerformClick() : Return
+                                    End If
+                                Next
+                            End Sub
+        tm.Start()
+    End Sub
+
     <Fact>
-    Public Sub BatchReadThenWriteLeavesUnitsEqualToTheData()
+    Public Sub BatchReadSaveChangeOpenWriteLeavesUnitsEqualToTheFiles()
         F.Ui(Sub()
                  Connect()
                  M.MotorOnOff(1, 0) : M.MotorOnOff(3, 0)   ' モータが止まっていないと一括読み込みは黙って始まらない
@@ -55,6 +68,7 @@ Public Class PointsTests
                  Assert.Equal(0, M.AllPointWrite(1))
                  For p = 1 To 3 : M.PointData(0, p - 1, 0) = 0 : Next
                  Dim b = Global.QuateNex.My.MyProject.Forms.FileBatDlg
+                 Dim ok = Global.QuateNex.My.MyProject.Forms.MessageBoxDlg.BTN_TTL_OK
                  b.Show()
                  Dim shown As String = Nothing   ' ユニット未選択は拒否
                  F.OnForm(Of MessageBoxDlg)(Sub(m)
@@ -64,22 +78,41 @@ Public Class PointsTests
                  Assert.Equal(M.TTL_BATCH_READ, shown)
                  b.cbxID1.Checked = True : b.cbxID3.Checked = True
                  M.cbxContRead.Checked = True
-                 F.Press(Global.QuateNex.My.MyProject.Forms.MessageBoxDlg.BTN_TTL_OK)
+                 F.Press(ok)
                  b.btnBatRead.PerformClick()
                  Do While b.btnClose.Enabled = False : Wait(50) : Loop
                  Assert.Equal(80, M.PointData(0, 1, 0))
                  Assert.Equal(b.COMPLETE_COLOR, b.cbxPoint3.BackColor)
-                 ' 一括書き込み: 変更したポイントがユニットに入る
-                 M.PointData(0, 1, 0) = -123
+                 ' フォルダへ保存：ユニットごとの ID<n>_SNo.* にスクリプト・設定・ポイント
+                 Dim dir = AppFixture.NewFolder("")
+                 ChooseFolder(b, dir) : F.Press(ok)
+                 b.保存SToolStripMenuItem.PerformClick()
+                 Do While b.btnClose.Enabled = False : Wait(50) : Loop
+                 For Each id In {1, 3}
+                     Dim unitDir = Directory.GetDirectories(dir, "ID" & id & "_SNo.*").Single()
+                     For Each kind In {"_BaseParam", "_MotorParam", "_Sc1", "_PointData"}
+                         Assert.True(File.Exists(Path.Combine(unitDir, "ID" & id & kind)), "ID" & id & kind)
+                     Next
+                 Next
+                 ' ファイルを 1 つ変えてフォルダから開き、一括書き込み：変えたポイントがユニットに入る
+                 Dim pointFile = Path.Combine(Directory.GetDirectories(dir, "ID1_SNo.*").Single(), "ID1_PointData")
+                 Dim lines = File.ReadAllLines(pointFile)
+                 lines(1) = "-123,7"
+                 File.WriteAllLines(pointFile, lines)
+                 M.PointData(0, 1, 0) = 0
+                 ChooseFolder(b, dir) : F.Press(ok)
+                 b.開くOToolStripMenuItem.PerformClick()
+                 Do While b.btnClose.Enabled = False : Wait(50) : Loop
+                 Assert.Equal(-123, M.PointData(0, 1, 0))
                  F.OnForm(Of Password)(Sub(p) p.OK_Button.PerformClick())   ' 設定パスワード（未設定＝空欄）
-                 F.Press(Global.QuateNex.My.MyProject.Forms.MessageBoxDlg.BTN_TTL_OK)
+                 F.Press(ok)
                  b.btnBatWrite.PerformClick()
                  Do While b.btnClose.Enabled = False : Wait(50) : Loop
-                 F.Press(Global.QuateNex.My.MyProject.Forms.MessageBoxDlg.BTN_TTL_OK)   ' 再起動の案内
+                 F.Press(ok)   ' 再起動の案内
                  b.Close()
                  M.PointData(0, 1, 0) = 0
                  Assert.Equal(0, M.AllPointRead(1))
                  Assert.Equal(-123, M.PointData(0, 1, 0))
-             End Sub)
+             End Sub, 180)
     End Sub
 End Class
