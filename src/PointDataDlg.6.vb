@@ -317,6 +317,9 @@ Partial Public Class PointDataDlg
 
     Private Sub dgvPData_CellEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
         Dim index, ir, ic, CID As Integer
+        ' Mono はパネルの BorderStyle 変更でパネルを作り直し、中のグリッドが再バインドで CellEnter を
+        ' 起こす（パネル間で作り直しが往復する）。作り直し中のグリッドからの CellEnter は受けない
+        If CType(sender, Control).RecreatingHandle Then Exit Sub
         ' Defaults to unit 1 when the sender is none of the 14 grids.
         CID = 1
         For index = 1 To 14

@@ -1,7 +1,7 @@
 Imports QuateNex
 
 ''' <summary>
-''' ポイント: 書き込み→読み戻し、一括読み取り→フォルダ保存→ファイル変更→フォルダから開く→一括書き込み（スタンドインのユニット 1, 3 相手）
+''' ポイント: 書き込み→読み戻し、ポイントGO/NEXT、一括読み取り→フォルダ保存→ファイル変更→フォルダから開く→一括書き込み（スタンドインのユニット 1, 3 相手）
 ''' </summary>
 <Collection("App")>
 Public Class PointsTests
@@ -114,5 +114,37 @@ Public Class PointsTests
                  Assert.Equal(0, M.AllPointRead(1))
                  Assert.Equal(-123, M.PointData(0, 1, 0))
              End Sub, 180)
+    End Sub
+    <Fact>
+    Public Sub PointGoMovesToThePointAndNextToTheFollowingOne()
+        F.Ui(Sub()
+                 Connect()
+                 M.PointData(0, 1, 0) = 1500 : M.PointData(0, 1, 1) = 20000
+                 M.PointData(0, 2, 0) = -700 : M.PointData(0, 2, 1) = 20000
+                 Assert.Equal(0, M.AllPointWrite(1))
+                 Dim d = Global.QuateNex.My.MyProject.Forms.PointDataDlg
+                 d.Show()
+                 Dim shown As String = Nothing   ' ユニット未選択は拒否
+                 F.OnForm(Of MessageBoxDlg)(Sub(m)
+                                                shown = m.Text : m.Close()
+                                            End Sub)
+                 d.btnPointGo.PerformClick()
+                 Assert.Equal(M.TTL_POINT_GO, shown)
+                 d.SelIDf(0) = 1
+                 d.ckbPCExecute.Checked = False
+                 d.nudPtNo.Value = 2
+                 F.Press(Global.QuateNex.My.MyProject.Forms.MessageBoxDlg.BTN_TTL_OK)   ' モータ OFF なら ON の確認
+                 d.btnPointGo.PerformClick()
+                 Threading.Thread.Sleep(800)
+                 M.NowPosDisp(1)
+                 Assert.Equal(1500, M.NPosTbl(0))
+                 d.btnNext.PerformClick()
+                 Threading.Thread.Sleep(800)
+                 M.NowPosDisp(1)
+                 Assert.Equal(3, CInt(d.nudPtNo.Value))
+                 Assert.Equal(-700, M.NPosTbl(0))
+                 d.SelIDf(0) = 0
+                 d.Close()
+             End Sub)
     End Sub
 End Class
