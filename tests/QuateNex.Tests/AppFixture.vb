@@ -12,7 +12,7 @@ Imports QuateNex
 ''' EditorMain の既定インスタンス Main（専用 UI スレッド。閉じられると同じスレッドで開き直す → WaitStarted）。
 '''   Ui(a)              UI スレッドで a を実行（60 秒で打ち切り）。後で OnForm のタイマを止め、開いたままのフォームを閉じる
 ''' 以下は Ui の中から呼ぶ：
-'''   OnForm(Of T)(act)  次に表示される T のフォームで act を行う      Press(caption)  次の MessageBx のボタンを押す
+'''   OnForm(Of T)(act)  次に表示される T のフォームで act を行う（every:=True なら Ui の終わりまで毎回）     Press(caption)  次の MessageBx のボタンを押す
 '''   Connect(on)        btnCANConnect で接続／切断（状態が違うときだけ押す） WaitFor(cond)  UI を回しながら 10 秒待つ
 ''' その他：Unit("off 3") 代役のユニット 3 の電源を切る（"on 3" で戻す）、NewFolder(ini) ini を書いた新しいフォルダ。
 ''' </summary>
@@ -91,11 +91,11 @@ Public Class AppFixture
         Next
     End Sub
 
-    Public Function OnForm(Of T As Form)(act As Action(Of T)) As System.Windows.Forms.Timer
+    Public Function OnForm(Of T As Form)(act As Action(Of T), Optional every As Boolean = False) As System.Windows.Forms.Timer
         Dim tm As New System.Windows.Forms.Timer With {.Interval = 50}
         AddHandler tm.Tick, Sub()
                                 For Each fm As Form In Application.OpenForms
-                                    If TypeOf fm Is T AndAlso fm.Visible Then tm.Stop() : act(CType(fm, T)) : Return
+                                    If TypeOf fm Is T AndAlso fm.Visible Then tm.Enabled = every : act(CType(fm, T)) : Return
                                 Next
                             End Sub
         Timers.Add(tm) : tm.Start()

@@ -144,6 +144,7 @@ Public Class PointsTests
                  Assert.Equal(3, CInt(d.nudPtNo.Value))
                  Assert.Equal(-700, M.NPosTbl(0))
                  d.SelIDf(0) = 0
+                 F.OnForm(Of MessageBoxDlg)(Sub(m) m.Close(), every:=True)   ' 閉じるときの JOG 速度の範囲警告（前のテストが変えた設定しだい）
                  d.Close()
              End Sub)
     End Sub
