@@ -808,7 +808,6 @@ Partial Public Class Define
         PassWordKey = New String() {KeyPassword, KeyBasicPassword, KeyMotorPassword, KeyProgramPassword, KeyBatchPassword}
         NUD8_MAX = 255
         NUD16_MAX = 65535
-        NUD24_MAX = 16777215
         SEED2_PUNCH_MIN = 0
         SEED2_PUNCH_MAX = 255
         SEED3_PUNCH_MIN = 1
@@ -825,13 +824,9 @@ Partial Public Class Define
         Next
         MaxPoint = MaxPointSeed3
         DispLines = DefaultDispLines
-        NullCommand = BlankCommand
 
-        FixedParamTable = New Byte() {&H1, &H2, &H3, &H4, &H5, &H6, &H7, &H8, &H9, &HFF}
         BasicParamTable = New Byte() {&H10, &H11, &H12, &H13, &H14, &H15, &H16, &H17, &H18, &HFF}
         BasicParamTableMS = New Byte() {&H10, &H11, &H12, &H13, &H14, &H15, &H16, &H17, &H18, &H19, &HFF}
-        MotorParamTable = New Byte() {&H20, &H21, &H22, &H23, &H24, &H25, &H26, &H27, &H28, &H29, &H2A, &HFF}
-        MotorParamTableS3 = MotorParamTable
 
         ' パラメータのバイト数
         SeqByteValue3STMC = New Byte(255, 7) {}

@@ -94,10 +94,8 @@ Partial Public Class EditorMain
                 Call CheckConnectID(i)
                 DispFixedID = i : bDispFixedID = CByte(i)
                 Call SelLamp(i)
-                ' 未読み込みなら設定を読む（btnDispChange_Click と同じ）
-                If ConnectedID(i - 1) <> 0 And ReadConfigFlag(i - 1) = 0 Then
-                    ConfigRead(i, NORMAL_READ) : ReadConfigFlag(i - 1) = ReadConfigFlag(i - 1) Or 1
-                End If
+                ' 未読み込みなら設定を読む（btnDispChange_Click と同じ判定）
+                If ConnectedID(i - 1) <> 0 Then SetupConfigReadCheck()
                 vsbScriptScroll.Maximum = DefineClass.MaxLineNo(i - 1)
                 LineNoFig = (DefineClass.MaxLineNo(i - 1) - 1).ToString.Length
                 Call UndoBuffLoad()

@@ -534,7 +534,7 @@ Partial Public Class EditorMain
                 s = GetPacketString(rBuf)
                 ' 応答は "<ID>F 00 03 <版数 10 桁>"
                 If s.Length >= 16 AndAlso Convert.ToInt32(s.Substring(0, 1), 16) = ID AndAlso s.Substring(4, 2) = "03" Then
-                    FVerTbl(ID - 1) = Convert.ToUInt64(s.Substring(6, 10), 16)
+                    FVerTbl(ID - 1) = Fnc.ConvertToUInt64X(s.Substring(6, 10))
                     ConnectedID(ID - 1) = CONNECT.OK
                     Exit Do
                 End If
@@ -543,7 +543,8 @@ Partial Public Class EditorMain
         End If
         If ConnectedID(ID - 1) = CONNECT.OK And Old <> CONNECT.OK Then
             FixParamRead(ID)
-            RenewModelFromModelStr(ID, CommonClass.SEED(ID - 1).FSet.Model)
+            ' 機種で行数が変わる：表示中の ID ならスクロール範囲も（FileBatDlg の固定設定読み込みと同じ）
+            If ID = DispFixedID Then vsbScriptScroll.Maximum = DefineClass.MaxLineNo(ID - 1) : LineNoFig = (DefineClass.MaxLineNo(ID - 1) - 1).ToString.Length
         ElseIf ConnectedID(ID - 1) <> CONNECT.OK And Old = CONNECT.OK Then
             StatusDisplay(String.Format(ERR_MSG_VERGET_TIMEOUT(), ID, SCAN_TIME_OVER))
         End If

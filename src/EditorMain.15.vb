@@ -766,7 +766,7 @@ Partial Public Class EditorMain
     Public Function ProgramAnalysisItem(ByVal ID As Integer, ByVal StepNo As Integer, ByRef cmd As Integer, ByRef listNo As Integer,
                                         ByRef paraNum As Integer, ByRef data As String, ByRef para As String) As String
         Dim value As Long
-        Dim cnt As Integer
+        Dim str As String = ""
 
         If para = "" Then Return ""
         If paraNum > 0 Then
@@ -774,12 +774,9 @@ Partial Public Class EditorMain
             If value < 0 Then Return ""
             Return value.ToString
         End If
-        If cmd = &H77 Or cmd = &H91 And para.Length = 10 Then
-            ProgramAnalysisItem = ""
-            For cnt = 0 To para.Length - 2 Step 2
-                ProgramAnalysisItem &= Chr(Convert.ToInt32(para.Substring(cnt, 2), 16))
-            Next
-            Return ProgramAnalysisItem.TrimEnd()
+        If cmd = &H77 Or (cmd = &H91 And para.Length = 10) Then
+            Fnc.HexToASCII(para, str)
+            Return str.TrimEnd()
         End If
         If cmd = &H91 Then Return para
         value = Convert.ToInt64(para, 16)

@@ -373,19 +373,20 @@ CancelEnd:
         rtn = CANPortDiscared()
         rtn = CANPortWrite(strTemp)
         If rtn <> -1 Then
-            If GetPacketResponse() = 13 Then
+            rtn = GetPacketResponse()
+            If rtn = 13 Then
                 ' 要求したブロック数だけ応答パケットを読み込む
                 For ndx = 0 To Last - First
                     rtn = CANPortPacketRead(RecvData, 0, 256)
                     If rtn <= 0 Then
-                        If rtn <> -2 Then rtn = -3
+                        rtn = -2
                         Exit For
                     End If
                     Blocks(ndx) = GetPacketString(RecvData)
                     rtn = 0
                 Next
             Else
-                rtn = -1
+                rtn = If(rtn = 0, -2, -1)
             End If
         End If
         MonitorStop = MonitorStopback
@@ -419,10 +420,7 @@ CancelEnd:
                 For ndx = 0 To UBound(Blocks)
                     Select Case Fnc.ConvertToInt32X(Blocks(ndx).Substring(4, 2))
                         Case COM_FIXED_MODEL
-                            Model = ""
-                            For k = 0 To 4
-                                Model &= Chr(Fnc.ConvertToInt32X(Blocks(ndx).Substring(6 + k * 2, 2)))
-                            Next
+                            Fnc.HexToASCII(Blocks(ndx).Substring(6, 10), Model)
                             .Model = Model.Trim()
                         Case COM_FIXED_SRIAL
                             ReDim .Serial(4)

@@ -95,12 +95,13 @@ Partial Public Class EditorMain
     End Sub
     ''' <summary>強制停止ボタン 全IDへ強制停止を送る(PointDataDlg の強制停止からも呼ばれる)</summary>
     Public Sub btnAStop_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAStop.Click
-        Dim CANLine As String = "" : Dim ID As Integer
+        Dim CANLine As String = "" : Dim ID As Integer : Dim Param() As String = {"0", "1", "", "", "", "", ""} : Dim ParamStr As String = ""
         ' 強制停止はモータ連続指令受信中でも送る
         StatusDisplayClear()
         Dim OldStop As Boolean = MonitorStop : MonitorStop = True : If Not OldStop Then Thread.Sleep(0)
         ' 53 00(全ID) 01(停止)
-        ScriptClass.CANHeaderSetting(0, CANLine, 6) : CANLine = CANLine & "530001000000" & vbCr
+        CommonClass.ResistSequenceDataLine(DispFixedID, ParamStr, &H53, Param, 0)
+        ScriptClass.CANHeaderSetting(0, CANLine, 6) : CANLine = CANLine & ParamStr & vbCr
         CANPortDiscared()
         If CANPortWrite(CANLine) = 0 Then
             If GetPacketResponse() = 13 Then
@@ -253,8 +254,8 @@ Partial Public Class EditorMain
         If Not File.Exists(CurrentFolder & "\" & If(Mainte_Mode = 1, Define.CommonFileNameMainte, Define.CommonFileName)) Then SaveConfig()
         '=== ユニット毎の配列（ID-1 で参照、受信した ID は 1～15）
         ReDim ModelName(14), ConnectedID(14), ExistID(14), CtrlStatusDispOn(14), MotionEndFlag(14), ReceiveMotorCont(14), ReceiveMotorContTime(14)
-        ReDim MTStTbl(14), MTStDtTbl(14), CtrlTbl(14), NPosTbl(14), NSpdTbl(14), TPosTbl(14), TSpdTbl(14), ExSNTbl(14), ExSLTbl(14), ExPTTbl(14)
-        ReDim TmprTbl(14), OCurTbl(14), PVolTbl(14), DIOdTbl(14), SpdTbl(14), MCurTbl(14), DiffTbl(14), FVerTbl(14), ExIOTbl(14), ADdtTbl(14, 5)
+        ReDim MTStTbl(14), MTStDtTbl(14), CtrlTbl(14), NPosTbl(14), TPosTbl(14), ExSNTbl(14), ExSLTbl(14), ExPTTbl(14)
+        ReDim TmprTbl(14), OCurTbl(14), PVolTbl(14), DIOdTbl(14), SpdTbl(14), MCurTbl(14), DiffTbl(14), FVerTbl(14), ADdtTbl(14, 5)
         ReDim ReadConfigFlag(14), ReadFixedConfigFlag(14), ReadBasicConfigFlag(14), ReadMotorConfigFlag(14), MtrCnfReboot(14), PointModifyFlag(14)
         ReDim FixedConfigModifyFlag(14), BasicConfigModifyFlag(14), MotorConfigModifyFlag(14)
         ModelStr = [Enum].GetNames(GetType(MODEL_NAME))
@@ -288,7 +289,7 @@ Partial Public Class EditorMain
         BTN_SCRIPTSTOP_TOOLTIP_J = {"スクリプトを一時停止します。", "スクリプトを再開します。"} : BTN_SCRIPTSTOP_TOOLTIP_E = {"Pause Script.", "Resume Script."}
         NORMAL_ASTOP_BCOLOR = Color.LightCoral : NORMAL_ASTOP_FCOLOR = SystemColors.WindowText : ACTIVE_ASTOP_BCOLOR = Color.Red : ACTIVE_ASTOP_FCOLOR = Color.White
         NORMAL_SSTOP_BCOLOR = Color.FromArgb(255, 192, 128) : NORMAL_SSTOP_FCOLOR = Color.Black : ACTIVE_SSTOP_BCOLOR = Color.Yellow : ACTIVE_SSTOP_FCOLOR = Color.Black
-        NORMAL_ERRST_BCOLOR = SystemColors.Control : NORMAL_ERRST_FCOLOR = SystemColors.ControlText : ACTIVE_ERRST_BCOLOR = Color.Red : ACTIVE_ERRST_FCOLOR = Color.White
+        TX_NORMAL_COLOR = SystemColors.ControlText : TX_UPDATE_COLOR = Color.Red
         CNECT_IDLABEL_DR_BCOLOR = Color.DeepSkyBlue : CNECT_IDLABEL_MS_BCOLOR = Color.LimeGreen : NCNCT_IDLABEL_BCOLOR = Color.White
         ALARM_IDLABEL_BCOLOR = Color.Red : PAUSE_IDLABEL_BCOLOR = Color.Yellow : ASTOP_IDLABEL_BCOLOR = Color.Orange
         LABELCOLOR_MOTOR_NORMAL = SystemColors.ControlText : LABELCOLOR_MOTOR_ERROR = Color.Red
@@ -698,7 +699,8 @@ Partial Public Class EditorMain
         If cbxContRead.Checked Then
             Dim ReadData(LastLine) As String
             ScriptClass.AllDataReadCont(sID, ScrNo, ReadData, 1, LastLine)
-            For i = 1 To LastLine : SPDUndo(UndoDisp, i - 1) = ReadData(i - 1) : Next
+            For i = 1 To LastLine : If ReadData(i - 1) IsNot Nothing Then SPDUndo(UndoDisp, i - 1) = ReadData(i - 1)   ' 途中で終わった読み込みは残りを変えない
+            Next
         Else
             ' 空でない行も読み直す
             CANPortDiscared() : ScrptReadFlag = True

@@ -644,8 +644,8 @@ Partial Public Class EditorMain
     Public Const ERR_MSG_NOT_COMPLETE_RENEW_ROM_E As String = "It's not Complete to Renew ROM."
     Public Const ERR_MSG_NOT_CONNECTED_J As String = "SEED は接続されていません。　"
     Public Const ERR_MSG_NOT_CONNECTED_E As String = "SEED is not connected.  "
-    Public Const ERR_MSG_RENEW_MOTOR_SETUP_ROM_FAIL_J As String = "ID {0} のモータ初期設定のROM更新が失敗した可能性があります。"
-    Public Const ERR_MSG_RENEW_MOTOR_SETUP_ROM_FAIL_E As String = "The Renew of the ID {0} Motor Initial Setup might fail."
+    Public Const ERR_MSG_RENEW_MOTOR_SETUP_ROM_FAIL_J As String = "ID {0} の基本設定のROM更新が失敗した可能性があります。"
+    Public Const ERR_MSG_RENEW_MOTOR_SETUP_ROM_FAIL_E As String = "The Renew of the ID {0} Basic Setup might fail."
     Public Const ERR_MSG_SEND_MOTOR_SETUP_ABORTED_J As String = "ID {0} のモータ初期設定の送信は中断されました。"
     Public Const ERR_MSG_SEND_MOTOR_SETUP_ABORTED_E As String = "The Sending of the ID {0} Motor Initial Setup  was aborted."
 

@@ -739,8 +739,13 @@ AllWrite_End_label:
             If sender.Equals(tmContPGO(ID - 1)) Then Exit For
         Next
         tmContPGO(ID - 1).Enabled = False
-        If EditorMain.IsMotorState(ID, 0) <> 0 Then
+        Dim St As Integer = EditorMain.IsMotorState(ID, 0)
+        If St = Define.MotorState.MOTOR_ON Then
             tmContPGO(ID - 1).Enabled = True
+            Exit Sub
+        ElseIf St <> 0 Then
+            ' CAN エラー・モータ異常：連続ポイントGO をやめる
+            PointGoTbl(ID) = 0
             Exit Sub
         End If
         tmContPGO(ID - 1).Tag += 1

@@ -189,6 +189,8 @@ ExitGetRegister:
     End Sub
 
     Private Sub tmRegMonit_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' 未接続になったら連続表示をやめる（メッセージは一度だけ）
+        If EditorMain.ConnectedID(EditorMain.DispFixedID - 1) = 0 Then btnCont_Click(sender, e)
         Call btnReRead_Click(sender, e)
     End Sub
 

@@ -1,5 +1,5 @@
 /* pty modem-line shim (device stand-in, not part of QuateNex): LD_PRELOAD library that answers the
- * modem-line ioctls (TIOCMGET/TIOCMSET/TIOCMBIS/TIOCMBIC) on a pseudo-terminal, which refuses them,
+ * modem-line ioctls Mono uses (TIOCMGET/TIOCMSET) on a pseudo-terminal, which refuses them,
  * as a serial port with its lines up would, so Mono's SerialPort.Open works on socat's pty.
  * Build: gcc -shared -fPIC -o ptyshim.so ptyshim.c -ldl      Use: LD_PRELOAD=/path/ptyshim.so mono ... */
 #define _GNU_SOURCE
@@ -24,11 +24,9 @@ int ioctl(int fd, unsigned long req, ...)
     va_end(ap);
     r = real(fd, req, arg);
     if (r == -1 && (errno == ENOTTY || errno == EINVAL) && arg &&
-        (req == TIOCMGET || req == TIOCMSET || req == TIOCMBIS || req == TIOCMBIC) && isatty(fd)) {
+        (req == TIOCMGET || req == TIOCMSET) && isatty(fd)) {
         if (req == TIOCMGET) *(int *)arg = lines;
-        else if (req == TIOCMSET) lines = *(int *)arg | TIOCM_CTS | TIOCM_DSR | TIOCM_CD;
-        else if (req == TIOCMBIS) lines |= *(int *)arg;
-        else lines &= ~*(int *)arg;
+        else lines = *(int *)arg | TIOCM_CTS | TIOCM_DSR | TIOCM_CD;
         return 0;
     }
     return r;

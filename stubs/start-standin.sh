@@ -22,5 +22,5 @@ for i in $(seq 50); do [ -e "$dir/com" ] && [ -e "$dir/adapter" ] && break; slee
 rm -f "$dir/ctl"; mkfifo "$dir/ctl"
 (exec 3<>"$dir/ctl"; exec mono "$exe" "$dir/adapter" $units <&3 >"$dir/standin.log" 2>&1) & echo $! > "$dir/standin.pid"
 echo "ComPort=$(readlink -f "$dir/com")"
-echo "start the program with: LD_PRELOAD=$dir/ptyshim.so MONO_IOMAP=all xvfb-run -a mono src/bin/Debug/net48/QuateNex.exe"
+echo "start the program with: cd src/bin/Debug/net48 && LD_PRELOAD=$dir/ptyshim.so MONO_IOMAP=all xvfb-run -a mono QuateNex.exe"
 echo "stop with: kill \$(cat $dir/standin.pid) \$(cat $dir/socat.pid)"

@@ -1,11 +1,10 @@
-/* STAND-IN: the KERNEL32 private-profile (INI file) calls that EditorMain.vb declares
- * (GetPrivateProfileString, WritePrivateProfileString, GetPrivateProfileInt,
- * GetPrivateProfileSection), for Mono on Linux. Mapped from "KERNEL32.DLL" by the <dllmap> in
- * src/App.config and built by the Exec target in src/QuateNex.vbproj (gcc -shared).
- * Behaviour follows the comments at EditorMain.vb: a missing section/key gives the default,
- * a value too long is cut to nSize-1 characters, GetPrivateProfileInt reads the leading digits
- * and gives 0 for a negative value, a NULL key deletes the section and a NULL value deletes
- * the key. Section and key names compare without case; '\' in the file name is taken as '/'. */
+/* STAND-IN: the KERNEL32 private-profile (INI file) calls that EditorMain.vb makes
+ * (GetPrivateProfileString, WritePrivateProfileString, GetPrivateProfileInt), for Mono on Linux.
+ * Mapped from "KERNEL32.DLL" by the <dllmap> in src/App.config and built by the Exec target in
+ * src/QuateNex.vbproj (gcc -shared). Behaviour follows the comments at EditorMain.vb: a missing
+ * section/key gives the default, a value too long is cut to nSize-1 characters,
+ * GetPrivateProfileInt reads the leading digits and gives 0 for a negative value. Section and key
+ * names compare without case; '\' in the file name is taken as '/'. */
 #include <stdio.h>
 #include <stdlib.h>
 #include <string.h>
@@ -120,51 +119,30 @@ int GetPrivateProfileInt(const char *app, const char *key, int def, const char *
     return n < 0 ? 0 : (int)n;
 }
 
-int GetPrivateProfileSection(const char *app, char *buf, int size, const char *file) {
-    int sec, i, pos = 0;
-    load(file);
-    if (size > 1 && (sec = find_section(app)) >= 0)
-        for (i = sec + 1; i < nlines && !is_section(lines[i]); i++) {
-            int n = (int)strlen(lines[i]);
-            if (!n || pos + n + 2 > size) continue;
-            memcpy(buf + pos, lines[i], n + 1);
-            pos += n + 1;
-        }
-    release();
-    if (size > 0) buf[pos < size ? pos : size - 1] = 0;
-    return pos;
-}
-
 int WritePrivateProfileString(const char *app, const char *key, const char *str, const char *file) {
     char path[4096], entry[8192];
     int sec, k, end, i, from = -1, to = -1;
-    const char *ins = NULL;
     FILE *f;
-    if (!app) return 0;
     load(file);
     sec = find_section(app);
-    if (!key) {                                 /* delete the section */
-        if (sec >= 0) { find_key(sec, "", &end); from = sec; to = end; }
+    snprintf(entry, sizeof entry, "%s=%s", key, str);
+    if (sec < 0) {
+        from = to = nlines;
+    } else if ((k = find_key(sec, key, &end)) >= 0) {
+        from = k; to = k + 1;
     } else {
-        if (str) snprintf(entry, sizeof entry, "%s=%s", key, str);
-        if (sec < 0) {
-            if (str) { from = to = nlines; ins = entry; }
-        } else if ((k = find_key(sec, key, &end)) >= 0) {
-            from = k; to = k + 1; ins = str ? entry : NULL;
-        } else if (str) {
-            while (end > sec + 1 && !*trim(lines[end - 1])) end--;   /* before trailing blanks */
-            from = to = end; ins = entry;
-        }
+        while (end > sec + 1 && !*trim(lines[end - 1])) end--;   /* before trailing blanks */
+        from = to = end;
     }
     fixpath(file, path, sizeof path);
     if (!(f = fopen(path, "w"))) { release(); return 0; }
     for (i = 0; i <= nlines; i++) {
         if (i == from) {
-            if (ins && sec < 0 && key) fprintf(f, "[%s]\n", app);
-            if (ins) fprintf(f, "%s\n", ins);
+            if (sec < 0) fprintf(f, "[%s]\n", app);
+            fprintf(f, "%s\n", entry);
         }
         if (i == nlines) break;
-        if (from >= 0 && i >= from && i < to) continue;
+        if (i >= from && i < to) continue;
         fprintf(f, "%s\n", lines[i]);
     }
     fclose(f);

@@ -1,7 +1,9 @@
 ' Device stand-in (not part of QuateNex): answers on one end of a socat pty pair as the USB-CAN
-' adapter (LAWICEL-style ASCII: S8/O/C/F/V/Z/t) and as SEED units 1..14, per shared/notes/protocol.md
-' §2-§4 ([PROPOSED] layouts where the program's code does not decide). Every reply is computed from
-' the frames received and the state each unit holds; nothing is canned.
+' adapter (LAWICEL-style ASCII: S8/O/C/F/V/t, 0x04) and as SEED units 1..14, per ../shared/notes/protocol.md
+' §2-§4 ([PROPOSED] layouts where the program's code does not decide). Settings, locks, scripts, points,
+' motion and script runs follow the frames received and the state each unit holds. A plain stand-in for
+' what the device measures: current (0x43), temperature/voltage (0x45) and IO (0x47/0x48) are fixed
+' readings, and the adapter status (F) reports no fault.
 ' Usage: mono Standin.exe <pty> <ID>=<MODEL>[:<firm 10 hex>[:<editor 10 hex>]] ...
 ' Standard input: "off N" = unit N stops answering (power off), "on N" = power on again (settings come
 ' back from ROM: only those committed with 0F/1F/2F survive, and an ID change committed with 1F takes effect).
@@ -19,7 +21,7 @@ Module Standin
         Public Reg(15) As Integer
         Public Motor, CtrlSt, ScrSt, ScrNo, ScrLine, ScrPt As Integer
         Public Pos, StartPos, Target, Speed As Integer, MoveStart As DateTime, WaitUntil As DateTime
-        Public PendScr, PendNext, PendCount, PendKind As Integer ' PendKind: &H32 スクリプト / &H3B ポイント
+        Public PendScr, PendCount, PendKind As Integer ' PendKind: &H32 スクリプト / &H3B ポイント
         Function MaxLine() As Integer
             Return If(Model <= 2, 99, 255)
         End Function
@@ -29,8 +31,7 @@ Module Standin
     Dim Units As New List(Of Unit)
     Dim OutS As FileStream
     Dim Lk As New Object
-    Dim IsOpen, Stamp As Boolean
-    Dim Flags As Integer
+    Dim IsOpen As Boolean
 
     Sub Main(args() As String)
         For Each a As String In args.Skip(1)
@@ -71,8 +72,6 @@ Module Standin
                     Adapter(line.ToString())
                 End SyncLock
                 line.Clear()
-            ElseIf b = 4 Then
-                line.Clear()                                  ' 0x04: 送信バッファクリア（CR で応答）
             ElseIf b <> 10 Then
                 line.Append(ChrW(b))
             End If
@@ -105,19 +104,17 @@ Module Standin
         If c = "" Then Send(BEL) : Return
         Select Case c(0)
             Case "S"c
-                Send(If(IsOpen Or c.Length <> 2 Or c(1) < "0"c Or c(1) > "8"c, BEL, vbCr))
+                Send(If(IsOpen OrElse c.Length <> 2 OrElse c(1) < "0"c OrElse c(1) > "8"c, BEL, vbCr))
             Case "O"c
                 Send(If(IsOpen, BEL, vbCr)) : IsOpen = True
             Case "C"c
                 Send(vbCr) : IsOpen = False
             Case "F"c
-                If IsOpen Then Send("F" & Flags.ToString("X2") & vbCr) : Flags = 0 Else Send(BEL)
+                Send(If(IsOpen, "F00" & vbCr, BEL))
             Case "V"c
                 Send("V1013" & vbCr)
-            Case "N"c
-                Send("N0001" & vbCr)
-            Case "Z"c
-                Stamp = c = "Z1" : Send(vbCr)
+            Case ChrW(4)                                      ' 0x04: 送信バッファクリア
+                Send(vbCr)
             Case "t"c
                 Dim d() As Byte = Nothing
                 If Not IsOpen OrElse Not ParseFrame(c, d) Then Send(BEL) : Return
@@ -130,7 +127,7 @@ Module Standin
                             Dim resp As List(Of Byte()) = UnitFrame(u, d, (d(0) And 15) = 0)
                             If (d(0) And 15) <> 0 Then
                                 For Each r As Byte() In resp
-                                    Send("t30F8" & String.Concat(r.Select(Function(x) x.ToString("X2"))) & If(Stamp, (CInt(DateTime.Now.TimeOfDay.TotalMilliseconds) Mod 60000).ToString("X4"), "") & vbCr)
+                                    Send("t30F8" & String.Concat(r.Select(Function(x) x.ToString("X2"))) & vbCr)
                                 Next
                             End If
                         End If
@@ -233,8 +230,6 @@ Module Standin
                 echo = False
             Case &H32
                 u.PendKind = cmd : u.PendScr = Math.Max(1, Math.Min(8, p3)) : u.PendCount = p5
-            Case &H34
-                For l As Integer = 1 To 255 : u.Script(Math.Max(1, Math.Min(8, p3)), l) = {255, 255, 255, 255, 255, 255} : Next
             Case &H3A, &H3B                                   ' ポイント（MS は開始・終了が各 2 バイト）
                 Dim st As Integer = If(u.Model >= 7, (p3 << 8) Or p4, p3), en As Integer = If(u.Model >= 7, (p5 << 8) Or d(6), p4)
                 If cmd = &H3B Then
@@ -263,7 +258,6 @@ Module Standin
             Case &H48 : r.Add(ValFrm(u, cmd, p4, 0)) : echo = False
             Case &H4A : r.Add(ValFrm(u, cmd, p4, If(p4 >= 10 And p4 <= 15, u.Reg(p4), 0))) : echo = False
             Case &H50 : If u.Motor < 11 Then u.Motor = If(p4 = 1, 2, 0)
-            Case &H51 : If u.Motor = 1 Then u.Target = u.Pos : u.Motor = 2
             Case &H52
                 If p4 = 0 Then u.ScrSt = 0 : u.ScrNo = 0 : u.CtrlSt = 0
                 If p4 = 1 And u.ScrSt = 1 Then u.ScrSt = 3 : u.CtrlSt = 2

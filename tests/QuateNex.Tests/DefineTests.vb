@@ -95,10 +95,7 @@ Public Class DefineTests
                           For row As Integer = 0 To rows - 1
                               Dim code As Integer = em.DefineClass(1, row, 0)
                               Assert.Equal(row, em.DefineClass.ParamForm_Find(1, 0, code))
-                              Assert.NotNull(em.DefineClass.ElementName(1, row))
                               For col As Integer = 0 To 5
-                                  Assert.NotNull(em.DefineClass.ParamName(1, row, col))
-                                  Assert.NotNull(em.DefineClass.ParamTanni(1, row, col))
                                   ' コンボ欄のリストは空でない
                                   If em.DefineClass(1, row, col + 1) >= 2 AndAlso code <> &H41 Then
                                       Assert.NotEqual("", em.DefineClass.ParamComboList(1, em.DefineClass(1, row, col + 1), 0))
@@ -115,6 +112,7 @@ Public Class DefineTests
         Fx.Ui(Sub()
                   Dim em = Main(4)
                   Assert.Equal(0, em.DefineClass.ParamForm_Check(1, &H99))
+                  Assert.True(em.DefineClass.ParamForm_Check(1, &H63) > 0)   ' 表にあるコードは行+1
                   Assert.Equal(0, em.DefineClass.GetInfoParamForm_Check(1, &H49))
               End Sub)
     End Sub

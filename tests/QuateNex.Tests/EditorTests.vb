@@ -129,6 +129,7 @@ Public Class EditorTests
                  Dim fn = Path.GetTempFileName()
                  File.WriteAllLines(fn, Enumerable.Repeat("ZZ0000000000", 300))
                  Setup({L1}, 0, 0)
+                 M.StatusDisplayClear()
                  Assert.NotEqual(0, M.ScriptFileRead(M.DispFixedID, CInt(M.nudScriptNo.Value), fn))
                  Assert.Equal(L1, Ln(1))
                  Assert.NotEqual("", M.tssCANStatus.Text)

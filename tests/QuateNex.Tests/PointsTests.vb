@@ -72,10 +72,10 @@ Public Class PointsTests
                  b.Show()
                  Dim shown As String = Nothing   ' ユニット未選択は拒否
                  F.OnForm(Of MessageBoxDlg)(Sub(m)
-                                                shown = m.Text : m.Close()
+                                                shown = m.msg : m.Close()
                                             End Sub)
                  b.btnBatRead.PerformClick()
-                 Assert.Equal(M.TTL_BATCH_READ, shown)
+                 Assert.Equal(M.WRN_MSG_SEL_BEFORE, shown)
                  b.cbxID1.Checked = True : b.cbxID3.Checked = True
                  M.cbxContRead.Checked = True
                  F.Press(ok)
@@ -126,10 +126,10 @@ Public Class PointsTests
                  d.Show()
                  Dim shown As String = Nothing   ' ユニット未選択は拒否
                  F.OnForm(Of MessageBoxDlg)(Sub(m)
-                                                shown = m.Text : m.Close()
+                                                shown = m.msg : m.Close()
                                             End Sub)
                  d.btnPointGo.PerformClick()
-                 Assert.Equal(M.TTL_POINT_GO, shown)
+                 Assert.Equal(M.CNF_MSG_NOT_SELECTED_ID, shown)
                  d.SelIDf(0) = 1
                  d.ckbPCExecute.Checked = False
                  d.nudPtNo.Value = 2

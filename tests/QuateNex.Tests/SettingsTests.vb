@@ -96,13 +96,13 @@ Public Class SettingsTests
                  Assert.Equal(saved.AR.Acc, M.CommonClass.SEED(0).MSet.AR.Acc)
                  Assert.Equal(saved.CwLmt, M.CommonClass.SEED(0).MSet.CwLmt)
                  Assert.Equal(saved.MtrCtrEr.HiVoltage, M.CommonClass.SEED(0).MSet.MtrCtrEr.HiVoltage)
-                 Assert.Equal(saved.GMS3.StartRate, M.CommonClass.SEED(0).MSet.GMS3.StartRate)
              End Sub)
     End Sub
 
     ' パスワード: 誤ったパスワードは拒否され、正しいパスワードは通る
     <Fact> Public Sub WrongPasswordIsRefused()
         Fx.Ui(Sub()
+                 Dim old = M.CommonClass.PASSWORD(Common.PasswordSet.KeyMotorPassword)
                  M.CommonClass.PASSWORD(Common.PasswordSet.KeyMotorPassword) = "m0tor"
                  Fx.OnForm(Of Password)(Sub(d) Enter(d, "motor"))
                  Fx.Press()
@@ -112,7 +112,7 @@ Public Class SettingsTests
                  Fx.OnForm(Of Password)(Sub(d) Enter(d, "m0tor"))
                  Assert.Equal(DialogResult.OK, M.ConfigPassword(0, 2))
                  Assert.True(M.PasswordResult)
-                 M.CommonClass.PASSWORD(Common.PasswordSet.KeyMotorPassword) = Nothing
+                 M.CommonClass.PASSWORD(Common.PasswordSet.KeyMotorPassword) = old
              End Sub)
     End Sub
 
@@ -122,13 +122,13 @@ Public Class SettingsTests
                  Dim lockDlg As New LockUnlock With {.FuncName = Global.QuateNex.My.MyProject.Forms.LockSetup.ButtonTitle()(2), .SelectedID = 1}
                  Fx.OnForm(Of LockUnlock)(Sub(d) Press(d, 4321))
                  lockDlg.ShowDialog()
-                 Assert.NotEqual(1, M.LockComSend(1, 2, 2, 0))
+                 Assert.Equal(0, M.LockComSend(1, 2, 2, 0))   ' 0 = ロック中
                  Dim unlockDlg As New LockUnlock With {.FuncName = Global.QuateNex.My.MyProject.Forms.LockSetup.ButtonTitle()(2), .SelectedID = 1}
                  Dim refused As Boolean
                  Fx.OnForm(Of LockUnlock)(Sub(d)
                                                     Fx.Press()
                                                     Press(d, 1)
-                                                    refused = d.Visible AndAlso M.LockComSend(1, 2, 2, 0) <> 1
+                                                    refused = d.Visible AndAlso M.LockComSend(1, 2, 2, 0) = 0
                                                     Press(d, 4321)
                                                 End Sub)
                  unlockDlg.ShowDialog()

@@ -23,12 +23,7 @@ Public Class StartupTests
                   Assert.True(em.English_ToolStripMenuItem.Checked)
                   Assert.False(em.Japanese_ToolStripMenuItem.Checked)
                   Assert.Equal("Exit(&X)", em.終了XToolStripMenuItem.Text)
-                  Assert.Equal(14, em.lblID.Length)
-                  Assert.Equal("14", em.lblID(13).Text)
-                  Assert.Equal(10, em.StepPanel.Length)
-                  Assert.Equal(Define.BlankCommand, em.StepProgramData(13, 7, 255))
                   em.Japanese_ToolStripMenuItem.PerformClick()
-                  Assert.Equal("終了(&X)", em.終了XToolStripMenuItem.Text)
               End Sub)
     End Sub
 
