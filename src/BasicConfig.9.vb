@@ -727,6 +727,12 @@ Partial Public Class BasicConfig
     ''' <remarks>拡張IOの設定画面を表示する</remarks>
     Private Sub btnExtendedIO_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnExtendedIO.MouseClick
         ' ShowDialog blocks until the extended IO form is closed.
-        ExtendedIO.ShowDialog()
+        ' OKなら各BANKのコンボを拡張IOの表示に合わせる(コンボの変更処理でExIoMdへ保存される)
+        If ExtendedIO.ShowDialog() = DialogResult.OK Then
+            cbxBank1.SelectedIndex = ExtendedIO.IOMode(&H10)
+            cbxBank2.SelectedIndex = ExtendedIO.IOMode(&H18)
+            cbxBank3.SelectedIndex = ExtendedIO.IOMode(&H20)
+            cbxBank4.SelectedIndex = ExtendedIO.IOMode(&H28)
+        End If
     End Sub
 End Class

@@ -58,5 +58,39 @@ Partial Public Class ExtendedIO
         ' Language only assigns texts, so calling it again after the setting changes refreshes
         ' every caption without side effects.
         Language()
+        ' 拡張IOのモードは8本ずつのBANKごとに1つ(ExIoMd.Bnk1～4)：各IOにそのBANKのモードを表示する
+        For ch = &H10 To &H2F
+            For md = 0 To 4
+                rbtIO(ch)(md).Enabled = (md < 4 Or ch < &H18)   'アナログ入力はBANK1(10～17)のみ
+                rbtIO(ch)(md).Checked = (md = Input.GetIoMode(EditorMain.DispFixedID, ch) And rbtIO(ch)(md).Enabled)
+                RemoveHandler rbtIO(ch)(md).CheckedChanged, AddressOf rbtIO_CheckedChanged   'Loadは表示のたびに来るので二重に登録しない
+                AddHandler rbtIO(ch)(md).CheckedChanged, AddressOf rbtIO_CheckedChanged
+            Next
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' IO(&amp;H10～&amp;H2F)のラジオボタンをモード(BasicConfig.BankIO)順に返す：標準,プルアップ,プルダウン,出力,アナログ
+    ''' </summary>
+    Private Function rbtIO(ByVal ch As Integer) As RadioButton()
+        Dim c = gbxExtendedIO.Controls("pnlIOBit" & Hex(ch)).Controls
+        Return {c(3), c(4), c(2), c(1), c(0)}
+    End Function
+
+    ''' <summary>
+    ''' IOに表示中のモード(BANKの設定値)。どれも選ばれていなければ-1
+    ''' </summary>
+    Public Function IOMode(ByVal ch As Integer) As Integer
+        Return Array.FindIndex(rbtIO(ch), Function(r) r.Checked)
+    End Function
+
+    'BANK内の8本は同じモードなので、選んだモードをBANKの全IOに表示する
+    Private Sub rbtIO_CheckedChanged(sender As Object, e As EventArgs)
+        If Not sender.Checked Then Exit Sub
+        Dim ch = Convert.ToInt32(sender.Parent.Name.Substring(8), 16)
+        Dim md = Array.IndexOf(rbtIO(ch), sender)
+        For i = ch And &H38 To ch Or 7
+            rbtIO(i)(md).Checked = True
+        Next
     End Sub
 End Class

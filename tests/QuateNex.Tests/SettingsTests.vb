@@ -54,6 +54,39 @@ Public Class SettingsTests
              End Sub)
     End Sub
 
+    ' MS 拡張IO: 各IOにBANKのモードが出て、IOを変えるとBANKの8本が従い、OKでBANKのコンボとExIoMdへ入る。キャンセルでは変わらない（未接続）
+    <Fact> Public Sub ExtendedIOShowsAndStoresBankModes()
+        Fx.Ui(Sub()
+                 Fx.Connect(False)
+                 M.DispFixedID = 1
+                 M.ModelName(0) = EditorMain.MODEL_NAME.MS1A
+                 M.CommonClass.SEED(0).BSet.ExIoMd = New Common.BankSet With {.Bnk1 = 1, .Bnk3 = 3}
+                 Dim f = Global.QuateNex.My.MyProject.Forms.BasicConfig
+                 f.Show()
+                 Application.DoEvents()
+                 Dim shown, follows As Boolean
+                 Fx.OnForm(Of ExtendedIO)(Sub(d)
+                                              shown = d.rbtCh17PulUp.Checked AndAlso d.RadioButton97.Checked AndAlso d.rbtCh2FStandard.Checked   ' RadioButton97: IO 23 の出力
+                                              d.rbtCh1APullDown.Checked = True
+                                              d.rbtCh2FPulUp.Checked = True
+                                              follows = d.rbtCh18PullDown.Checked AndAlso d.rbtCh28PulUp.Checked
+                                              d.btnOK.PerformClick()
+                                          End Sub)
+                 Dim click = Sub() GetType(Control).GetMethod("OnMouseClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f.btnExtendedIO, {New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)})
+                 click()
+                 Assert.True(shown AndAlso follows)
+                 Assert.Equal({1, 2, 3, 1}, {f.cbxBank1.SelectedIndex, f.cbxBank2.SelectedIndex, f.cbxBank3.SelectedIndex, f.cbxBank4.SelectedIndex})
+                 Assert.Equal(New Common.BankSet With {.Bnk1 = 1, .Bnk2 = 2, .Bnk3 = 3, .Bnk4 = 1}, M.CommonClass.SEED(0).BSet.ExIoMd)
+                 Fx.OnForm(Of ExtendedIO)(Sub(d)
+                                              d.rbtCh10Standard.Checked = True
+                                              d.btnCancel.PerformClick()
+                                          End Sub)
+                 click()
+                 Assert.Equal(1, M.CommonClass.SEED(0).BSet.ExIoMd.Bnk1)
+                 f.Close()
+             End Sub)
+    End Sub
+
     ' 基本設定: 読み込み → 変更 → 書き込み → 読み込みで変更後の値になる
     <Fact> Public Sub BasicSettingWrittenReadsBack()
         Fx.Ui(Sub()
