@@ -215,6 +215,7 @@ Partial Public Class EditorMain
                                 AddHandler StepLabel(j)(u).MouseMove, AddressOf Panel1_MouseMove
                                 AddHandler StepLabel(j)(u).MouseUp, AddressOf Panel1_MouseUp
                                 StepLabel(j)(u).ContextMenuStrip = cmsEdit
+                                StepLabel(j)(u).ContextMenu = Nothing   ' Mono の TextBox は明示的に外さないと自前のメニューを出し、cmsEdit が開かない
                             Catch ex As Exception
                                 If Me.Debug_Mode Then DebugLog(Me.SizeLogFileName, "AddHandler StepLabel(lin)(col).DoubleClick, AddressOf ScriptStep_Click" + ex.Message)
                             End Try
@@ -526,14 +527,14 @@ Partial Public Class EditorMain
     End Sub
 
     ''' <summary>
-    ''' 行のダブルクリック：その行の編集ダイアログ(Input)を開く
+    ''' 行のダブルクリック：その行の編集ダイアログ(Input)を開く。閉じたら破棄する（破棄しないと Input.InputDialog は次から Nothing を返す）
     ''' </summary>
     Public Sub ScriptStep_Click(ByVal sender As Object, ByVal e As MouseEventArgs)
         Dim dlg As Input
         InputStepNo = ScriptRowIndex(sender)
         If gStepNo + InputStepNo > DefineClass.MaxLineNo(DispFixedID - 1) - 1 Then Exit Sub
         dlg = Input.InputDialog
-        If dlg IsNot Nothing Then dlg.ShowDialog(Me)
+        If dlg IsNot Nothing Then dlg.ShowDialog(Me) : dlg.Dispose()
     End Sub
 
     ''' <summary>

@@ -302,10 +302,10 @@ Partial Public Class Input
                 End If
             Next
             s = NumericNone.Length()
-            ' The last two characters are cut off, so ERR_MSG_NUMERIC_CHECK_2 must end with the
-            ' two characters to drop after the final number. Example: if fields 2 and 4 fail, the
-            ' text is prefix, "2", separator, "4", separator, then trimmed, then the closing text.
-            NumericNone = NumericNone.Substring(0, s - 2) & EditorMain.ERR_MSG_NUMERIC_CHECK_3
+            ' The separator after the final number is cut off by its own length ("、" is one
+            ' character, ", " two). Example: if fields 2 and 4 fail, the text is prefix, "2",
+            ' separator, "4", separator, then trimmed, then the closing text.
+            NumericNone = NumericNone.Substring(0, s - EditorMain.ERR_MSG_NUMERIC_CHECK_2.Length) & EditorMain.ERR_MSG_NUMERIC_CHECK_3
             Return NumericNone
         Else
             Return ""
@@ -503,12 +503,10 @@ Partial Public Class Input
         Dim ScrNo As Integer
         Dim Ans As DialogResult
         Dim ModelID As Integer
-        Dim Command As Integer
 
         ' The line number is 1-based, and ScrNo equals it here.
         SubScr = CInt(nudDataBox1.Value)
         ScrNo = SubScr
-        Command = EditorMain.SPDUndo(EditorMain.UndoDisp, SubScr - 1)
 
         Ans = EditorMain.CutLine(SubScr, ScrNo)
         ' Only a confirmed cut clears the modify flag and refreshes the script buttons. SubScr is

@@ -73,6 +73,9 @@ Public Class ScriptPrintRangeDlg
 
 
     Private Sub btnOK_MouseClick(sender As Object, e As MouseEventArgs) Handles btnOK.MouseClick
+        ' Mono では打ち込んだ文字がまだ Value に入っていないことがある：表示中の文字を範囲内で Value に入れる
+        nudStart.Value = Math.Min(nudStart.Maximum, Math.Max(nudStart.Minimum, Val(nudStart.Text)))
+        nudEnd.Value = Math.Min(nudEnd.Maximum, Math.Max(nudEnd.Minimum, Val(nudEnd.Text)))
         EditorMain.Print_StartLine = CInt(nudStart.Value)
         EditorMain.Print_EndLine = CInt(nudEnd.Value)
         Me.Close()

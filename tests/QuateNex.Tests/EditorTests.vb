@@ -1,3 +1,4 @@
+Imports System.Reflection
 Imports QuateNex
 
 <Collection("App")>
@@ -150,6 +151,91 @@ Public Class EditorTests
                  M.コピーTToolStripMenuItem.PerformClick()
                  Assert.Equal(3, M.Cpy_Count)
                  Assert.Equal({L2, LBL, L1}, M.ClipBoard.Take(3).ToArray())
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TwoLinesEnteredOneAfterTheOther()
+        F.Ui(Sub()
+                 Setup({}, 0, 0)
+                 For row = 0 To 1     ' 閉じた後も次の行でダイアログが開く
+                     F.OnForm(Of Input)(Sub(dlg)
+                                            dlg.DataBox2.SelectedIndex = M.DefineClass.ParamForm_Find(M.DispFixedID, 0, &H66)
+                                            dlg.DataBox3_1.Text = "100" : dlg.DataBox4_1.Text = "-1000"
+                                            dlg.btnCange.PerformClick()
+                                        End Sub)
+                     M.ScriptStep_Click(M.StepPanel(row), Nothing)
+                     Assert.Equal(L1, Ln(M.gStepNo + row))
+                 Next
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DeleteInDialogRemovesFilledLine()
+        F.Ui(Sub()
+                 Setup({L1, L2}, 0, 0)
+                 M.gStepNo = 1
+                 F.OnForm(Of Input)(Sub(dlg)
+                                        F.Press(Global.QuateNex.My.MyProject.Forms.MessageBoxDlg.BTN_TTL_OK)
+                                        dlg.btnDelete.PerformClick()
+                                    End Sub)
+                 M.ScriptStep_Click(M.StepPanel(0), Nothing)
+                 Assert.Equal(L2, Ln(1))
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub EmptyWaitTimeNamesItsField()
+        F.Ui(Sub()
+                 Dim msg As String = Nothing
+                 Setup({}, 0, 0)
+                 F.OnForm(Of Input)(Sub(dlg)
+                                        dlg.DataBox2.SelectedIndex = M.DefineClass.ParamForm_Find(M.DispFixedID, 0, &H79)
+                                        dlg.DataBox3_1.Text = ""
+                                        F.OnForm(Of MessageBoxDlg)(Sub(b)
+                                                                       msg = b.Message.Text
+                                                                       b.Close()
+                                                                   End Sub)
+                                        dlg.btnCange.PerformClick()
+                                        dlg.Close()
+                                    End Sub)
+                 M.ScriptStep_Click(M.StepPanel(0), Nothing)
+                 Assert.Equal("パラメータ 1 に数値が入力されていません。", msg)
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RightClickOnCellOpensEditMenu()
+        F.Ui(Sub()
+                 Dim opened As Boolean = False
+                 Dim h As System.ComponentModel.CancelEventHandler = Sub(o, ev)
+                                                                         opened = True : ev.Cancel = True
+                                                                     End Sub
+                 AddHandler M.cmsEdit.Opening, h
+                 ' セルを右クリック（ボタンを押して離す）
+                 Dim wp = GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance)
+                 For Each msg In {&H204, &H205}
+                     wp.Invoke(M.StepLabel(0)(2), New Object() {Message.Create(M.StepLabel(0)(2).Handle, msg, New IntPtr(If(msg = &H204, 2, 0)), New IntPtr(&H50005))})
+                 Next
+                 RemoveHandler M.cmsEdit.Opening, h
+                 Assert.True(opened)
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PrintRangeUsesTypedLines()
+        F.Ui(Sub()
+                 ' 2 回続けて範囲を打ち込み OK（Mono では打ち込んだ文字がまだ Value に入っていないことがある）
+                 For Each r In {({6, 6}), ({2, 5})}
+                     F.OnForm(Of ScriptPrintRangeDlg)(Sub(d)
+                                                          d.rbtRange.Checked = True
+                                                          d.nudStart.Controls.OfType(Of TextBox).First().Text = r(0).ToString
+                                                          d.nudEnd.Controls.OfType(Of TextBox).First().Text = r(1).ToString
+                                                          GetType(Control).GetMethod("OnMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(d.btnOK, New Object() {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+                                                      End Sub)
+                     M.tsmiScriptPRange.PerformClick()
+                     Assert.Equal(r, {M.Print_StartLine, M.Print_EndLine})
+                 Next
              End Sub)
     End Sub
 End Class
