@@ -180,7 +180,7 @@ Partial Public Class FileBatDlg
 
     End Sub
 
-    Private Sub btnClose_Click(sender As Object, e As MouseEventArgs) Handles btnClose.Click
+    Private Sub btnClose_Click(sender As Object, e As EventArgs) Handles btnClose.Click
         tsslbStatus.Text = ""
 
         ' Handlers are removed before closing so later events no longer call into this form.

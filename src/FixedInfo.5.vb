@@ -8,6 +8,8 @@ Partial Public Class FixedInfo
     Private Sub tbxModelData_Validated(sender As Object, e As EventArgs) Handles tbxModelData.Validated, tbxSerialData.Validated, tbxFirmVerUpper.Validated, tbxConformEditorVerUpper.Validated, cbxModeData.SelectedIndexChanged, cbxFeedbackData.SelectedIndexChanged, nudInstantCurData.ValueChanged, nudMaxADRateData.ValueChanged, nudInstantTimeData.ValueChanged, nudPulseData.ValueChanged, nudMotorVoaltageData.ValueChanged, nudMotorTypeData.ValueChanged, nudMotorMaxCurData.ValueChanged, nudMaxRevData.ValueChanged, nudMaxCurData.ValueChanged
 
         If DispBusy Then Exit Sub
+        ' 表示モードでは隠れた空の入力欄を取り込まない（Mono は隠れた欄にも Validated を送る）
+        If EditorMain.Debug_Mode = 0 And EditorMain.Mainte_Mode = 0 Then Exit Sub
 
         If sender.Equals(tbxModelData) Then
 

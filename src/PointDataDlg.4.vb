@@ -57,7 +57,6 @@ Partial Public Class PointDataDlg
     Public Sub OneIDPointDisp(ByVal ID As Integer)
 
         Dim COLDisp(3) As String
-        Dim RowData As DataGridViewRow
 
         Dim i As Integer
         Dim j As Integer
@@ -77,17 +76,9 @@ Partial Public Class PointDataDlg
         End If
         ' *****************************************************************
         iniDisp = True
-        ' Adding a blank row before SelectAll leaves at least one real row selected; the loop then
-        ' removes every row except the new-row placeholder, so the grid is empty before it is
-        ' rebuilt.
-        dgvPData(ID - 1).Rows.Add(COLDisp)
-        dgvPData(ID - 1).SelectAll()
-
-        For Each RowData In dgvPData(ID - 1).SelectedRows
-            If RowData.IsNewRow = False Then
-                dgvPData(ID - 1).Rows.Remove(RowData)
-            End If
-        Next
+        ' The grid is emptied before it is rebuilt (Mono's SelectedRows stays empty after
+        ' SelectAll in this selection mode, so removing the selected rows left the old rows).
+        dgvPData(ID - 1).Rows.Clear()
 
         ' One row per point: column 0 is the 1-based point number, and columns 1 and 2 come from
         ' PointData(ID-1, i, 0) and (ID-1, i, 1). For i = 0 the first cell is "1". COLDisp(3) is

@@ -53,12 +53,10 @@ Partial Public Class PointDataDlg
                 End If
 
                 With dgvPData(id - 1).Rows(row - 1)
-                    ' An emptied cell is taken as 0 before parsing.
-                    If dgvPData(id - 1).Item(col - 1, row - 1).Value = Nothing Then
-                        dgvPData(id - 1).Item(col - 1, row - 1).Value = 0
-                    End If
-
-                    col_str = dgvPData(id - 1).Item(col - 1, row - 1).Value.ToString()
+                    ' An emptied cell is taken as 0 before parsing. The typed text is read from
+                    ' EditedFormattedValue: on Mono, Value still holds the old value here.
+                    col_str = dgvPData(id - 1).Item(col - 1, row - 1).EditedFormattedValue.ToString()
+                    If col_str = "" Then col_str = "0"
 
                     ' Text that is not a whole number, including decimals and full-width digits,
                     ' goes to the not-numeric warning.
@@ -130,7 +128,8 @@ Partial Public Class PointDataDlg
                     End If
                     ' The cell is always rewritten from PointData. A rejected or cancelled entry
                     ' shows the old value again, and an accepted one shows as stored, so "007"
-                    ' becomes 7.
+                    ' becomes 7 (on Windows; Mono commits the typed text after this event, so its
+                    ' grid shows that text until the next refill).
                     dgvPData(id - 1).Item(col - 1, row - 1).Value = EditorMain.PointData(id - 1, row - 1, col - 2)
                 End With
             End If
@@ -493,7 +492,7 @@ Partial Public Class PointDataDlg
     End Sub
 
     '2015/10/15 add start
-    Private Sub btnReleaseAStop_Click(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnAllReset.Click
+    Private Sub btnReleaseAStop_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAllReset.Click
         ' The button passes its click on to EditorMain's handler.
         EditorMain.btnReleaseAStop_Click(sender, e)
     End Sub

@@ -109,14 +109,15 @@ Public Class PointsTests
                  b.btnBatWrite.PerformClick()
                  Do While b.btnClose.Enabled = False : Wait(50) : Loop
                  F.Press(ok)   ' 再起動の案内
-                 b.Close()
+                 b.btnClose.PerformClick()
+                 Assert.False(b.Visible)
                  M.PointData(0, 1, 0) = 0
                  Assert.Equal(0, M.AllPointRead(1))
                  Assert.Equal(-123, M.PointData(0, 1, 0))
              End Sub, 180)
     End Sub
     <Fact>
-    Public Sub PointGoMovesToThePointAndNextToTheFollowingOne()
+    Public Sub PointGoMovesToThePointNextToTheFollowingOneAndReleaseEndsTheForcedStop()
         F.Ui(Sub()
                  Connect()
                  M.PointData(0, 1, 0) = 1500 : M.PointData(0, 1, 1) = 20000
@@ -143,8 +144,46 @@ Public Class PointsTests
                  M.NowPosDisp(1)
                  Assert.Equal(3, CInt(d.nudPtNo.Value))
                  Assert.Equal(-700, M.NPosTbl(0))
+                 M.btnAStop_Click(M.btnAStop, EventArgs.Empty)
+                 d.btnAllReset.PerformClick()   ' 強制停止解除（点データ画面）
+                 Assert.Equal(M.NORMAL_ASTOP_BCOLOR, M.btnAStop.BackColor)
                  d.SelIDf(0) = 0
                  F.OnForm(Of MessageBoxDlg)(Sub(m) m.Close(), every:=True)   ' 閉じるときの JOG 速度の範囲警告（前のテストが変えた設定しだい）
+                 d.Close()
+             End Sub)
+    End Sub
+
+    ''' <summary>点データ画面を開く（ソフトリミットを広げ、閉じるときの JOG 速度の範囲警告は閉じる）</summary>
+    Private Function OpenPointWindow() As PointDataDlg
+        M.CommonClass.SEED(0).MSet.CwLmt = 8000000 : M.CommonClass.SEED(0).MSet.CcwLmt = -8000000
+        F.OnForm(Of MessageBoxDlg)(Sub(m) m.Close(), every:=True)
+        Dim d = Global.QuateNex.My.MyProject.Forms.PointDataDlg
+        d.Show()
+        Return d
+    End Function
+
+    <Fact>
+    Public Sub ValueTypedInTheGridIsStoredAsPointData()
+        F.Ui(Sub()
+                 M.PointData(0, 0, 0) = 0
+                 Dim g = OpenPointWindow().dgvPData(0)
+                 g.CurrentCell = g.Item(1, 0)
+                 g.BeginEdit(True)
+                 g.EditingControl.Text = "1000"
+                 g.CurrentCell = g.Item(1, 1)
+                 g.FindForm().Close()
+                 Assert.Equal(1000, M.PointData(0, 0, 0))
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RefilledGridHoldsOneRowPerPoint()
+        F.Ui(Sub()
+                 Dim d = OpenPointWindow()
+                 M.PointData(0, 1, 0) = -2000
+                 d.OneIDPointDisp(1)   ' ファイルから開いた後と同じ表示し直し
+                 Assert.Equal(M.DefineClass.MaxPoint, d.dgvPData(0).Rows.Count)
+                 Assert.Equal("-2000", d.dgvPData(0).Item(1, 1).Value)
                  d.Close()
              End Sub)
     End Sub

@@ -99,6 +99,18 @@ Public Class SettingsTests
              End Sub)
     End Sub
 
+    ' 固定設定表示（表示モード）: 閉じて開き直してもユニットの固定値はそのまま
+    <Fact> Public Sub FixedSettingsViewKeepsTheUnitsValues()
+        Fx.Ui(Sub()
+                 M.DispFixedID = 1
+                 Dim before = M.CommonClass.SEED(0).FSet
+                 Fx.OnForm(Of FixedInfo)(Sub(f) f.Close())
+                 M.固定設定表示BToolStripMenuItem.PerformClick()
+                 Assert.Equal("MC1A3", M.CommonClass.SEED(0).FSet.Model.Trim())
+                 Assert.Equal(before.FirmVer.Ver, M.CommonClass.SEED(0).FSet.FirmVer.Ver)
+             End Sub)
+    End Sub
+
     ' パスワード: 誤ったパスワードは拒否され、正しいパスワードは通る
     <Fact> Public Sub WrongPasswordIsRefused()
         Fx.Ui(Sub()
