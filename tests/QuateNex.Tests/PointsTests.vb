@@ -155,6 +155,8 @@ Public Class PointsTests
 
     ''' <summary>点データ画面を開く（ソフトリミットを広げ、閉じるときの JOG 速度の範囲警告は閉じる）</summary>
     Private Function OpenPointWindow() As PointDataDlg
+        Connect()
+        Assert.Equal(0, M.ConfigRead(1, 1))   ' 画面を開くときと同じくユニットの設定を読む
         M.CommonClass.SEED(0).MSet.CwLmt = 8000000 : M.CommonClass.SEED(0).MSet.CcwLmt = -8000000
         F.OnForm(Of MessageBoxDlg)(Sub(m) m.Close(), every:=True)
         Dim d = Global.QuateNex.My.MyProject.Forms.PointDataDlg
