@@ -440,8 +440,8 @@ Partial Public Class EditorMain
         Loop While DateTime.Now < limit
     End Sub
 
-    ''' <summary>CommonClass の CAN ポート設定を SerialPort に反映する（開いていれば CAN を閉じてから）</summary>
-    Public Sub CANSerialConfiguration()
+    ''' <summary>CommonClass の CAN ポート設定を SerialPort に反映する（開いていれば CAN を閉じてから）。0 = 正常, -1 = ポート名が使えない（報告済み）</summary>
+    Public Function CANSerialConfiguration() As Integer
         If SerialPort Is Nothing Then
             SerialPort = New System.IO.Ports.SerialPort()
             AddHandler SerialPort.ErrorReceived, AddressOf SerialPort_ErrorReceived
@@ -455,12 +455,19 @@ Partial Public Class EditorMain
                 MessageBx(ERR_MSG_CANUSB_SETUP_CLOSE() & StrCrLf & ex.Message, TTL_SERIAL_PORT(), MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Try
         End If
-        With CommonClass
-            SerialPort.PortName = .CANPortName : SerialPort.BaudRate = .CANBaudRate : SerialPort.Parity = .CANParity
-            SerialPort.DataBits = .CANDataBits : SerialPort.StopBits = .CANStopBits : SerialPort.Handshake = .CANHandshake
-            SerialPort.ReadBufferSize = .CANReadBuffer : SerialPort.WriteBufferSize = .CANWriteBuffer
-        End With
-    End Sub
+        Try
+            With CommonClass
+                SerialPort.PortName = .CANPortName : SerialPort.BaudRate = .CANBaudRate : SerialPort.Parity = .CANParity
+                SerialPort.DataBits = .CANDataBits : SerialPort.StopBits = .CANStopBits : SerialPort.Handshake = .CANHandshake
+                SerialPort.ReadBufferSize = .CANReadBuffer : SerialPort.WriteBufferSize = .CANWriteBuffer
+            End With
+        Catch ex As ArgumentException
+            ' 空などの使えないポート名（設定の OK・起動時・接続時）：ポートを開けない時と同じく知らせる
+            MessageBx(ERR_MSG_CAN_PORT_OPEN() & StrCrLf & CommonClass.CANPortName & " : " & ex.Message, TTL_ERR_CAN_PORT_CONNECT(), MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return -1
+        End Try
+        Return 0
+    End Function
 
     ''' <summary>
     ''' ポートを開き、USB-CAN インターフェースを CAN バスに接続する（C → S8 → V → O）。0 = 正常, -1 = 失敗
@@ -470,7 +477,7 @@ Partial Public Class EditorMain
         Dim cmd() As String = {"S8", "V", "O"}
         Dim i As Integer
         Try
-            CANSerialConfiguration()
+            If CANSerialConfiguration() <> 0 Then COMEnable = False : CANEnable = False : Return -1
             SerialPort.Open()
         Catch ex As Exception
             COMEnable = False : CANEnable = False

@@ -241,8 +241,9 @@ Partial Public Class EditorMain
     End Sub
 
 
+    ' 速度欄を離れた時に調べる（Mono はフォームを閉じる時に全コントロールの Validated を起こすので Validated では閉じる度に警告が出る）
     Private Sub nudJOGSpeed1_Validated(ByVal sender As Object, ByVal e As System.EventArgs) _
-                                                                Handles nudJOGSpeed1.Validated, nudJOGSpeed2.Validated
+                                                                Handles nudJOGSpeed1.Leave, nudJOGSpeed2.Leave
         Dim inputSpeed As Integer
         Dim mincheck As Integer
         Dim maxcheck As Integer

@@ -218,6 +218,8 @@ Partial Public Class EditorMain
         If MonitorStop Or Not CANEnable Then Exit Sub
         MonitorStop = True : tmMonitStart = DateTime.Now
         For ID = 1 To MAX_CTRL_OBJ
+            ' 応答しなくなったユニットは ID ラベルのクリックと同じく（CheckConnectID）報告して未接続にし、他の ID を続ける
+            If ConnectedID(ID - 1) <> UNCONNECTED_ Then CheckConnectID(ID) : If ConnectedID(ID - 1) = UNCONNECTED_ And ID = DispFixedID Then DispIDControlEnable()
             If ConnectedID(ID - 1) <> UNCONNECTED_ Then MotionStateDisp(ID, 0)
         Next
         ID = DispFixedID
@@ -250,6 +252,10 @@ Partial Public Class EditorMain
         '=== クラスの生成と設定ファイルの読み込み
         CommonClass = New Common : DefineClass = New Define : ScriptClass = New SEEDScript : Fnc = New Fnc
         CurrentFolder = CurDir() : CommonClass.CurrentFolder = CurrentFolder
+        ' 起動オプション（保守モードは読む設定ファイルを決めるので LoadConfig の前）：/mainte 保守, /debug デバッグ, /contpgo 連続ポイントGO。無ければ通常モード
+        Dim args() As String = Environment.GetCommandLineArgs()
+        Mainte_Mode = If(args.Contains("/mainte", StringComparer.OrdinalIgnoreCase), 1, 0) : Debug_Mode = If(args.Contains("/debug", StringComparer.OrdinalIgnoreCase), 1, 0)
+        ContinuousPointGO = args.Contains("/contpgo", StringComparer.OrdinalIgnoreCase)
         LoadConfig()
         If Not File.Exists(CurrentFolder & "\" & If(Mainte_Mode = 1, Define.CommonFileNameMainte, Define.CommonFileName)) Then SaveConfig()
         '=== ユニット毎の配列（ID-1 で参照、受信した ID は 1～15）

@@ -257,11 +257,11 @@ Partial Public Class PointDataDlg
             nudPDJOGSpeed1(i).ImeMode = Windows.Forms.ImeMode.Disable
             nudPDJOGSpeed1(i).Maximum = Convert.ToDecimal(65535)
             ' Speeds run from 1 to 65535, the unsigned 16-bit range, so a speed can never be zero.
-            ' Both speed boxes share one Validated handler.
+            ' Both speed boxes share one handler, run on Leave (Mono validates every control when a form closes).
             nudPDJOGSpeed1(i).Minimum = 1
             nudPDJOGSpeed1(i).Value = 1
             AddHandler nudPDJOGSpeed1(i).Leave, AddressOf nud_TextChanged
-            AddHandler nudPDJOGSpeed1(i).Validated, AddressOf nudSpeed_Validated
+            AddHandler nudPDJOGSpeed1(i).Leave, AddressOf nudSpeed_Validated
 
             ToolTip1.SetToolTip(nudPDJOGSpeed1(i), PD_STR(22, EditorMain.CommonClass.DisplayLanguge))
 
@@ -275,7 +275,7 @@ Partial Public Class PointDataDlg
             nudPDJOGSpeed2(i).Minimum = 1
             nudPDJOGSpeed2(i).Value = 1
             AddHandler nudPDJOGSpeed2(i).Leave, AddressOf nud_TextChanged
-            AddHandler nudPDJOGSpeed2(i).Validated, AddressOf nudSpeed_Validated
+            AddHandler nudPDJOGSpeed2(i).Leave, AddressOf nudSpeed_Validated
             ToolTip1.SetToolTip(nudPDJOGSpeed2(i), PD_STR(22, EditorMain.CommonClass.DisplayLanguge))
 
             'radioSpeed

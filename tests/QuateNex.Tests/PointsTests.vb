@@ -144,8 +144,52 @@ Public Class PointsTests
                  Assert.Equal(3, CInt(d.nudPtNo.Value))
                  Assert.Equal(-700, M.NPosTbl(0))
                  d.SelIDf(0) = 0
-                 F.OnForm(Of MessageBoxDlg)(Sub(m) m.Close(), every:=True)   ' 閉じるときの JOG 速度の範囲警告（前のテストが変えた設定しだい）
                  d.Close()
+             End Sub)
+    End Sub
+
+    ' 連続ポイントGO（起動オプション /contpgo で ContinuousPointGO）：開始 1・終了 3 で、ユニットはポイント 1, 2, 3 と動く
+    <Fact>
+    Public Sub ContinuousPointGoMovesThroughThePoints()
+        F.Ui(Sub()
+                 Connect()
+                 For p = 1 To 3 : M.PointData(0, p - 1, 0) = {500, 1500, -700}(p - 1) : M.PointData(0, p - 1, 1) = 20000 : Next
+                 Assert.Equal(0, M.AllPointWrite(1))
+                 M.ContinuousPointGO = True
+                 Dim d = Global.QuateNex.My.MyProject.Forms.PointDataDlg
+                 d.Show()
+                 d.SelIDf(0) = 1 : d.ckbPCExecute.Checked = False
+                 d.btnEnd.PerformClick()
+                 d.nudPtNo.Value = 1 : d.nudEndPtNo.Value = 3
+                 F.Press(Global.QuateNex.My.MyProject.Forms.MessageBoxDlg.BTN_TTL_OK)   ' モータ OFF なら ON の確認
+                 d.btnPointGo.PerformClick()
+                 Dim highest As Integer = Integer.MinValue   ' ポイント 1 に着いてからの最高位置
+                 Assert.True(F.WaitFor(Function()
+                                           M.NowPosDisp(1)
+                                           If M.NPosTbl(0) = 500 OrElse highest > Integer.MinValue Then highest = Math.Max(highest, M.NPosTbl(0))
+                                           Return highest > Integer.MinValue AndAlso M.NPosTbl(0) = -700
+                                       End Function))
+                 Assert.Equal(1500, highest)   ' ポイント 2 を通った
+                 d.SelIDf(0) = 0
+                 d.Close()
+                 M.ContinuousPointGO = False
+             End Sub)
+    End Sub
+
+    ' 閉じる時（Mono はフォームの全コントロールを検証する）に JOG 速度の警告を出さない
+    <Fact>
+    Public Sub ClosingWindowsRaisesNoSpeedWarning()
+        F.Ui(Sub()
+                 Connect()
+                 Dim shown As New List(Of String)
+                 F.OnForm(Of MessageBoxDlg)(Sub(m)
+                                                shown.Add(m.msg) : m.Close()
+                                            End Sub, every:=True)
+                 Dim d = Global.QuateNex.My.MyProject.Forms.PointDataDlg
+                 d.Show()
+                 d.Close()
+                 M.ValidateChildren()
+                 Assert.Empty(shown)
              End Sub)
     End Sub
 End Class

@@ -137,6 +137,31 @@ Public Class SettingsTests
              End Sub)
     End Sub
 
+    ' 保守モード（起動オプション /mainte で Mainte_Mode = 1）: 固定設定の機種・シリアルを変えてユニット 1 へ送信すると、電源を入れ直した後も同じ値が読める（最後に戻す）
+    <Fact> Public Sub FixedSettingsSentInMaintenanceModeReadBackAfterPowerCycle()
+        Dim old As String() = Nothing, back As String() = Nothing
+        Dim click = Sub(c As Control) GetType(Control).GetMethod("OnMouseClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)})
+        For Each v As String() In {({"MC3A3", "0102030405"}), Nothing}
+            Fx.Ui(Sub()
+                      M.Mainte_Mode = 1 : M.DispFixedID = 1 : M.MotorOnOff(1, 0)
+                      Fx.OnForm(Of MessageBoxDlg)(Sub(m) m.Controls.OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick(), every:=True)
+                      Fx.OnForm(Of Password)(Sub(p) Enter(p, ""), every:=True)
+                      Fx.OnForm(Of FixedInfo)(Sub(d)
+                                                  click(d.btnRead)
+                                                  If v Is Nothing Then back = {d.tbxModelData.Text, d.tbxSerialData.Text} Else old = {d.tbxModelData.Text, d.tbxSerialData.Text}
+                                                  Dim put = If(v, old)
+                                                  d.tbxModelData.Text = put(0) : d.tbxSerialData.Text = put(1)
+                                                  click(d.btnSend)
+                                                  d.Close()
+                                              End Sub)
+                      M.固定設定表示BToolStripMenuItem.PerformClick()
+                      M.Mainte_Mode = 0
+                  End Sub)
+            Fx.Unit("off 1") : Fx.Unit("on 1")
+        Next
+        Assert.Equal({"MC3A3", "0102030405"}, back)
+    End Sub
+
     ' ID変更: ユニット 1 の ID を 5 に変えると、電源を入れ直して再接続した後は ID 5 として接続される（最後に 1 へ戻す）
     <Fact> Public Sub ChangedIDShowsAfterReconnect()
         For Each ids As Integer() In {({1, 5}), ({5, 1})}
