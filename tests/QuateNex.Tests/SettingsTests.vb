@@ -27,6 +27,7 @@ Public Class SettingsTests
         Fx.Ui(Sub()
                  Fx.Connect(False)
                  M.DispFixedID = 1
+                 Dim keep = M.CommonClass.SEED(0).BSet, keepModel = M.ModelName(0)   ' 後のテストのユニット 1（応答モードなど）のため最後に戻す
                  M.ModelName(0) = EditorMain.MODEL_NAME.SEED2
                  Dim b As Common.BasicSetup
                  b.ID = 1
@@ -50,6 +51,7 @@ Public Class SettingsTests
                  Assert.True(f.rbtCh4OutputD.Checked AndAlso f.ckbFStopH2.Checked AndAlso f.ckbOROTH4.Checked)
                  f.Close()
                  M.BasicConfigFileWrite(1, fileB)
+                 M.CommonClass.SEED(0).BSet = keep : M.ModelName(0) = keepModel
                  Assert.Equal(File.ReadAllText(fileA), File.ReadAllText(fileB))
              End Sub)
     End Sub
@@ -156,8 +158,8 @@ Public Class SettingsTests
                                               End Sub)
                       M.固定設定表示BToolStripMenuItem.PerformClick()
                       M.Mainte_Mode = 0
+                      Fx.Unit("off 1") : Fx.Unit("on 1")   ' UI スレッドの中で：モニタが電源断を見て未接続にしないように
                   End Sub)
-            Fx.Unit("off 1") : Fx.Unit("on 1")
         Next
         Assert.Equal({"MC3A3", "0102030405"}, back)
     End Sub
