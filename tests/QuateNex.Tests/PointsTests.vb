@@ -148,17 +148,15 @@ Public Class PointsTests
                  d.btnAllReset.PerformClick()   ' 強制停止解除（点データ画面）
                  Assert.Equal(M.NORMAL_ASTOP_BCOLOR, M.btnAStop.BackColor)
                  d.SelIDf(0) = 0
-                 F.OnForm(Of MessageBoxDlg)(Sub(m) m.Close(), every:=True)   ' 閉じるときの JOG 速度の範囲警告（前のテストが変えた設定しだい）
                  d.Close()
              End Sub)
     End Sub
 
-    ''' <summary>点データ画面を開く（ソフトリミットを広げ、閉じるときの JOG 速度の範囲警告は閉じる）</summary>
+    ''' <summary>点データ画面を開く（ソフトリミットを広げる）</summary>
     Private Function OpenPointWindow() As PointDataDlg
         Connect()
         Assert.Equal(0, M.ConfigRead(1, 1))   ' 画面を開くときと同じくユニットの設定を読む
         M.CommonClass.SEED(0).MSet.CwLmt = 8000000 : M.CommonClass.SEED(0).MSet.CcwLmt = -8000000
-        F.OnForm(Of MessageBoxDlg)(Sub(m) m.Close(), every:=True)
         Dim d = Global.QuateNex.My.MyProject.Forms.PointDataDlg
         d.Show()
         Return d
@@ -187,6 +185,51 @@ Public Class PointsTests
                  Assert.Equal(M.DefineClass.MaxPoint, d.dgvPData(0).Rows.Count)
                  Assert.Equal("-2000", d.dgvPData(0).Item(1, 1).Value)
                  d.Close()
+             End Sub)
+    End Sub
+
+    ' 連続ポイントGO（起動オプション /contpgo で ContinuousPointGO）：開始 1・終了 3 で、ユニットはポイント 1, 2, 3 と動く
+    <Fact>
+    Public Sub ContinuousPointGoMovesThroughThePoints()
+        F.Ui(Sub()
+                 Connect()
+                 For p = 1 To 3 : M.PointData(0, p - 1, 0) = {500, 1500, -700}(p - 1) : M.PointData(0, p - 1, 1) = 20000 : Next
+                 Assert.Equal(0, M.AllPointWrite(1))
+                 M.ContinuousPointGO = True
+                 Dim d = Global.QuateNex.My.MyProject.Forms.PointDataDlg
+                 d.Show()
+                 d.SelIDf(0) = 1 : d.ckbPCExecute.Checked = False
+                 d.btnEnd.PerformClick()
+                 d.nudPtNo.Value = 1 : d.nudEndPtNo.Value = 3
+                 F.Press(Global.QuateNex.My.MyProject.Forms.MessageBoxDlg.BTN_TTL_OK)   ' モータ OFF なら ON の確認
+                 d.btnPointGo.PerformClick()
+                 Dim highest As Integer = Integer.MinValue   ' ポイント 1 に着いてからの最高位置
+                 Assert.True(F.WaitFor(Function()
+                                           M.NowPosDisp(1)
+                                           If M.NPosTbl(0) = 500 OrElse highest > Integer.MinValue Then highest = Math.Max(highest, M.NPosTbl(0))
+                                           Return highest > Integer.MinValue AndAlso M.NPosTbl(0) = -700
+                                       End Function))
+                 Assert.Equal(1500, highest)   ' ポイント 2 を通った
+                 d.SelIDf(0) = 0
+                 d.Close()
+                 M.ContinuousPointGO = False
+             End Sub)
+    End Sub
+
+    ' 閉じる時（Mono はフォームの全コントロールを検証する）に JOG 速度の警告を出さない
+    <Fact>
+    Public Sub ClosingWindowsRaisesNoSpeedWarning()
+        F.Ui(Sub()
+                 Connect()
+                 Dim shown As New List(Of String)
+                 F.OnForm(Of MessageBoxDlg)(Sub(m)
+                                                shown.Add(m.msg) : m.Close()
+                                            End Sub, every:=True)
+                 Dim d = Global.QuateNex.My.MyProject.Forms.PointDataDlg
+                 d.Show()
+                 d.Close()
+                 M.ValidateChildren()
+                 Assert.Empty(shown)
              End Sub)
     End Sub
 End Class

@@ -27,6 +27,7 @@ Public Class SettingsTests
         Fx.Ui(Sub()
                  Fx.Connect(False)
                  M.DispFixedID = 1
+                 Dim keep = M.CommonClass.SEED(0).BSet, keepModel = M.ModelName(0)   ' 後のテストのユニット 1（応答モードなど）のため最後に戻す
                  M.ModelName(0) = EditorMain.MODEL_NAME.SEED2
                  Dim b As Common.BasicSetup
                  b.ID = 1
@@ -50,6 +51,7 @@ Public Class SettingsTests
                  Assert.True(f.rbtCh4OutputD.Checked AndAlso f.ckbFStopH2.Checked AndAlso f.ckbOROTH4.Checked)
                  f.Close()
                  M.BasicConfigFileWrite(1, fileB)
+                 M.CommonClass.SEED(0).BSet = keep : M.ModelName(0) = keepModel
                  Assert.Equal(File.ReadAllText(fileA), File.ReadAllText(fileB))
              End Sub)
     End Sub
@@ -180,6 +182,31 @@ Public Class SettingsTests
                  Assert.True(refused)
                  Assert.Equal(1, M.LockComSend(1, 2, 2, 0))
              End Sub)
+    End Sub
+
+    ' 保守モード（起動オプション /mainte で Mainte_Mode = 1）: 固定設定の機種・シリアルを変えてユニット 1 へ送信すると、電源を入れ直した後も同じ値が読める（最後に戻す）
+    <Fact> Public Sub FixedSettingsSentInMaintenanceModeReadBackAfterPowerCycle()
+        Dim old As String() = Nothing, back As String() = Nothing
+        Dim click = Sub(c As Control) GetType(Control).GetMethod("OnMouseClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)})
+        For Each v As String() In {({"MC3A3", "0102030405"}), Nothing}
+            Fx.Ui(Sub()
+                      M.Mainte_Mode = 1 : M.DispFixedID = 1 : M.MotorOnOff(1, 0)
+                      Fx.OnForm(Of MessageBoxDlg)(Sub(m) m.Controls.OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick(), every:=True)
+                      Fx.OnForm(Of Password)(Sub(p) Enter(p, ""), every:=True)
+                      Fx.OnForm(Of FixedInfo)(Sub(d)
+                                                  click(d.btnRead)
+                                                  If v Is Nothing Then back = {d.tbxModelData.Text, d.tbxSerialData.Text} Else old = {d.tbxModelData.Text, d.tbxSerialData.Text}
+                                                  Dim put = If(v, old)
+                                                  d.tbxModelData.Text = put(0) : d.tbxSerialData.Text = put(1)
+                                                  click(d.btnSend)
+                                                  d.Close()
+                                              End Sub)
+                      M.固定設定表示BToolStripMenuItem.PerformClick()
+                      M.Mainte_Mode = 0
+                      Fx.Unit("off 1") : Fx.Unit("on 1")   ' UI スレッドの中で：モニタが電源断を見て未接続にしないように
+                  End Sub)
+        Next
+        Assert.Equal({"MC3A3", "0102030405"}, back)
     End Sub
 
     ' ID変更: ユニット 1 の ID を 5 に変えると、電源を入れ直して再接続した後は ID 5 として接続される（最後に 1 へ戻す）
