@@ -29,7 +29,6 @@ Partial Class IDSelectDlg
         '
         'lblID
         '
-        Me.lblID.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lblID.Location = New System.Drawing.Point(12, 17)
         Me.lblID.Name = "lblID"
         Me.lblID.Size = New System.Drawing.Size(40, 16)
@@ -38,7 +37,6 @@ Partial Class IDSelectDlg
         '
         'cbxID
         '
-        Me.cbxID.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.cbxID.Location = New System.Drawing.Point(60, 14)
         Me.cbxID.Name = "cbxID"
         Me.cbxID.Size = New System.Drawing.Size(120, 20)
@@ -48,7 +46,6 @@ Partial Class IDSelectDlg
         '
         'OK_Button
         '
-        Me.OK_Button.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.OK_Button.Location = New System.Drawing.Point(12, 55)
         Me.OK_Button.Name = "OK_Button"
         Me.OK_Button.Size = New System.Drawing.Size(90, 23)
@@ -59,7 +56,6 @@ Partial Class IDSelectDlg
         '
         'Cancel_Button
         '
-        Me.Cancel_Button.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Cancel_Button.Location = New System.Drawing.Point(118, 55)
         Me.Cancel_Button.Name = "Cancel_Button"
         Me.Cancel_Button.Size = New System.Drawing.Size(90, 23)

@@ -30,7 +30,6 @@ Partial Class PadTimeDlg
         '
         'lblTime
         '
-        Me.lblTime.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lblTime.Location = New System.Drawing.Point(12, 12)
         Me.lblTime.Name = "lblTime"
         Me.lblTime.Size = New System.Drawing.Size(196, 16)
@@ -39,7 +38,6 @@ Partial Class PadTimeDlg
         '
         'nudTime
         '
-        Me.nudTime.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.nudTime.Location = New System.Drawing.Point(60, 34)
         Me.nudTime.Name = "nudTime"
         Me.nudTime.Size = New System.Drawing.Size(100, 20)
@@ -47,13 +45,11 @@ Partial Class PadTimeDlg
         Me.nudTime.Minimum = New Decimal(New Integer() {0, 0, 0, 0})
         Me.nudTime.Maximum = New Decimal(New Integer() {65535, 0, 0, 0})
         Me.nudTime.Value = New Decimal(New Integer() {0, 0, 0, 0})
-        Me.nudTime.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.nudTime.ImeMode = System.Windows.Forms.ImeMode.Disable
         Me.nudTime.WheelEnable = False
         '
         'OK_Button
         '
-        Me.OK_Button.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.OK_Button.Location = New System.Drawing.Point(12, 65)
         Me.OK_Button.Name = "OK_Button"
         Me.OK_Button.Size = New System.Drawing.Size(90, 23)
@@ -64,7 +60,6 @@ Partial Class PadTimeDlg
         '
         'Cancel_Button
         '
-        Me.Cancel_Button.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Cancel_Button.Location = New System.Drawing.Point(118, 65)
         Me.Cancel_Button.Name = "Cancel_Button"
         Me.Cancel_Button.Size = New System.Drawing.Size(90, 23)

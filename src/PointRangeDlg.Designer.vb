@@ -36,76 +36,66 @@ Partial Class PointRangeDlg
         '
         'lblStart
         '
-        Me.lblStart.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lblStart.Location = New System.Drawing.Point(12, 16)
         Me.lblStart.Name = "lblStart"
-        Me.lblStart.Size = New System.Drawing.Size(110, 16)
+        Me.lblStart.Size = New System.Drawing.Size(160, 16)
         Me.lblStart.TabIndex = 0
         Me.lblStart.Text = "開始ポイント"
         '
         'nudStart
         '
-        Me.nudStart.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.nudStart.Location = New System.Drawing.Point(130, 12)
+        Me.nudStart.Location = New System.Drawing.Point(180, 12)
         Me.nudStart.Name = "nudStart"
         Me.nudStart.Size = New System.Drawing.Size(100, 20)
         Me.nudStart.TabIndex = 1
         Me.nudStart.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
         Me.nudStart.Maximum = New Decimal(New Integer() {255, 0, 0, 0})
         Me.nudStart.Value = New Decimal(New Integer() {1, 0, 0, 0})
-        Me.nudStart.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.nudStart.ImeMode = System.Windows.Forms.ImeMode.Disable
         Me.nudStart.WheelEnable = False
         '
         'lblEnd
         '
-        Me.lblEnd.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lblEnd.Location = New System.Drawing.Point(12, 44)
         Me.lblEnd.Name = "lblEnd"
-        Me.lblEnd.Size = New System.Drawing.Size(110, 16)
+        Me.lblEnd.Size = New System.Drawing.Size(160, 16)
         Me.lblEnd.TabIndex = 2
         Me.lblEnd.Text = "終了ポイント"
         '
         'nudEnd
         '
-        Me.nudEnd.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.nudEnd.Location = New System.Drawing.Point(130, 40)
+        Me.nudEnd.Location = New System.Drawing.Point(180, 40)
         Me.nudEnd.Name = "nudEnd"
         Me.nudEnd.Size = New System.Drawing.Size(100, 20)
         Me.nudEnd.TabIndex = 3
         Me.nudEnd.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
         Me.nudEnd.Maximum = New Decimal(New Integer() {255, 0, 0, 0})
         Me.nudEnd.Value = New Decimal(New Integer() {255, 0, 0, 0})
-        Me.nudEnd.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.nudEnd.ImeMode = System.Windows.Forms.ImeMode.Disable
         Me.nudEnd.WheelEnable = False
         '
         'lblOffset
         '
-        Me.lblOffset.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.lblOffset.Location = New System.Drawing.Point(12, 72)
         Me.lblOffset.Name = "lblOffset"
-        Me.lblOffset.Size = New System.Drawing.Size(110, 16)
+        Me.lblOffset.Size = New System.Drawing.Size(160, 16)
         Me.lblOffset.TabIndex = 4
         Me.lblOffset.Text = "オフセット"
         '
         'nudOffset
         '
-        Me.nudOffset.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.nudOffset.Location = New System.Drawing.Point(130, 68)
+        Me.nudOffset.Location = New System.Drawing.Point(180, 68)
         Me.nudOffset.Name = "nudOffset"
         Me.nudOffset.Size = New System.Drawing.Size(100, 20)
         Me.nudOffset.TabIndex = 5
         Me.nudOffset.Minimum = New Decimal(New Integer() {16777215, 0, 0, -2147483648})
         Me.nudOffset.Maximum = New Decimal(New Integer() {16777215, 0, 0, 0})
         Me.nudOffset.Value = New Decimal(New Integer() {0, 0, 0, 0})
-        Me.nudOffset.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.nudOffset.ImeMode = System.Windows.Forms.ImeMode.Disable
         Me.nudOffset.WheelEnable = False
         '
         'OK_Button
         '
-        Me.OK_Button.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.OK_Button.Location = New System.Drawing.Point(12, 100)
         Me.OK_Button.Name = "OK_Button"
         Me.OK_Button.Size = New System.Drawing.Size(90, 23)
@@ -116,8 +106,7 @@ Partial Class PointRangeDlg
         '
         'Cancel_Button
         '
-        Me.Cancel_Button.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Cancel_Button.Location = New System.Drawing.Point(142, 100)
+        Me.Cancel_Button.Location = New System.Drawing.Point(190, 100)
         Me.Cancel_Button.Name = "Cancel_Button"
         Me.Cancel_Button.Size = New System.Drawing.Size(90, 23)
         Me.Cancel_Button.TabIndex = 7
@@ -131,7 +120,7 @@ Partial Class PointRangeDlg
         Me.AcceptButton = Me.OK_Button
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.CancelButton = Me.Cancel_Button
-        Me.ClientSize = New System.Drawing.Size(244, 135)
+        Me.ClientSize = New System.Drawing.Size(292, 135)
         Me.Controls.Add(Me.Cancel_Button)
         Me.Controls.Add(Me.OK_Button)
         Me.Controls.Add(Me.nudOffset)

@@ -29,7 +29,6 @@ Partial Class PointReadConf
         'OK_Button
         '
         Me.OK_Button.BackColor = System.Drawing.Color.LightCyan
-        Me.OK_Button.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.OK_Button.Location = New System.Drawing.Point(12, 70)
         Me.OK_Button.Name = "OK_Button"
         Me.OK_Button.Size = New System.Drawing.Size(110, 23)
@@ -41,7 +40,6 @@ Partial Class PointReadConf
         '
         Me.Cancel_Button.BackColor = System.Drawing.Color.MistyRose
         Me.Cancel_Button.DialogResult = System.Windows.Forms.DialogResult.Cancel
-        Me.Cancel_Button.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Cancel_Button.Location = New System.Drawing.Point(178, 70)
         Me.Cancel_Button.Name = "Cancel_Button"
         Me.Cancel_Button.Size = New System.Drawing.Size(110, 23)
