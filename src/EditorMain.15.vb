@@ -620,6 +620,9 @@ Partial Public Class EditorMain
         Dim leftMargin As Single = ev.MarginBounds.Left
         Dim topMargin As Single = ev.MarginBounds.Top
         Dim line As String = Nothing
+        ' Mono のプリンタの Graphics は 1/100 インチの値をポイント（1/72 インチ）で置くので、プレビュー以外は 0.72 倍にする
+        ' （Graphics は全ページで同じもの：倍率は掛け重ねずに設定する）
+        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Not CType(sender, System.Drawing.Printing.PrintDocument).PrintController.IsPreview Then ev.Graphics.Transform = New System.Drawing.Drawing2D.Matrix(0.72F, 0, 0, 0.72F, 0, 0)
 
         ' The reading position is kept in ScrTextPoint, so each page continues from where the
         ' previous page stopped.
@@ -683,6 +686,8 @@ Partial Public Class EditorMain
 
         If (pScriptDlg.ShowDialog() = Windows.Forms.DialogResult.OK) Then
 
+            ' Mono のプレビューと印刷ダイアログは文書の PrintController を差し替えたままにする：印刷は毎回プリンタ用のものにする
+            pdScriptPDoc.PrintController = New PrintControllerWithStatusDialog(New System.Drawing.Printing.StandardPrintController())
             pdScriptPDoc.Print()
 
         End If
@@ -696,6 +701,7 @@ Partial Public Class EditorMain
         Else
             pprvScriptDlg.Icon() = My.Resources.SEED2nd
         End If
+        pdScriptPDoc.PrintController = Nothing   ' 既定に戻す（Mono のプレビューは印刷用の PrintController があるとそれで印刷する）
         pprvScriptDlg.ShowDialog()
     End Sub
 
@@ -723,6 +729,9 @@ Partial Public Class EditorMain
         Dim leftMargin As Single = ev.MarginBounds.Left
         Dim topMargin As Single = ev.MarginBounds.Top
         Dim line As String = Nothing
+        ' Mono のプリンタの Graphics は 1/100 インチの値をポイント（1/72 インチ）で置くので、プレビュー以外は 0.72 倍にする
+        ' （Graphics は全ページで同じもの：倍率は掛け重ねずに設定する）
+        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Not CType(sender, System.Drawing.Printing.PrintDocument).PrintController.IsPreview Then ev.Graphics.Transform = New System.Drawing.Drawing2D.Matrix(0.72F, 0, 0, 0.72F, 0, 0)
 
         linesPerPage = ev.MarginBounds.Height / printFont.GetHeight(ev.Graphics)
 

@@ -101,6 +101,7 @@ Partial Public Class EditorMain
         SetPrintOutSetupPrm(DispFixedID)
         ' The document prints only on OK. Cancelling leaves nothing printed.
         If (pSetupDlg.ShowDialog() = Windows.Forms.DialogResult.OK) Then
+            pdSetupPDoc.PrintController = New PrintControllerWithStatusDialog(New System.Drawing.Printing.StandardPrintController())   ' tsmiScriptPrintout_Click と同じ
             pdSetupPDoc.Print()
         End If
     End Sub
@@ -136,6 +137,7 @@ Partial Public Class EditorMain
         Else
             pprvSetupDlg.Icon = My.Resources.SEED2nd
         End If
+        pdSetupPDoc.PrintController = Nothing   ' tsmiScriptPrintView_Click と同じ
         pprvSetupDlg.ShowDialog()
     End Sub
 

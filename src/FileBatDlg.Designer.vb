@@ -3495,7 +3495,6 @@ Partial Class FileBatDlg
         '
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(623, 499)
-        Me.ControlBox = False
         Me.Controls.Add(Me.Panel1)
         Me.Controls.Add(Me.pnlIDEC)
         Me.Controls.Add(Me.pnlIDDC)
@@ -3571,6 +3570,7 @@ Partial Class FileBatDlg
         Me.MinimizeBox = False
         Me.Name = "FileBatDlg"
         Me.Text = "一括読み/書き"
+        Me.ControlBox = False
         Me.pnlIDES.ResumeLayout(False)
         Me.pnlIDES.PerformLayout()
         CType(Me.pbxSC14, System.ComponentModel.ISupportInitialize).EndInit()

@@ -109,7 +109,6 @@ Partial Class LockSetup
         '
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(168, 225)
-        Me.ControlBox = False
         Me.Controls.Add(Me.cbxTargetID)
         Me.Controls.Add(Me.btnClose)
         Me.Controls.Add(Me.gbxLock)
@@ -121,6 +120,7 @@ Partial Class LockSetup
         Me.Name = "LockSetup"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
         Me.Text = "メモリ・ロック設定"
+        Me.ControlBox = False
         Me.gbxLock.ResumeLayout(False)
         Me.ResumeLayout(False)
         Me.PerformLayout()

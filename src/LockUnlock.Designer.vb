@@ -156,7 +156,6 @@ Partial Class LockUnlock
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.CancelButton = Me.Cancel_Button
         Me.ClientSize = New System.Drawing.Size(381, 191)
-        Me.ControlBox = False
         Me.Controls.Add(Me.pbxLock)
         Me.Controls.Add(Me.btnLock)
         Me.Controls.Add(Me.btnUnLock)
@@ -175,6 +174,7 @@ Partial Class LockUnlock
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
         Me.Text = "LockUnlock"
+        Me.ControlBox = False
         CType(Me.nudReleaseCode, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.pbxLock, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)

@@ -16,6 +16,14 @@ Namespace Global.NumericUpDownNoHw
             End If
         End Sub
 
+        ''' <summary>
+        ''' 表示が変われば打ち込みとして扱い、Value は表示中の数を返す（Mono は数値の書き直しで変わらない表示の後、最初の打ち込みを見落とす）
+        ''' </summary>
+        Protected Overrides Sub OnTextBoxTextChanged(ByVal source As Object, ByVal e As System.EventArgs)
+            MyBase.OnTextBoxTextChanged(source, e)
+            UserEdit = True
+        End Sub
+
     End Class
 
 End Namespace

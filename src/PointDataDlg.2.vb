@@ -353,6 +353,8 @@ Partial Public Class PointDataDlg
             Me.btnAllStop.Size = New System.Drawing.Size(75, 46)
             Me.btnAllStop.Location = New System.Drawing.Point(689, 2)
             Me.btnAllReset.Location = New System.Drawing.Point(764, 2)
+            Me.btnAllWrite.Location = New System.Drawing.Point(573, 2)
+            Me.btnAllRead.Location = New System.Drawing.Point(630, 2)
         End If
         ' This captures the form's back color at load, before any panel colors are changed below.
         pnlPDBackColor = Me.BackColor

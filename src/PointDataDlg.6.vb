@@ -334,6 +334,16 @@ Partial Public Class PointDataDlg
                 pnlPData(index - 1).BorderStyle = BorderStyle.None
             End If
         Next
+        ' Mono はパネルを作り直すとグリッドの現在のセルを先頭に戻し、キー入力も失う：その後に別のグリッドに
+        ' 入っていなければ、入ったセルとフォーカスを戻す
+        Dim g As DataGridView = CType(sender, DataGridView), c As Integer = e.ColumnIndex, r As Integer = e.RowIndex
+        If c >= 0 AndAlso r >= 0 AndAlso (g.CurrentCell Is Nothing OrElse g.CurrentCell.ColumnIndex <> c OrElse g.CurrentCell.RowIndex <> r) Then
+            BeginInvoke(Sub()
+                            If dgvPData(CurDGVSel(0) - 1) IsNot g Then Exit Sub
+                            g.CurrentCell = g.Item(c, r)
+                            g.Focus()
+                        End Sub)
+        End If
         If e.RowIndex <> -1 Then
             ir = e.RowIndex + 1
             If ir > EditorMain.DefineClass.MaxPoint Then ir = EditorMain.DefineClass.MaxPoint

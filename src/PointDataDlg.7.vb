@@ -128,9 +128,11 @@ Partial Public Class PointDataDlg
                     End If
                     ' The cell is always rewritten from PointData. A rejected or cancelled entry
                     ' shows the old value again, and an accepted one shows as stored, so "007"
-                    ' becomes 7 (on Windows; Mono commits the typed text after this event, so its
-                    ' grid shows that text until the next refill).
+                    ' becomes 7. Mono commits the typed text after this event, so the cell is
+                    ' rewritten once more after it.
                     dgvPData(id - 1).Item(col - 1, row - 1).Value = EditorMain.PointData(id - 1, row - 1, col - 2)
+                    Dim cell As DataGridViewCell = dgvPData(id - 1).Item(col - 1, row - 1), stored As Integer = EditorMain.PointData(id - 1, row - 1, col - 2)
+                    BeginInvoke(Sub() cell.Value = stored)
                 End With
             End If
         End If

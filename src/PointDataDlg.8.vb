@@ -100,7 +100,7 @@ Partial Public Class PointDataDlg
                         ' Point numbers are 1-based and grid rows 0-based. Column 1 holds the
                         ' position that is shifted. The whole range is checked before anything is
                         ' written, so the offset is applied to every point or to none.
-                        TestData = dgvPData(k - 1).Item(1, i - 1).Value + PointOffset
+                        TestData = EditorMain.PointData(k - 1, i - 1, 0) + PointOffset
                         If TestData < CcwLmtData_Now Then
                             CoordinateValidFlag = -1
                             Exit For
@@ -118,7 +118,7 @@ Partial Public Class PointDataDlg
                         ' Grid and PointData are written together so that CompPointData sees the
                         ' new values as edits.
                         For i = PointRangeStart To PointRangeEnd
-                            TestData = dgvPData(k - 1).Item(1, i - 1).Value + PointOffset
+                            TestData = EditorMain.PointData(k - 1, i - 1, 0) + PointOffset
                             dgvPData(k - 1).Item(1, i - 1).Value = TestData
                             EditorMain.PointData(k - 1, i - 1, 0) = TestData
                         Next

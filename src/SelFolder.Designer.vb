@@ -92,7 +92,6 @@ Partial Class SelFolder
         '
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(334, 150)
-        Me.ControlBox = False
         Me.Controls.Add(Me.PictureBox1)
         Me.Controls.Add(Me.btnCancel)
         Me.Controls.Add(Me.btnOK)
@@ -104,6 +103,7 @@ Partial Class SelFolder
         Me.Name = "SelFolder"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
         Me.Text = "フォルダ選択"
+        Me.ControlBox = False
         CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()

@@ -235,7 +235,6 @@ Partial Class SetConfig
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.AutoSize = True
         Me.ClientSize = New System.Drawing.Size(264, 364)
-        Me.ControlBox = False
         Me.Controls.Add(Me.gbxCANConfig)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.Fixed3D
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
@@ -245,6 +244,7 @@ Partial Class SetConfig
         Me.SizeGripStyle = System.Windows.Forms.SizeGripStyle.Hide
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
         Me.Text = "CAN通信設定"
+        Me.ControlBox = False
         Me.gbxCANConfig.ResumeLayout(False)
         Me.gbxCANConfig.PerformLayout()
         CType(Me.nudWriteBufferSize, System.ComponentModel.ISupportInitialize).EndInit()

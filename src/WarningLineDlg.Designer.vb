@@ -108,7 +108,6 @@ Partial Class WarningLineDlg
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.CancelButton = Me.Cancel_Button
         Me.ClientSize = New System.Drawing.Size(394, 359)
-        Me.ControlBox = False
         Me.Controls.Add(Me.Panel1)
         Me.Controls.Add(Me.tbxMemLines)
         Me.Controls.Add(Me.TableLayoutPanel1)
@@ -120,6 +119,7 @@ Partial Class WarningLineDlg
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
         Me.Text = "警告"
+        Me.ControlBox = False
         Me.TableLayoutPanel1.ResumeLayout(False)
         Me.Panel1.ResumeLayout(False)
         Me.Panel1.PerformLayout()

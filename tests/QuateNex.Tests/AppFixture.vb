@@ -14,6 +14,7 @@ Imports QuateNex
 ''' 以下は Ui の中から呼ぶ：
 '''   OnForm(Of T)(act)  次に表示される T のフォームで act を行う（every:=True なら Ui の終わりまで毎回）     Press(caption)  次の MessageBx のボタンを押す
 '''   Connect(on)        btnCANConnect で接続／切断（状態が違うときだけ押す） WaitFor(cond)  UI を回しながら 10 秒待つ
+'''   AcceptDialog(a)    次の Windows Forms 自身のダイアログ（フォルダ選択・印刷）で a を行って OK を押す
 ''' その他：Unit("off 3") 代役のユニット 3 の電源を切る（"on 3" で戻す）、NewFolder(ini) ini を書いた新しいフォルダ。
 ''' </summary>
 Public Class AppFixture
@@ -101,6 +102,21 @@ Public Class AppFixture
         Timers.Add(tm) : tm.Start()
         Return tm
     End Function
+
+    ''' <summary>次に表示される Windows Forms 自身のダイアログ（Mono のフォルダ選択・印刷）で before を行い、その AcceptButton を押す</summary>
+    Public Sub AcceptDialog(Optional before As Action = Nothing)
+        Dim tm As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler tm.Tick, Sub()
+                                For Each fm As Form In Application.OpenForms
+                                    If fm.Visible AndAlso fm.AcceptButton IsNot Nothing AndAlso fm.GetType().Assembly Is GetType(Form).Assembly Then
+                                        tm.Stop()
+                                        If before IsNot Nothing Then before()
+                                        CType(fm.AcceptButton, Button).PerformClick() : Return
+                                    End If
+                                Next
+                            End Sub
+        Timers.Add(tm) : tm.Start()
+    End Sub
 
     Public Sub Press(Optional caption As String = "OK")
         OnForm(Of MessageBoxDlg)(Sub(d)

@@ -48,15 +48,7 @@ Public Class PointsTests
 
     ''' <summary>フォルダ選択（Mono の FolderBrowserDialog のフォーム）に dir を入れて OK を押す</summary>
     Private Sub ChooseFolder(b As FileBatDlg, dir As String)
-        Dim tm As New System.Windows.Forms.Timer With {.Interval = 50}
-        AddHandler tm.Tick, Sub()
-                                For Each fm As Form In Application.OpenForms
-                                    If fm.Visible AndAlso fm.AcceptButton IsNot Nothing AndAlso fm.GetType().Assembly Is GetType(Form).Assembly Then
-                                        tm.Stop() : b.FolderBrowserDialog1.SelectedPath = dir : CType(fm.AcceptButton, Button).PerformClick() : Return
-                                    End If
-                                Next
-                            End Sub
-        tm.Start()
+        F.AcceptDialog(Sub() b.FolderBrowserDialog1.SelectedPath = dir)
     End Sub
 
     <Fact>
@@ -200,7 +192,8 @@ Public Class PointsTests
                  d.Show()
                  d.SelIDf(0) = 1 : d.ckbPCExecute.Checked = False
                  d.btnEnd.PerformClick()
-                 d.nudPtNo.Value = 1 : d.nudEndPtNo.Value = 3
+                 TypeIn(d.nudPtNo, "3") : TypeIn(d.nudEndPtNo, "3") : d.ValidateChildren()   ' 打ち込んで Tab
+                 TypeIn(d.nudPtNo, "1")   ' 開始を打ち直す：表示中の数が使われる
                  F.Press(Global.QuateNex.My.MyProject.Forms.MessageBoxDlg.BTN_TTL_OK)   ' モータ OFF なら ON の確認
                  d.btnPointGo.PerformClick()
                  Dim highest As Integer = Integer.MinValue   ' ポイント 1 に着いてからの最高位置
@@ -213,6 +206,62 @@ Public Class PointsTests
                  d.SelIDf(0) = 0
                  d.Close()
                  M.ContinuousPointGO = False
+             End Sub)
+    End Sub
+
+    ''' <summary>数値ボックスに打ち込む（中の TextBox に文字を入れる）</summary>
+    Private Shared Sub TypeIn(n As NumericUpDown, text As String)
+        n.Controls.OfType(Of TextBox)().Single().Text = text
+    End Sub
+
+    ' 受け付けない値（入力可能な範囲を越える）は表から消えて記憶値に戻り、ポイント・オフセットは記憶値から計算する
+    <Fact>
+    Public Sub RefusedValueGoesBackToTheStoredOneAndOffsetStartsFromIt()
+        F.Ui(Sub()
+                 M.PointData(0, 0, 0) = 600
+                 Dim d = OpenPointWindow(), g = d.dgvPData(0)
+                 d.OneIDPointDisp(1)
+                 F.OnForm(Of WarningDlg)(Sub(w) w.OK_Button.PerformClick())
+                 g.CurrentCell = g.Item(1, 0)
+                 g.BeginEdit(True)
+                 g.EditingControl.Text = "3000000"
+                 g.CurrentCell = g.Item(1, 1)
+                 Assert.True(F.WaitFor(Function() CStr(g.Item(1, 0).FormattedValue) = "600"), CStr(g.Item(1, 0).FormattedValue))
+                 F.OnForm(Of PointRangeDlg)(Sub(r)
+                                                r.nudStart.Value = 1 : r.nudEnd.Value = 1 : r.nudOffset.Value = -60000
+                                                r.OK_Button.PerformClick()
+                                            End Sub)
+                 ' 表の右クリック（WM_CONTEXTMENU）と同じく、メニューの SourceControl を表にする
+                 GetType(ContextMenuStrip).GetMethod("SetSourceControl", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(d.cmsPDtEdit, {g})
+                 d.ポイントオフセットOToolStripMenuItem.PerformClick()
+                 Assert.Equal(-59400, M.PointData(0, 0, 0))
+                 d.Close()
+             End Sub)
+    End Sub
+
+    ' 別のユニットの表のセルに入ると、そのセルが現在のセルのままキー入力を受ける（Mono はパネルを作り直して先頭のセルに戻す）
+    <Fact>
+    Public Sub CellEnteredInAnotherUnitsGridKeepsTheCellAndTheKeys()
+        F.Ui(Sub()
+                 Dim d = OpenPointWindow(), g = d.dgvPData(2)
+                 d.dgvPData(0).Focus()
+                 g.CurrentCell = g.Item(1, 2)
+                 Assert.True(F.WaitFor(Function() g.Focused AndAlso g.CurrentCell.RowIndex = 2 AndAlso g.CurrentCell.ColumnIndex = 1))
+                 d.Close()
+             End Sub)
+    End Sub
+
+    ' 1 点の画面（/contpgo 無し）でも 強制停止・強制停止解除・一括書き込み・一括読み込み は重ならず、どこを押してもそのボタン
+    <Fact>
+    Public Sub OperationButtonsLieApartInTheSinglePointLayout()
+        F.Ui(Sub()
+                 Dim d = OpenPointWindow()
+                 For Each b In {d.btnAllStop, d.btnAllReset, d.btnAllWrite, d.btnAllRead}
+                     For Each x In {8, b.Width \ 2, b.Width - 8}
+                         Assert.Same(b, d.pnlOperation.GetChildAtPoint(New Drawing.Point(b.Left + x, b.Top + b.Height \ 2)))
+                     Next
+                 Next
+                 d.Close()
              End Sub)
     End Sub
 

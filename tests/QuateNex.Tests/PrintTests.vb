@@ -1,6 +1,7 @@
 Imports System.Drawing
 Imports System.Drawing.Printing
 Imports System.Reflection
+Imports System.Text.RegularExpressions
 Imports QuateNex
 
 ''' <summary>
@@ -60,5 +61,64 @@ Public Class PrintTests
                  Next
                  Assert.True(ink > 1000, "page 1 is blank: " & ink)
              End Sub)
+    End Sub
+
+    ''' <summary>印刷キュー（CUPS）が空になるのを待ち、PDF プリンタ（cups-pdf）が書いた PDF の数を返す</summary>
+    Private Function Printed() As Integer
+        Dim dir = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        Dim limit = DateTime.Now.AddSeconds(60)
+        Do
+            Dim p = Process.Start(New ProcessStartInfo("lpstat", "-o") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            Dim queued = p.StandardOutput.ReadToEnd() : p.WaitForExit()
+            If queued.Trim() = "" OrElse DateTime.Now > limit Then Exit Do
+            Application.DoEvents() : Threading.Thread.Sleep(200)
+        Loop
+        Return If(Directory.Exists(dir), Directory.GetFiles(dir, "*.pdf").Length, 0)
+    End Function
+
+    ''' <summary>最後に書かれた PDF の文字（pdftotext）</summary>
+    Private Function NewestPdfText() As String
+        Dim pdf = New DirectoryInfo(Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")).GetFiles("*.pdf").OrderBy(Function(f) f.LastWriteTimeUtc).Last()
+        Dim p = Process.Start(New ProcessStartInfo("pdftotext", """" & pdf.FullName & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim text = p.StandardOutput.ReadToEnd() : p.WaitForExit()
+        Return text
+    End Function
+
+    ''' <summary>印刷プレビューを開いて閉じる</summary>
+    Private Sub Preview(item As System.Windows.Forms.ToolStripMenuItem)
+        Fx.OnForm(Of PrintPreviewDialog)(Sub(d) d.Close())
+        item.PerformClick()
+    End Sub
+
+    ' スクリプト印刷：プレビューの後の印刷はプリンタに届き、印刷の後のプレビューは印刷しない
+    <Fact> Public Sub ScriptPrintAfterPreviewReachesThePrinterOnce()
+        Fx.Ui(Sub()
+                 Dim before = Printed()
+                 Preview(M.tsmiScriptPrintView)
+                 Fx.AcceptDialog()
+                 M.tsmiScriptPrintout.PerformClick()
+                 Preview(M.tsmiScriptPrintView)
+                 Assert.Equal(before + 1, Printed())
+                 Assert.Contains("ID:", NewestPdfText())
+             End Sub, 120)
+    End Sub
+
+    ' SEED設定印刷：1 ページに収まらない設定も、どの行も印刷される（Mono のプリンタはポイントで置く）
+    <Fact> Public Sub SettingsPrintLosesNoLine()
+        Fx.Ui(Sub()
+                 Fx.Connect(False)
+                 M.DispFixedID = 1
+                 M.FixedParamPrint = True : M.BasicParamPrint = True : M.MotorParamPrint = True
+                 Dim before = Printed()
+                 Fx.AcceptDialog()
+                 M.設定印刷PToolStripMenuItem.PerformClick()
+                 Assert.Equal(before + 1, Printed())
+                 Dim lines = CType(GetType(EditorMain).GetField("SetText", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(M), String())
+                 Assert.True(lines.Length > 70, lines.Length.ToString())
+                 Dim text = Regex.Replace(NewestPdfText(), "\s", "")
+                 For Each l In lines.Where(Function(x) Regex.IsMatch(x, "\w"))   ' 区切りの罫線（- だけの行）は pdftotext が次の行と続けて返す
+                     Assert.Contains(Regex.Replace(l, "\s", ""), text)
+                 Next
+             End Sub, 120)
     End Sub
 End Class

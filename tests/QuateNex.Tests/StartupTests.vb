@@ -50,4 +50,25 @@ Public Class StartupTests
               End Sub)
         Assert.Contains("BaudPort=", File.ReadAllText(ini))
     End Sub
+
+    ''' <summary>ControlBox の無いダイアログは設計どおりの大きさで、ボタンがすべて中に収まる（一括 読み/書きはステータスバーより上）</summary>
+    <Fact>
+    Public Sub DialogsWithoutControlBoxHoldTheirButtonsWhole()
+        Fx.Ui(Sub()
+                  For Each f As Form In {New FileBatDlg, New LockSetup, New LockUnlock, New SelFolder, New SetConfig}
+                      Dim window = f.Handle   ' 開くときと同じくウィンドウを作る（Mono はこのとき大きさを決める）
+                      Dim bottom = f.ClientSize.Height - If(TypeOf f Is FileBatDlg, CType(f, FileBatDlg).ssBat.Height, 0)   ' ステータスバーは下に付く
+                      For Each b In Buttons(f)
+                          Dim r = b.Bounds, p = b.Parent
+                          Do Until p Is f : r.Offset(p.Location) : p = p.Parent : Loop
+                          Assert.True(r.Right <= f.ClientSize.Width AndAlso r.Bottom <= bottom, f.Name & "." & b.Name & " " & r.ToString() & " in " & f.ClientSize.ToString())
+                      Next
+                      f.Dispose()
+                  Next
+              End Sub)
+    End Sub
+
+    Private Shared Function Buttons(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control)().SelectMany(Function(x) If(TypeOf x Is Button, New Control() {x}, Buttons(x)))
+    End Function
 End Class
