@@ -7,6 +7,7 @@ Imports QuateNex
 ''' <summary>
 ''' 印刷（SEED設定印刷）。未接続で、ファイルから読んだユニット 1 の設定を PreviewPrintController で描く
 ''' （Mono の PreviewPrintController はプリンタを要する：CUPS の PDF プリンタ）。
+''' スクリプト印刷・SEED設定印刷を印刷ダイアログの OK でプリンタに送り、cups-pdf が書いた PDF を pdftotext で読む。
 ''' </summary>
 <Collection("App")>
 Public Class PrintTests
