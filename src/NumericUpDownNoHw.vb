@@ -17,11 +17,13 @@ Namespace Global.NumericUpDownNoHw
         End Sub
 
         ''' <summary>
-        ''' 表示が変われば打ち込みとして扱い、Value は表示中の数を返す（Mono は数値の書き直しで変わらない表示の後、最初の打ち込みを見落とす）
+        ''' Value と違う数が表示されたら打ち込みとして扱い、Value は表示中の数を返す
+        ''' （Mono は数値の書き直しで表示が変わらなかった後、最初の打ち込みを見落とす）
         ''' </summary>
         Protected Overrides Sub OnTextBoxTextChanged(ByVal source As Object, ByVal e As System.EventArgs)
+            Dim shown As Decimal
             MyBase.OnTextBoxTextChanged(source, e)
-            UserEdit = True
+            If Not UserEdit AndAlso Not (Decimal.TryParse(Text, shown) AndAlso shown = Value) Then UserEdit = True
         End Sub
 
     End Class
