@@ -17,6 +17,14 @@ Namespace Global.NumericUpDownNoHw
         End Sub
 
         ''' <summary>
+        ''' 数字の欄をスピンボタンの左に収める（Mono は欄を全幅に広げ、右寄せの数字がボタンの下に隠れる）
+        ''' </summary>
+        Protected Overrides Sub OnLayout(ByVal e As System.Windows.Forms.LayoutEventArgs)
+            MyBase.OnLayout(e)
+            If Controls(1).Right > Controls(0).Left Then Controls(1).Width = Controls(0).Left - Controls(1).Left
+        End Sub
+
+        ''' <summary>
         ''' Value と違う数が表示されたら打ち込みとして扱い、Value は表示中の数を返す
         ''' （Mono は数値の書き直しで表示が変わらなかった後、最初の打ち込みを見落とす）
         ''' </summary>

@@ -134,6 +134,23 @@ Public Class SettingsTests
              End Sub)
     End Sub
 
+    ' モータ初期設定: 右寄せの数字の欄はスピンボタンの左に収まり、ユニットから読んだ 4000 を隠さない
+    <Fact> Public Sub MotorWindowNumbersLieClearOfTheSpinButtons()
+        Fx.Ui(Sub()
+                 Dim edit, spin As Drawing.Rectangle, shown As String = Nothing
+                 Fx.OnForm(Of MotorConfig)(Sub(d)
+                                               Dim n = d.nudSpdLmt
+                                               edit = n.Controls.OfType(Of TextBox).Single().Bounds
+                                               spin = n.Controls.Cast(Of Control).Single(Function(c) TypeOf c IsNot TextBox).Bounds
+                                               shown = n.Text
+                                               d.Close()
+                                           End Sub)
+                 M.モータ設定LToolStripMenuItem.PerformClick()
+                 Assert.Equal("4000", shown)
+                 Assert.True(edit.Right <= spin.Left, edit.ToString() & " under " & spin.ToString())
+             End Sub)
+    End Sub
+
     ' 固定設定表示（表示モード）: 閉じて開き直してもユニットの固定値はそのまま
     <Fact> Public Sub FixedSettingsViewKeepsTheUnitsValues()
         Fx.Ui(Sub()
