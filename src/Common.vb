@@ -116,6 +116,8 @@ Public Class Common
                     For i = End2 + 1 To End2 + EditorMain.DefineClass.SeqByteValue(ID, Command, Param + 1) * 2
                         Dst &= Org(i - 1)
                     Next i
+                    Start = 0
+                    Return (Start)
                 End If
             Else
                 If EditorMain.DefineClass.ParamForm(ID, EditorMain.DefineClass.ParamForm_Find(ID, StartCommandNo, Command), Param + 1) = 1 Then
@@ -169,9 +171,9 @@ Public Class Common
 
         SrdByteLen = ByteLen * 2
         StrLen = 0
-        ' The loop includes i = ByteLen, so srcData must hold characters up to Start + ByteLen +
-        ' 1. Start is a 0-based character index.
-        For i = 0 To ByteLen Step 2
+        ' The last pair starts at i = ByteLen - 2, so srcData must hold characters up to Start +
+        ' ByteLen - 1. Start is a 0-based character index.
+        For i = 0 To ByteLen - 2 Step 2
             StrLen = CInt(StrLen + Val("&H" & Mid(srcData(Start + i) & srcData(Start + i + 1), 1)) * (16 ^ (ByteLen - 2 - i)))
         Next i
         Return (StrLen)
@@ -442,7 +444,7 @@ Public Class Common
                 value = EditorMain.Fnc.ConvertToInt32(SorceData(i + Start - 1))
                 If EditorMain.InputOn = True Then
                     TextData = EditorMain.DefineClass.ParamComboList(ID, EditorMain.DefineClass.GetInfoParamForm(ID, EditorMain.DefineClass.GetInfoParamForm_Find(ID, 0, Element), i), value)
-                    If TextData = "" Then TextData = EditorMain.DefineClass.ParamComboList(ID, EditorMain.DefineClass.ParamForm(ID, EditorMain.DefineClass.ParamForm_Find(ID, 0, Element), i), 0)
+                    If TextData = "" Then TextData = EditorMain.DefineClass.ParamComboList(ID, EditorMain.DefineClass.GetInfoParamForm(ID, EditorMain.DefineClass.GetInfoParamForm_Find(ID, 0, Element), i), 0)
                     If TextData.Length > 2 Then
                         value = Convert.ToInt32(TextData.Substring(0, 2), 16)
                     Else
@@ -494,10 +496,9 @@ Public Class Common
 
                 ' The line-number field is encoded only when field 1 holds 1. Any other count
                 ' gives "00". Field 1 goes through Convert.ToInt32, so non-numeric text throws
-                ' here. Values below 0 become "01" and values at or above MaxLineNo become "63". A
-                ' value of exactly 0 matches no case and appends nothing.
+                ' here. Values below 1 become "01" and values at or above MaxLineNo become "63".
                 If ByteLen = 1 Then
-                    If value < 0 Then
+                    If value < 1 Then
                         StrDst &= "01"
                     ElseIf value > 0 And value < 16 Then
                         StrDst &= "0" & Hex(value)
@@ -515,9 +516,9 @@ Public Class Common
                         (Element = 114 And (i = 4 Or i = 5)) Or
                         (Element = 120 And i = 1) Then
                 value = EditorMain.Fnc.ConvertToInt32(SorceData(i + Start - 1))
-                ' Same mapping as the line-number field above, without the count check. Negatives
-                ' become "01", values from MaxLineNo up become "63", and 0 appends nothing.
-                If value < 0 Then
+                ' Same mapping as the line-number field above, without the count check. Values
+                ' below 1 become "01" and values from MaxLineNo up become "63".
+                If value < 1 Then
                     StrDst &= "01"
                 ElseIf value > 0 And value < 16 Then
                     StrDst &= "0" & Hex(value)
@@ -571,7 +572,7 @@ Public Class Common
                                             Or EditorMain.ModelName(ID - 1) = 5 Or EditorMain.ModelName(ID - 1) = 6) And Input.ckbNumeric.Checked = True) Then
 
                     TextData = EditorMain.DefineClass.ParamComboList(ID, EditorMain.DefineClass.GetInfoParamForm(ID, EditorMain.DefineClass.GetInfoParamForm_Find(ID, 0, Element), i), value)
-                    If TextData = "" Then TextData = EditorMain.DefineClass.ParamComboList(ID, EditorMain.DefineClass.ParamForm(ID, EditorMain.DefineClass.ParamForm_Find(ID, 0, Element), i), 0)
+                    If TextData = "" Then TextData = EditorMain.DefineClass.ParamComboList(ID, EditorMain.DefineClass.GetInfoParamForm(ID, EditorMain.DefineClass.GetInfoParamForm_Find(ID, 0, Element), i), 0)
                     value = Convert.ToInt32(TextData.Substring(0, 2), 16)
                 End If
 
@@ -648,7 +649,7 @@ Public Class Common
                 value = EditorMain.Fnc.ConvertToInt32(SorceData(i + Start - 1))
 
                 TextData = EditorMain.DefineClass.ParamComboList(ID, EditorMain.DefineClass.GetInfoParamForm(ID, EditorMain.DefineClass.GetInfoParamForm_Find(ID, 0, Element), i), value)
-                If TextData = "" Then TextData = EditorMain.DefineClass.ParamComboList(ID, EditorMain.DefineClass.ParamForm(ID, EditorMain.DefineClass.ParamForm_Find(ID, 0, Element), i), 0)
+                If TextData = "" Then TextData = EditorMain.DefineClass.ParamComboList(ID, EditorMain.DefineClass.GetInfoParamForm(ID, EditorMain.DefineClass.GetInfoParamForm_Find(ID, 0, Element), i), 0)
                 value = Convert.ToInt32(TextData.Substring(0, 2), 16)
                 StrDst &= EditorMain.ZeroPlus(Hex(value), 2)
 
