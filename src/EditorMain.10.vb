@@ -239,12 +239,14 @@ Partial Public Class EditorMain
         CommonClass.SEED(trgID - 1).FSet.MtrCtrlType.FeadbackMode = CommonClass.SEED(srcID - 1).FSet.MtrCtrlType.FeadbackMode
         CommonClass.SEED(trgID - 1).FSet.MtrCur.MaxDriver = CommonClass.SEED(srcID - 1).FSet.MtrCur.MaxDriver
         CommonClass.SEED(trgID - 1).FSet.MtrCur.MaxMotor = CommonClass.SEED(srcID - 1).FSet.MtrCur.MaxMotor
+        CommonClass.SEED(trgID - 1).FSet.MtrCur.MaxADRate = CommonClass.SEED(srcID - 1).FSet.MtrCur.MaxADRate
         CommonClass.SEED(trgID - 1).FSet.MtrPk.Current = CommonClass.SEED(srcID - 1).FSet.MtrPk.Current
         CommonClass.SEED(trgID - 1).FSet.MtrPk.Time = CommonClass.SEED(srcID - 1).FSet.MtrPk.Time
         CommonClass.SEED(trgID - 1).FSet.MtrEnc.Pulse = CommonClass.SEED(srcID - 1).FSet.MtrEnc.Pulse
         CommonClass.SEED(trgID - 1).FSet.MtrEnc.MaxSpeed = CommonClass.SEED(srcID - 1).FSet.MtrEnc.MaxSpeed
         CommonClass.SEED(trgID - 1).BSet.ID = CommonClass.SEED(srcID - 1).BSet.ID
         CommonClass.SEED(trgID - 1).BSet.FstpMd.Mode = CommonClass.SEED(srcID - 1).BSet.FstpMd.Mode
+        CommonClass.SEED(trgID - 1).BSet.FstpMd.IONo = CommonClass.SEED(srcID - 1).BSet.FstpMd.IONo
         CommonClass.SEED(trgID - 1).BSet.FstpMd.IOSet = CommonClass.SEED(srcID - 1).BSet.FstpMd.IOSet
         CommonClass.SEED(trgID - 1).BSet.FstpMd.ResetMode = CommonClass.SEED(srcID - 1).BSet.FstpMd.ResetMode
         CommonClass.SEED(trgID - 1).BSet.StpMd.Motor = CommonClass.SEED(srcID - 1).BSet.StpMd.Motor
@@ -257,6 +259,7 @@ Partial Public Class EditorMain
         CommonClass.SEED(trgID - 1).BSet.OvrMd.Mode = CommonClass.SEED(srcID - 1).BSet.OvrMd.Mode
         CommonClass.SEED(trgID - 1).BSet.OvrMd.Org = CommonClass.SEED(srcID - 1).BSet.OvrMd.Org
         CommonClass.SEED(trgID - 1).BSet.OvrMd.OT = CommonClass.SEED(srcID - 1).BSet.OvrMd.OT
+        CommonClass.SEED(trgID - 1).BSet.OvrMd.IOSet = CommonClass.SEED(srcID - 1).BSet.OvrMd.IOSet
         CommonClass.SEED(trgID - 1).BSet.ErrSnd.Temperature = CommonClass.SEED(srcID - 1).BSet.ErrSnd.Temperature
         CommonClass.SEED(trgID - 1).BSet.ErrSnd.Motor = CommonClass.SEED(srcID - 1).BSet.ErrSnd.Motor
         CommonClass.SEED(trgID - 1).BSet.ErrSnd.OT = CommonClass.SEED(srcID - 1).BSet.ErrSnd.OT
@@ -270,6 +273,10 @@ Partial Public Class EditorMain
         CommonClass.SEED(trgID - 1).BSet.ADMd.Ch2 = CommonClass.SEED(srcID - 1).BSet.ADMd.Ch2
         CommonClass.SEED(trgID - 1).BSet.ADMd.Ch3 = CommonClass.SEED(srcID - 1).BSet.ADMd.Ch3
         CommonClass.SEED(trgID - 1).BSet.ADMd.Ch4 = CommonClass.SEED(srcID - 1).BSet.ADMd.Ch4
+        CommonClass.SEED(trgID - 1).BSet.ExIoMd.Bnk1 = CommonClass.SEED(srcID - 1).BSet.ExIoMd.Bnk1
+        CommonClass.SEED(trgID - 1).BSet.ExIoMd.Bnk2 = CommonClass.SEED(srcID - 1).BSet.ExIoMd.Bnk2
+        CommonClass.SEED(trgID - 1).BSet.ExIoMd.Bnk3 = CommonClass.SEED(srcID - 1).BSet.ExIoMd.Bnk3
+        CommonClass.SEED(trgID - 1).BSet.ExIoMd.Bnk4 = CommonClass.SEED(srcID - 1).BSet.ExIoMd.Bnk4
         CommonClass.SEED(trgID - 1).MSet.Curst.CurLmt = CommonClass.SEED(srcID - 1).MSet.Curst.CurLmt
         CommonClass.SEED(trgID - 1).MSet.Curst.CurDwn = CommonClass.SEED(srcID - 1).MSet.Curst.CurDwn
         CommonClass.SEED(trgID - 1).MSet.CPS3.CEDiffSpeed = CommonClass.SEED(srcID - 1).MSet.CPS3.CEDiffSpeed
@@ -277,6 +284,7 @@ Partial Public Class EditorMain
         CommonClass.SEED(trgID - 1).MSet.CPS3.CERateB = CommonClass.SEED(srcID - 1).MSet.CPS3.CERateB
         CommonClass.SEED(trgID - 1).MSet.CPS3.OC = CommonClass.SEED(srcID - 1).MSet.CPS3.OC
         CommonClass.SEED(trgID - 1).MSet.IDG3.IGain = CommonClass.SEED(srcID - 1).MSet.IDG3.IGain
+        CommonClass.SEED(trgID - 1).MSet.IDG3.DGain = CommonClass.SEED(srcID - 1).MSet.IDG3.DGain
         CommonClass.SEED(trgID - 1).MSet.IDG3.SwThr = CommonClass.SEED(srcID - 1).MSet.IDG3.SwThr
         CommonClass.SEED(trgID - 1).MSet.SpdLmt = CommonClass.SEED(srcID - 1).MSet.SpdLmt
         CommonClass.SEED(trgID - 1).MSet.Inp = CommonClass.SEED(srcID - 1).MSet.Inp
@@ -301,6 +309,7 @@ Partial Public Class EditorMain
         CommonClass.SEED(trgID - 1).MSet.MtrCtrEr.Temprature = CommonClass.SEED(srcID - 1).MSet.MtrCtrEr.Temprature
         CommonClass.SEED(trgID - 1).MSet.MtrCtrEr.LoVoltage = CommonClass.SEED(srcID - 1).MSet.MtrCtrEr.LoVoltage
         CommonClass.SEED(trgID - 1).MSet.MtrCtrEr.HiVoltage = CommonClass.SEED(srcID - 1).MSet.MtrCtrEr.HiVoltage
+        CommonClass.SEED(trgID - 1).MSet.MtrCtrEr.Current = CommonClass.SEED(srcID - 1).MSet.MtrCtrEr.Current
     End Sub
 
     Private Sub nudScriptNo_ValueChanged(sender As Object, e As EventArgs) Handles nudScriptNo.ValueChanged
