@@ -38,7 +38,9 @@ Partial Public Class EditorMain
             'BasicSetup
             Target(cnt - 1).BSet.ID = CommonClass.SEED(cnt - 1).BSet.ID
             Target(cnt - 1).BSet.FstpMd.Mode = CommonClass.SEED(cnt - 1).BSet.FstpMd.Mode
+            Target(cnt - 1).BSet.FstpMd.IONo = CommonClass.SEED(cnt - 1).BSet.FstpMd.IONo
             Target(cnt - 1).BSet.FstpMd.IOSet = CommonClass.SEED(cnt - 1).BSet.FstpMd.IOSet
+            Target(cnt - 1).BSet.FstpMd.ResetMode = CommonClass.SEED(cnt - 1).BSet.FstpMd.ResetMode
             Target(cnt - 1).BSet.StpMd.Motor = CommonClass.SEED(cnt - 1).BSet.StpMd.Motor
             Target(cnt - 1).BSet.StpMd.Script = CommonClass.SEED(cnt - 1).BSet.StpMd.Script
             Target(cnt - 1).BSet.MtCtrSt.AutoStart = CommonClass.SEED(cnt - 1).BSet.MtCtrSt.AutoStart
@@ -49,6 +51,7 @@ Partial Public Class EditorMain
             Target(cnt - 1).BSet.OvrMd.Mode = CommonClass.SEED(cnt - 1).BSet.OvrMd.Mode
             Target(cnt - 1).BSet.OvrMd.Org = CommonClass.SEED(cnt - 1).BSet.OvrMd.Org
             Target(cnt - 1).BSet.OvrMd.OT = CommonClass.SEED(cnt - 1).BSet.OvrMd.OT
+            Target(cnt - 1).BSet.OvrMd.IOSet = CommonClass.SEED(cnt - 1).BSet.OvrMd.IOSet
             Target(cnt - 1).BSet.ErrSnd.Temperature = CommonClass.SEED(cnt - 1).BSet.ErrSnd.Temperature
             Target(cnt - 1).BSet.ErrSnd.Motor = CommonClass.SEED(cnt - 1).BSet.ErrSnd.Motor
             Target(cnt - 1).BSet.ErrSnd.OT = CommonClass.SEED(cnt - 1).BSet.ErrSnd.OT
@@ -62,6 +65,10 @@ Partial Public Class EditorMain
             Target(cnt - 1).BSet.ADMd.Ch2 = CommonClass.SEED(cnt - 1).BSet.ADMd.Ch2
             Target(cnt - 1).BSet.ADMd.Ch3 = CommonClass.SEED(cnt - 1).BSet.ADMd.Ch3
             Target(cnt - 1).BSet.ADMd.Ch4 = CommonClass.SEED(cnt - 1).BSet.ADMd.Ch4
+            Target(cnt - 1).BSet.ExIoMd.Bnk1 = CommonClass.SEED(cnt - 1).BSet.ExIoMd.Bnk1
+            Target(cnt - 1).BSet.ExIoMd.Bnk2 = CommonClass.SEED(cnt - 1).BSet.ExIoMd.Bnk2
+            Target(cnt - 1).BSet.ExIoMd.Bnk3 = CommonClass.SEED(cnt - 1).BSet.ExIoMd.Bnk3
+            Target(cnt - 1).BSet.ExIoMd.Bnk4 = CommonClass.SEED(cnt - 1).BSet.ExIoMd.Bnk4
             'MotorSetup
             Target(cnt - 1).MSet.Curst.CurLmt = CommonClass.SEED(cnt - 1).MSet.Curst.CurLmt
             Target(cnt - 1).MSet.Curst.CurDwn = CommonClass.SEED(cnt - 1).MSet.Curst.CurDwn
@@ -95,6 +102,7 @@ Partial Public Class EditorMain
             Target(cnt - 1).MSet.MtrCtrEr.Temprature = CommonClass.SEED(cnt - 1).MSet.MtrCtrEr.Temprature
             Target(cnt - 1).MSet.MtrCtrEr.LoVoltage = CommonClass.SEED(cnt - 1).MSet.MtrCtrEr.LoVoltage
             Target(cnt - 1).MSet.MtrCtrEr.HiVoltage = CommonClass.SEED(cnt - 1).MSet.MtrCtrEr.HiVoltage
+            Target(cnt - 1).MSet.MtrCtrEr.Current = CommonClass.SEED(cnt - 1).MSet.MtrCtrEr.Current
         Next
     End Sub
 #End Region
