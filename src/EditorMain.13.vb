@@ -84,7 +84,9 @@ Partial Public Class EditorMain
                         max = CR_Counter
                     End If
                     If p_Flag Then
-                        p_ComBuf(p_Counter) = rchar
+                        If p_Counter <= UBound(p_ComBuf) Then
+                            p_ComBuf(p_Counter) = rchar
+                        End If
                         p_Counter += 1
                         If rchar = 13 Then
                             ' At least 11 bytes are needed because indexes 9 and 10 hold the
@@ -149,7 +151,7 @@ Partial Public Class EditorMain
                                             '1パケット分を読み捨てる
                                             DiscardOnePacket(p_Counter)
                                             If Debug_Mode > 1 Then
-                                                If CR_Counter < 0 Or CR_GetPointer > CR_SetPointer Then
+                                                If CR_Counter < 0 Then
                                                     BeginInvoke(PacketStr, p_ComBuf, Str)
                                                     BeginInvoke(errDisp, "リング・バッファ・アンダー・フロー、受信：" & Str)
                                                 End If
@@ -168,7 +170,7 @@ Partial Public Class EditorMain
                                             '1パケット分を読み捨てる
                                             DiscardOnePacket(p_Counter)
                                             If Debug_Mode > 1 Then
-                                                If CR_Counter < 0 Or CR_GetPointer > CR_SetPointer Then
+                                                If CR_Counter < 0 Then
                                                     BeginInvoke(PacketStr, p_ComBuf, Str)
                                                     BeginInvoke(errDisp, "リング・バッファ・アンダー・フロー、受信：" & Str)
                                                 End If
@@ -211,7 +213,7 @@ Partial Public Class EditorMain
                                                 '1パケット分を読み捨てる
                                                 DiscardOnePacket(p_Counter)
                                                 If Debug_Mode > 1 Then
-                                                    If CR_Counter < 0 Or CR_GetPointer > CR_SetPointer Then
+                                                    If CR_Counter < 0 Then
                                                         BeginInvoke(PacketStr, p_ComBuf, Str)
                                                         BeginInvoke(errDisp, "リング・バッファ・アンダー・フロー、受信：" & Str)
                                                     End If
@@ -228,7 +230,7 @@ Partial Public Class EditorMain
                                                 '1パケット分を読み捨てる
                                                 DiscardOnePacket(p_Counter)
                                                 If Debug_Mode > 1 Then
-                                                    If CR_Counter < 0 Or CR_GetPointer > CR_SetPointer Then
+                                                    If CR_Counter < 0 Then
                                                         BeginInvoke(PacketStr, p_ComBuf, Str)
                                                         BeginInvoke(errDisp, "リング・バッファ・アンダー・フロー、受信：" & Str)
                                                     End If
@@ -267,7 +269,7 @@ Partial Public Class EditorMain
                                                 '1パケット分を読み捨てる
                                                 DiscardOnePacket(p_Counter)
                                                 If Debug_Mode > 1 Then
-                                                    If CR_Counter < 0 Or CR_GetPointer > CR_SetPointer Then
+                                                    If CR_Counter < 0 Then
                                                         BeginInvoke(PacketStr, p_ComBuf, Str)
                                                         BeginInvoke(errDisp, "リング・バッファ・アンダー・フロー、受信：" & Str)
                                                     End If
@@ -281,7 +283,7 @@ Partial Public Class EditorMain
                                                 '1パケット分を読み捨てる
                                                 DiscardOnePacket(p_Counter)
                                                 If Debug_Mode > 1 Then
-                                                    If CR_Counter < 0 Or CR_GetPointer > CR_SetPointer Then
+                                                    If CR_Counter < 0 Then
                                                         BeginInvoke(PacketStr, p_ComBuf, Str)
                                                         BeginInvoke(errDisp, "リング・バッファ・アンダー・フロー、受信：" & Str)
                                                     End If
@@ -305,7 +307,7 @@ Partial Public Class EditorMain
                                             '1パケット分を読み捨てる
                                             DiscardOnePacket(p_Counter)
                                             If Debug_Mode > 1 Then
-                                                If CR_Counter < 0 Or CR_GetPointer > CR_SetPointer Then
+                                                If CR_Counter < 0 Then
                                                     BeginInvoke(PacketStr, p_ComBuf, Str)
                                                     BeginInvoke(errDisp, "リング・バッファ・アンダー・フロー、受信：" & Str)
                                                 End If
@@ -325,7 +327,7 @@ Partial Public Class EditorMain
                                             '1パケット分を読み捨てる
                                             DiscardOnePacket(p_Counter)
                                             If Debug_Mode > 1 Then
-                                                If CR_Counter < 0 Or CR_GetPointer > CR_SetPointer Then
+                                                If CR_Counter < 0 Then
                                                     BeginInvoke(PacketStr, p_ComBuf, Str)
                                                     BeginInvoke(errDisp, "リング・バッファ・アンダー・フロー、受信：" & Str)
                                                 End If
@@ -371,7 +373,7 @@ Partial Public Class EditorMain
                                             '1パケット分を読み捨てる
                                             DiscardOnePacket(p_Counter)
                                             If Debug_Mode > 1 Then
-                                                If CR_Counter < 0 Or CR_GetPointer > CR_SetPointer Then
+                                                If CR_Counter < 0 Then
                                                     BeginInvoke(PacketStr, p_ComBuf, Str)
                                                     BeginInvoke(errDisp, "リング・バッファ・アンダー・フロー、受信：" & Str)
                                                 End If
@@ -393,7 +395,7 @@ Partial Public Class EditorMain
                                             '1パケット分を読み捨てる
                                             DiscardOnePacket(p_Counter)
                                             If Debug_Mode > 1 Then
-                                                If CR_Counter < 0 Or CR_GetPointer > CR_SetPointer Then
+                                                If CR_Counter < 0 Then
                                                     BeginInvoke(PacketStr, p_ComBuf, Str)
                                                     BeginInvoke(errDisp, "リング・バッファ・アンダー・フロー、受信：" & Str)
                                                 End If
@@ -412,7 +414,7 @@ Partial Public Class EditorMain
                                             '1パケット分を読み捨てる
                                             DiscardOnePacket(p_Counter)
                                             If Debug_Mode > 1 Then
-                                                If CR_Counter < 0 Or CR_GetPointer > CR_SetPointer Then
+                                                If CR_Counter < 0 Then
                                                     BeginInvoke(PacketStr, p_ComBuf, Str)
                                                     BeginInvoke(errDisp, "リング・バッファ・アンダー・フロー、受信：" & Str)
                                                 End If
@@ -433,7 +435,7 @@ Partial Public Class EditorMain
                                             '1パケット分を読み捨てる
                                             DiscardOnePacket(p_Counter)
                                             If Debug_Mode > 1 Then
-                                                If CR_Counter < 0 Or CR_GetPointer > CR_SetPointer Then
+                                                If CR_Counter < 0 Then
                                                     BeginInvoke(PacketStr, p_ComBuf, Str)
                                                     BeginInvoke(errDisp, "リング・バッファ・アンダー・フロー、受信：" & Str)
                                                 End If
@@ -485,7 +487,7 @@ Partial Public Class EditorMain
                                         '1パケット分を読み捨てる
                                         DiscardOnePacket(p_Counter)
                                         If Debug_Mode > 1 Then
-                                            If CR_Counter < 0 Or CR_GetPointer > CR_SetPointer Then
+                                            If CR_Counter < 0 Then
                                                 BeginInvoke(PacketStr, p_ComBuf, Str)
                                                 BeginInvoke(errDisp, "リング・バッファ・アンダー・フロー、受信：" & Str)
                                             End If
@@ -505,7 +507,7 @@ Partial Public Class EditorMain
                                     '1パケット分を読み捨てる
                                     DiscardOnePacket(p_Counter)
                                     If Debug_Mode > 1 Then
-                                        If CR_Counter < 0 Or CR_GetPointer > CR_SetPointer Then
+                                        If CR_Counter < 0 Then
                                             BeginInvoke(PacketStr, p_ComBuf, Str)
                                             BeginInvoke(errDisp, "リング・バッファ・アンダー・フロー、受信：" & Str)
                                         End If
@@ -539,8 +541,9 @@ Partial Public Class EditorMain
                                     CR_SetPointer -= 1
                                 End If
                                 CR_Counter -= 1
+                                p_Counter -= 1
                                 If Debug_Mode > 1 Then
-                                    If CR_Counter < 0 Or CR_GetPointer > CR_SetPointer Then
+                                    If CR_Counter < 0 Then
                                         BeginInvoke(PacketStr, p_ComBuf, Str)
                                         BeginInvoke(errDisp, "リング・バッファ・アンダー・フロー、受信：" & Str)
                                     End If
@@ -555,15 +558,13 @@ Partial Public Class EditorMain
                             DiscardOnePacket(z_Counter)
                             z_AckCount += 1
                             If Debug_Mode > 1 Then
-                                If CR_Counter < 0 Or CR_GetPointer > CR_SetPointer Then
+                                If CR_Counter < 0 Then
                                     BeginInvoke(PacketStr, p_ComBuf, Str)
                                     BeginInvoke(errDisp, "リング・バッファ・アンダー・フロー、受信：" & Str)
                                 End If
                             End If
                             z_Counter = 0
                             z_Flag = 0 ' // Reset the Serial Detect Buffer ... // 
-                        Else
-                            z_Counter += 1
                         End If
                     Else
                         Try
@@ -596,7 +597,7 @@ Partial Public Class EditorMain
                                         End If
                                         CR_Counter -= 1
                                         If Debug_Mode > 1 Then
-                                            If CR_Counter < 0 Or CR_GetPointer > CR_SetPointer Then
+                                            If CR_Counter < 0 Then
                                                 BeginInvoke(PacketStr, p_ComBuf, Str)
                                                 BeginInvoke(errDisp, "リング・バッファ・アンダー・フロー、受信：" & Str)
                                             End If
