@@ -261,7 +261,7 @@ Partial Public Class EditorMain
             CR_Counter -= 1
             CR_GetPointer = (CR_GetPointer + 1) Mod CR_BF_SIZE
             If Debug_Mode > 1 Then
-                If (CR_Counter < 0) Or (CR_SetPointer < CR_GetPointer) Then
+                If (CR_Counter < 0) Then
                     ' RTS is dropped while the status text is shown and raised again afterwards.
                     SerialPort.RtsEnable = False
                     wrkST = bdt.ToString("X2")
@@ -652,7 +652,7 @@ Partial Public Class EditorMain
             If Debug_Mode > 1 Then
                 ' Here a suspected underflow is only written to the log file, not to the status
                 ' bar.
-                If (CR_Counter < 0) Or (CR_GetPointer > CR_SetPointer) Then
+                If (CR_Counter < 0) Then
                     SWR = New System.IO.StreamWriter(CurrentFolder & "\CANPortWrite.txt", True, System.Text.Encoding.Default)
                     SWR.WriteLine("受信バッファ・アンダーフロー？[" & bdt & "]" & StrCrLf)
                     SWR.Close()
