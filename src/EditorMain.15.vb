@@ -27,8 +27,8 @@ Partial Public Class EditorMain
     ' 返り値    :  ソート後の２次元配列
     '*******************************************************************************
     Function SortArrayString(ByVal nDblArray(,) As String, ByVal iMax As Integer) As String(,)
-        ' Rows 0 to iMax are read. Each column is sorted on its own, and the passed array is
-        ' overwritten and also returned.
+        ' Rows 0 to iMax are read. Rows are sorted by the first column, each second-column value
+        ' staying in its row, and the passed array is overwritten and also returned.
         Dim SortArray1(iMax) As String
         Dim SortArray2(iMax) As String
         Dim i As Integer
@@ -38,8 +38,7 @@ Partial Public Class EditorMain
             SortArray2(i) = nDblArray(i, 1)
         Next i
 
-        Array.Sort(SortArray1)
-        Array.Sort(SortArray2)
+        Array.Sort(SortArray1, SortArray2)
 
         For i = 0 To iMax
             nDblArray(i, 0) = SortArray1(i)
