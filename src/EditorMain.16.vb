@@ -337,8 +337,8 @@ Partial Public Class EditorMain
             i += 1
             ReDim Preserve SetText(i - 1)
             SetText(i - 1) = BasicPrmIO3____ & BasicConfig.IOSet()(SEED(Id - 1).BSet.IOMd.Ch4)
-            ' Only model code 2 prints the AD channel section.
-            If ModelName(Id - 1) = 2 Then
+            ' Only model codes 2, 7 and 8 print the AD channel section.
+            If ModelName(Id - 1) = 2 Or ModelName(Id - 1) = 7 Or ModelName(Id - 1) = 8 Then
                 i += 1
                 ReDim Preserve SetText(i - 1)
                 SetText(i - 1) = BasicPrmADSetTl()
