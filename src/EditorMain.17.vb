@@ -54,7 +54,9 @@ Partial Public Class EditorMain
                     ret = ConfigRead(DispFixedID, 1)
                     ' Bit 0 marks the unit's settings as read, so the later print, preview and
                     ' select commands skip the read.
-                    ReadConfigFlag(DispFixedID - 1) = ReadConfigFlag(DispFixedID - 1) Or 1
+                    If ret >= 0 Then
+                        ReadConfigFlag(DispFixedID - 1) = ReadConfigFlag(DispFixedID - 1) Or 1
+                    End If
                     Me.Cursor = Cursors.Default
                 End If
             Else
