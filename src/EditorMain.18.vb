@@ -288,6 +288,9 @@ Partial Public Class EditorMain
             ToolTip1.SetToolTip(Me.lblOutCurrentData, "モータードライバへの出力指令の割合。")
             ToolTip1.SetToolTip(Me.lblTmprtData, "選択されているIDのSEEDのSEED基板上の温度センサーの値。")
             ToolTip1.SetToolTip(Me.lblNowPosData, "エンコーダの現在位置を示します。")
+            If TargetPosToMonit = True Then
+                ToolTip1.SetToolTip(Me.lblTargetData, "モータ制御の目標位置を示します。")
+            End If
 
             Me.ToolTip1.SetToolTip(Me.nudScriptNo, "スクリプトを切り替えます。")
             ' vbCrLf splits the caption over two lines on the button.
