@@ -113,20 +113,24 @@ Partial Public Class EditorMain
 
                             rtn = GetPacketResponse()
                             If rtn <> 13 Then
-                                ' Cleared so a rejected block request ends with 0, the same as
-                                ' success.
+                                ' Cleared before the jump; CancelEnd reports the read as
+                                ' failed.
                                 rtn = 0
                                 GoTo CancelEnd
                             End If
                         End If
                         ' Reads at most 256 bytes, which matches RecvData(255).
                         rtn = CANPortPacketRead(RecvData, 0, 256)
-                        If rtn <> 0 Then
+                        If rtn > 0 Then
                             strTemp = GetPacketString(RecvData)
                             ' Characters 4-5 of the packet string hold the block number in hex.
                             ' The data bytes follow from character 6, two hex digits each. For
                             ' example, "0A" at 6-7 gives 10.
-                            Command = Convert.ToInt32(strTemp.Substring(4, 2), 16)
+                            Try
+                                Command = Convert.ToInt32(strTemp.Substring(4, 2), 16)
+                            Catch ex As Exception
+                                Command = -1
+                            End Try
                             ' Block numbers outside 16-25 are skipped without a message.
                             Select Case Command
                                 Case 16
@@ -329,7 +333,7 @@ Partial Public Class EditorMain
                         ElseIf rtn = -2 Then
                             MessageBx(String.Format(ERR_MSG_BASIC_SETUP_READ_TIMEOUT(), ID, TIME_OVER), TTL_ERR_BASIC_PARAM_READ, MessageBoxButtons.OK, MessageBoxIcon.Error)
                         Else
-                            ' Reached when the packet read returns 0.
+                            ' Reached when the packet read returns 0 or another error.
                             MessageBx(String.Format(ERR_MSG_BASIC_SETUP_READ(), ID), TTL_ERR_BASIC_PARAM_READ, MessageBoxButtons.OK, MessageBoxIcon.Error)
                         End If
                     Next
@@ -337,16 +341,18 @@ Partial Public Class EditorMain
                     MonitorStop = MonitorStopback
                     Return BasicParamRead
                 Else
+                    MonitorStop = MonitorStopback
                     Return -1
                 End If
             Else
+                MonitorStop = MonitorStopback
                 Return -1
             End If
 
 ' Reached only from the per-block request path outside mode 0.
 CancelEnd:
             MonitorStop = MonitorStopback
-            BasicParamRead = 0
+            BasicParamRead = -1
         Else
             ' No port access happens for an unconnected unit.
             MessageBx("ID " & ID.ToString & " " & ERR_MSG_NOT_CONNECTED, String.Format(TTL_ERR_PARAM, ""), MessageBoxButtons.OK, MessageBoxIcon.Error)
