@@ -555,9 +555,9 @@ Partial Public Class EditorMain
 
     Public Function ERR_MSG_GET_CURR_TIMEOUT() As String
         If (DisplayLanguge = 0) Then
-            Return (ERR_MSG_GET_CURR_POS_TIMEOUT_J)
+            Return (ERR_MSG_GET_CURR_TIMEOUT_J)
         Else
-            Return (ERR_MSG_GET_CURR_POS_TIMEOUT_E)
+            Return (ERR_MSG_GET_CURR_TIMEOUT_E)
         End If
     End Function
 
@@ -721,9 +721,9 @@ Partial Public Class EditorMain
 
     Public Function ERR_MSG_INT_CAN_PORT_BYTES_TO_READ_LOOP_EX() As String
         If (DisplayLanguge = 0) Then
-            Return (ERR_MSG_INT_CAN_PORT_READ_BYTE_EX_J)
+            Return (ERR_MSG_INT_CAN_PORT_BYTES_TO_READ_LOOP_EX_J)
         Else
-            Return (ERR_MSG_INT_CAN_PORT_READ_BYTE_EX_E)
+            Return (ERR_MSG_INT_CAN_PORT_BYTES_TO_READ_LOOP_EX_E)
         End If
     End Function
 
