@@ -232,9 +232,9 @@ Partial Public Class EditorMain
     Public Function TTL_NOT_CONNECT() As String
 
         If DisplayLanguge = 0 Then
-            TTL_NOT_CONNECT = WRN_MSG_REG_NOT_CONNECT_J
+            TTL_NOT_CONNECT = TTL_NOT_CONNECT_J
         Else
-            TTL_NOT_CONNECT = WRN_MSG_REG_NOT_CONNECT_E
+            TTL_NOT_CONNECT = TTL_NOT_CONNECT_E
         End If
     End Function
 
@@ -267,7 +267,7 @@ Partial Public Class EditorMain
         If DisplayLanguge = 0 Then
             TTL_ERR_BRANCH_LABEL = "分岐先エラー"
         Else
-            TTL_ERR_BRANCH_LABEL = "分岐先エラー"
+            TTL_ERR_BRANCH_LABEL = "Branch Destination Error"
         End If
     End Function
 
@@ -500,9 +500,9 @@ Partial Public Class EditorMain
     Public Function PRM_NAME_ENC_DIV() As String
 
         If DisplayLanguge = 0 Then
-            PRM_NAME_ENC_DIV = PRM_NAME_COUNTER_ELEC_COEF_J
+            PRM_NAME_ENC_DIV = PRM_NAME_ENC_DIV_J
         Else
-            PRM_NAME_ENC_DIV = PRM_NAME_COUNTER_ELEC_COEF_E
+            PRM_NAME_ENC_DIV = PRM_NAME_ENC_DIV_E
         End If
     End Function
     Public Function PRM_NAME_DC_MOTOR_2_REVERSE() As String
@@ -581,9 +581,9 @@ Partial Public Class EditorMain
     Public Function TTL_ERR_BASIC_PARAM_READ() As String
 
         If DisplayLanguge = 0 Then
-            TTL_ERR_BASIC_PARAM_READ = "モータパラメータ・読み取りエラー"
+            TTL_ERR_BASIC_PARAM_READ = "基本パラメータ・読み取りエラー"
         Else
-            TTL_ERR_BASIC_PARAM_READ = "Motor Parameter Read Error"
+            TTL_ERR_BASIC_PARAM_READ = "Basic Parameter Read Error"
         End If
     End Function
 
