@@ -101,7 +101,7 @@ Partial Public Class EditorMain
         If CommonClass.DisplayLanguge = 0 Then
             TTL_POINT_GO = "ポイントGO"
         Else
-            TTL_POINT_GO = "ポイントGO"
+            TTL_POINT_GO = "Point GO"
         End If
 
     End Function
