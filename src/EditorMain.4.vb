@@ -59,9 +59,15 @@ Partial Public Class EditorMain
                     'モータ設定情報の読み込み
                     Me.Cursor = Cursors.WaitCursor
                     rtn = ConfigRead(DispFixedID, NORMAL_READ)
+                    If rtn < NORMAL_CHECK Then
+                        Me.Cursor = Cursors.Default
+                        Exit Sub
+                    End If
                     ' Sets the bit for NORMAL_READ - 1, so later openings skip the device read.
                     ReadConfigFlag(DispFixedID - 1) = ReadConfigFlag(DispFixedID - 1) Or (1 << (NORMAL_READ - 1))
                     Me.Cursor = Cursors.Default
+                Else
+                    Exit Sub
                 End If
             Else
                 MessageBx(CNF_MSG_MS_MOTOR_CONT_RECEIVE_NOT_ACCESS_SETUP_DATA(), TTL_SCRP_EDIT(), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -268,7 +274,7 @@ Partial Public Class EditorMain
     ''' <param name="filename">スクリプトファイル名称　フルパス</param>
     Public Function ScriptFileWrite(ByVal id As Integer, ByVal scr As Integer, ByVal filename As String)
         Dim rtn As Integer
-        Dim sw As StreamWriter
+        Dim sw As StreamWriter = Nothing
         Dim wdata As String
         Dim undoflag As Boolean
 
@@ -308,6 +314,7 @@ Partial Public Class EditorMain
             sw.Close()
 
         Catch exp As Exception
+            If sw IsNot Nothing Then sw.Close()
             StatusDisplay(ERR_MSG_SCRP_WRITE() & exp.Message & " ")
             Return -4
         End Try
@@ -325,7 +332,7 @@ Partial Public Class EditorMain
     ''' <param name="filename">FILEの名称</param>
     Public Function ScriptFileRead(ByVal id As Integer, ByVal scr As Integer, ByVal filename As String) As Integer
         Dim rtn As Integer
-        Dim sr As StreamReader
+        Dim sr As StreamReader = Nothing
         Dim rdata As String
         Dim undoflag As Boolean
         Dim i As Integer
@@ -361,6 +368,7 @@ Partial Public Class EditorMain
                     End If
                 Next
             Catch exp As Exception
+                If sr IsNot Nothing Then sr.Close()
                 StatusDisplay(String.Format(ERR_MSG_SCRP_FILE_READ(), filename) & exp.Message & " ")
                 rtn = -4
                 Return rtn
@@ -381,7 +389,7 @@ Partial Public Class EditorMain
     ''' </summary>
     ''' <returns>正常の場合NORMAL_CHECK それ以外の場合ERROR_CHECK_GENERAL</returns>
     Public Function ScriptFileFormatCheck(ByVal Id As Integer, ByVal filename As String) As Integer
-        Dim sr As StreamReader
+        Dim sr As StreamReader = Nothing
         Dim rdata As String
         Dim i As Integer
         Dim cnt As Integer
@@ -482,6 +490,7 @@ Partial Public Class EditorMain
             Return res
 
         Catch ex As Exception
+            If sr IsNot Nothing Then sr.Close()
             StatusDisplay(ERR_MSG_SCRP_FILE_CHECK() & ex.Message)
             Return ERROR_CHECK_GENERAL
         End Try
@@ -573,7 +582,7 @@ Partial Public Class EditorMain
     ''' <param name="filename">パス</param>
     Public Function PointFileRead(ByVal id As Integer, ByVal filename As String) As Integer
         Dim rtn As Integer
-        Dim sr As StreamReader
+        Dim sr As StreamReader = Nothing
         Dim dataline(2) As String
         Dim i As Integer
 
@@ -593,6 +602,7 @@ Partial Public Class EditorMain
                 sr.Close()
 
             Catch ex As Exception
+                If sr IsNot Nothing Then sr.Close()
                 StatusDisplay(String.Format(ERR_MSG_POINT_DATA_FILE_READ_EX(), filename, ex.Message))
                 rtn = -4
                 Return rtn
