@@ -75,6 +75,7 @@ Partial Public Class EditorMain
                 stmp = rd.ReadLine()                     ' CSV 読み込み
             Catch ex As Exception
                 StatusDisplay(String.Format(ERR_MSG_BASIC_SETUP_FILE_READ_EX, filename, ex.Message))
+                rd.Close()
                 BasicConfigFileRead = -4
                 Exit Function
             End Try
@@ -141,7 +142,11 @@ Partial Public Class EditorMain
                     Select Case j
                         Case 0
                             ' The firmware version field is hexadecimal text.
-                            vrs = Convert.ToUInt64(dt(1), 16)
+                            If dt(1).Length > 0 AndAlso Fnc.isHex(dt(1)) Then
+                                vrs = Convert.ToUInt64(dt(1), 16)
+                            Else
+                                vrs = 0
+                            End If
                             ' Only the bits under &HFFFF000000 (bits 24 to 39) are compared.
                             ' &H0102030405 and &H01020A0B0C both give &H0102000000 and pass
                             ' without a prompt, while &H0103000000 raises the prompt.
@@ -304,7 +309,7 @@ Partial Public Class EditorMain
                                               MessageBoxIcon.Error)
                                 End If
 
-                                If dt(2).Length <> 0 Then
+                                If dt.Length > 2 AndAlso dt(2).Length <> 0 Then
                                     dsp = dt(2).IndexOf("：")
                                     If dsp > 0 Then
                                         If Fnc.isHex(dt(2).Substring(0, dsp)) Then
@@ -611,7 +616,7 @@ Partial Public Class EditorMain
                                 End If
                                 ' The code before "：" is read as hex, in the same form as the stop
                                 ' item.
-                                If dt(2).Length <> 0 Then
+                                If dt.Length > 2 AndAlso dt(2).Length <> 0 Then
                                     dsp = dt(2).IndexOf("：")
                                     If dsp > 0 Then
                                         If Fnc.isHex(dt(2).Substring(0, dsp)) Then
@@ -639,7 +644,7 @@ Partial Public Class EditorMain
                                               MessageBoxButtons.OK,
                                               MessageBoxIcon.Error)
                                 End If
-                                If dt(3).Length <> 0 Then
+                                If dt.Length > 3 AndAlso dt(3).Length <> 0 Then
                                     dsp = dt(3).IndexOf("：")
                                     If dsp > 0 Then
                                         If Fnc.isHex(dt(3).Substring(0, dsp)) Then
@@ -709,9 +714,9 @@ Partial Public Class EditorMain
                         Case 8
                             ' Error sending needs four values.
                             If i >= 4 Then
-                                chk = Convert.ToInt32(dt(1).Substring(0, 2), 16)
-                                dsp = dsp And &HF
-                                If dsp >= 0 And dsp <= 2 Then
+                                dsp = dt(1).IndexOf("：")
+                                If dsp > 0 AndAlso dsp <= 2 AndAlso Fnc.isHex(dt(1).Substring(0, dsp)) Then
+                                    chk = Convert.ToInt32(dt(1).Substring(0, dsp), 16)
                                     e = chk
                                 Else
                                     Dim svlng As Integer
@@ -729,9 +734,9 @@ Partial Public Class EditorMain
                                     ' The first rejected value stops the chain, and the ones
                                     ' before it stay stored.
                                     SEED(id - 1).BSet.ErrSnd.Temperature = e
-                                    chk = Convert.ToInt32(dt(2).Substring(0, 2), 16)
-                                    dsp = dsp And &HF
-                                    If dsp >= 0 And dsp <= 2 Then
+                                    dsp = dt(2).IndexOf("：")
+                                    If dsp > 0 AndAlso dsp <= 2 AndAlso Fnc.isHex(dt(2).Substring(0, dsp)) Then
+                                        chk = Convert.ToInt32(dt(2).Substring(0, dsp), 16)
                                         e = chk
                                     Else
                                         Dim svlng As Integer
@@ -745,9 +750,9 @@ Partial Public Class EditorMain
                                     End If
                                     If e <> -1 Then
                                         SEED(id - 1).BSet.ErrSnd.Motor = e
-                                        chk = Convert.ToInt32(dt(3).Substring(0, 2), 16)
-                                        dsp = dsp And &HF
-                                        If dsp >= 0 And dsp <= 2 Then
+                                        dsp = dt(3).IndexOf("：")
+                                        If dsp > 0 AndAlso dsp <= 2 AndAlso Fnc.isHex(dt(3).Substring(0, dsp)) Then
+                                            chk = Convert.ToInt32(dt(3).Substring(0, dsp), 16)
                                             e = chk
                                         Else
                                             Dim svlng As Integer
@@ -761,9 +766,9 @@ Partial Public Class EditorMain
                                         End If
                                         If e <> -1 Then
                                             SEED(id - 1).BSet.ErrSnd.OT = e
-                                            chk = Convert.ToInt32(dt(4).Substring(0, 2), 16)
-                                            dsp = dsp And &HF
-                                            If dsp >= 0 And dsp <= 2 Then
+                                            dsp = dt(4).IndexOf("：")
+                                            If dsp > 0 AndAlso dsp <= 2 AndAlso Fnc.isHex(dt(4).Substring(0, dsp)) Then
+                                                chk = Convert.ToInt32(dt(4).Substring(0, dsp), 16)
                                                 e = chk
                                             Else
                                                 Dim svlng As Integer
@@ -836,7 +841,7 @@ Partial Public Class EditorMain
                                           MessageBoxIcon.Error)
                             End If
                         Case 9
-                            If i <> 3 Then
+                            If i >= 4 Then
                                 ' j is reused as the channel counter. Select Case j has already
                                 ' been evaluated, so this does not change the branch taken.
                                 For j = 0 To 3
@@ -851,8 +856,9 @@ Partial Public Class EditorMain
                                     Next
                                     DisplayLanguge = svlng
 
-                                    ' The lookup result is stored for each channel with no
-                                    ' per-channel message.
+                                    ' The lookup result is stored for each channel. A channel that
+                                    ' matches nothing is reported and left as it was.
+                                    If tmp <> -1 Then
                                     Select Case j
                                         Case 0
                                             SEED(id - 1).BSet.IOMd.Ch1 = tmp
@@ -863,6 +869,12 @@ Partial Public Class EditorMain
                                         Case 3
                                             SEED(id - 1).BSet.IOMd.Ch4 = tmp
                                     End Select
+                                    Else
+                                        MessageBx(String.Format(ERR_MSG_PARAM_NOT_RIGHT, BasicConfig.BasicConfigItems(9)),
+                                                  TTL_ERR_PARAM_FILE_READ,
+                                                  MessageBoxButtons.OK,
+                                                  MessageBoxIcon.Error)
+                                    End If
                                 Next
                             Else
                                 MessageBx(String.Format(ERR_MSG_PARAM_NOT_RIGHT, BasicConfig.BasicConfigItems(9)),
@@ -871,7 +883,7 @@ Partial Public Class EditorMain
                                           MessageBoxIcon.Error)
                             End If
                         Case 10
-                            If i <> 3 Then
+                            If i >= 4 Then
                                 ' Same four-channel lookup as above, stored into the AD mode
                                 ' channels.
                                 For j = 0 To 3
@@ -884,6 +896,7 @@ Partial Public Class EditorMain
                                     Next
                                     DisplayLanguge = svlng
 
+                                    If tmp <> -1 Then
                                     Select Case j
                                         Case 0
                                             SEED(id - 1).BSet.ADMd.Ch1 = tmp
@@ -894,6 +907,12 @@ Partial Public Class EditorMain
                                         Case 3
                                             SEED(id - 1).BSet.ADMd.Ch4 = tmp
                                     End Select
+                                    Else
+                                        MessageBx(String.Format(ERR_MSG_PARAM_NOT_RIGHT, BasicConfig.BasicConfigItems(10)),
+                                                  TTL_ERR_PARAM_FILE_READ,
+                                                  MessageBoxButtons.OK,
+                                                  MessageBoxIcon.Error)
+                                    End If
                                 Next
                             Else
                                 MessageBx(String.Format(ERR_MSG_PARAM_NOT_RIGHT, BasicConfig.BasicConfigItems(10)),
@@ -902,7 +921,7 @@ Partial Public Class EditorMain
                                           MessageBoxIcon.Error)
                             End If
                         Case 11
-                            If i <> 3 Then
+                            If i >= 4 Then
                                 ' Same four-entry lookup, stored into banks 1 to 4.
                                 For j = 0 To 3
                                     Dim svlng As Integer
@@ -914,6 +933,7 @@ Partial Public Class EditorMain
                                     Next
                                     DisplayLanguge = svlng
 
+                                    If tmp <> -1 Then
                                     Select Case j
                                         Case 0
                                             SEED(id - 1).BSet.ExIoMd.Bnk1 = tmp
@@ -924,6 +944,12 @@ Partial Public Class EditorMain
                                         Case 3
                                             SEED(id - 1).BSet.ExIoMd.Bnk4 = tmp
                                     End Select
+                                    Else
+                                        MessageBx(String.Format(ERR_MSG_PARAM_NOT_RIGHT, BasicConfig.BasicConfigItems(11)),
+                                                  TTL_ERR_PARAM_FILE_READ,
+                                                  MessageBoxButtons.OK,
+                                                  MessageBoxIcon.Error)
+                                    End If
                                 Next
                             Else
                                 MessageBx(String.Format(ERR_MSG_PARAM_NOT_RIGHT, BasicConfig.BasicConfigItems(11)),
