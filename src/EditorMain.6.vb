@@ -63,6 +63,7 @@ Partial Public Class EditorMain
             fs.WriteLine(s)
         Catch ex As System.Exception
             MessageBx(String.Format(ERR_MSG_FILE_SAVE(), BasicConfig.BasicConfigItems()(0)) & ex.Message, TTL_ERR_PARAM(), MessageBoxButtons.OK, MessageBoxIcon.Hand)
+            Rtn = -4
             GoTo ExitBlock
         End Try
 
@@ -72,6 +73,7 @@ Partial Public Class EditorMain
             fs.WriteLine(s)
         Catch ex As System.Exception
             MessageBx(String.Format(ERR_MSG_FILE_SAVE(), BasicConfig.BasicConfigItems()(1)) & ex.Message, TTL_ERR_PARAM(), MessageBoxButtons.OK, MessageBoxIcon.Hand)
+            Rtn = -4
             GoTo ExitBlock
         End Try
 
