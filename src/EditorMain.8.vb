@@ -12,6 +12,7 @@ Partial Public Class EditorMain
         Dim ItemExist As Boolean
         Dim CheckCnt As Integer
         Dim ItemIndx As Integer
+        Try
         ' The loop counts lines, not items, so at most one line per known item is read. Blank,
         ' label-only or unknown lines still use up a slot. Lines are matched by label, so their
         ' order in the file does not matter.
@@ -166,7 +167,9 @@ Partial Public Class EditorMain
                 End If
             End If
         Next
-        fp.Close()
+        Finally
+            fp.Close()
+        End Try
         ' Returns 0 only if no line reported an error, and -4 otherwise. Lines after an error are
         ' still parsed. Items absent from the file keep their earlier values in FSet.
         Return ret
@@ -483,6 +486,7 @@ Partial Public Class EditorMain
                             Exit Sub
                         End If
                     End If
+                    MonitorStop = mon_bak
                 Else
                     StatusDisplay(CNF_MSG_INPUT_SPEED())
                     Exit Sub
@@ -575,6 +579,7 @@ Partial Public Class EditorMain
                             Exit Sub
                         End If
                     End If
+                    MonitorStop = mon_bak
                 Else
                     StatusDisplay(CNF_MSG_INPUT_SPEED())
                     Exit Sub
