@@ -180,7 +180,7 @@ Partial Public Class EditorMain
             If ExSel <> -1 Then StepPanel(ExSel).BackColor = Color.White : ExSel = -1
             If LastExSel <> -1 Then StepPanel(LastExSel).BackColor = Color.White : LastExSel = -1
         End If
-        ProgramStatusDisp(cbxMonitorON.Checked)
+        ProgramStatusDisp(cbxPrgStatus.Checked)
         ' The three monitor check boxes share one counter. Each check adds 1 and each uncheck
         ' subtracts 1, so with two monitors on MonitorCount is 2. Every change of Checked must
         ' pass through these handlers to keep it balanced.
