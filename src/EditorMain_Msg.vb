@@ -215,9 +215,9 @@ Partial Public Class EditorMain
 
     Public Function TTL_POINT_DATA_FILE_WRITE() As String
         If CommonClass.DisplayLanguge = 0 Then
-            Return TTL_SEL_WRITE_ID_J
+            Return TTL_POINT_DATA_FILE_WRITE_J
         Else
-            Return TTL_SEL_WRITE_ID_E
+            Return TTL_POINT_DATA_FILE_WRITE_E
 
         End If
     End Function
@@ -298,9 +298,9 @@ Partial Public Class EditorMain
 
     Public Function TTL_VERIFY() As String
         If CommonClass.DisplayLanguge = 0 Then
-            Return WRN_MSG_NOT_EXECUTE_UNCONNECT_J
+            Return TTL_VERIFY_J
         Else
-            Return WRN_MSG_NOT_EXECUTE_UNCONNECT_E
+            Return TTL_VERIFY_E
 
         End If
     End Function
@@ -841,9 +841,9 @@ Partial Public Class EditorMain
     Public Function ERR_MSG_RENEW_MOTOR_SETUP_ROM_FAIL() As String
         If CommonClass.DisplayLanguge = 0 Then
             ' {0} is the ID, filled by the caller through String.Format.
-            Return "ID {0} の基本設定のROM更新が失敗した可能性があります。"
+            Return "ID {0} のモータ設定のROM更新が失敗した可能性があります。"
         Else
-            Return "The Renew of the ID {0} Basic Setup might fail."
+            Return "The Renew of the ID {0} Motor Setup might fail."
         End If
 
 
