@@ -262,7 +262,7 @@ Partial Public Class FileBatDlg
                         ToolTip1.SetToolTip(pbxLock(i - 1, 0), EditorMain.TOOLTip_LOCKED_CANNOT_WRITE & vbCrLf & String.Format(EditorMain.TOOLTip_UNLOCK_BASIC_SETUP_MOUSE, i.ToString))
                     ElseIf LockFlg(i - 1, 0) = 1 Then   '鍵情報が1：Unlock
                         pbxLock(i - 1, 0).Image = My.Resources.Unlocked_Green
-                        ToolTip1.SetToolTip(pbxLock(i - 1, 0), EditorMain.TOOLTip_UNLOCKED + vbCrLf + String.Format(EditorMain.TOOLTip_UNLOCK_BASIC_SETUP_MOUSE, i.ToString))
+                        ToolTip1.SetToolTip(pbxLock(i - 1, 0), EditorMain.TOOLTip_UNLOCKED + vbCrLf + String.Format(EditorMain.TOOLTip_LOCK_BASIC_SETUP_MOUSE, i.ToString))
                     End If
                     pbxLock(i - 1, 0).Visible = True
                 Catch ex As Exception
