@@ -57,7 +57,7 @@ Partial Public Class FileBatDlg
                 id = EditorMain.FixedConfigFileWrite(WriteID, f_fld)
                 ' A return of -4 leaves bit 8 of the flag clear.
                 If id <> -4 Then
-                    EditorMain.ReadFixedConfigFlag(DispID - 1) = EditorMain.ReadFixedConfigFlag(DispID - 1) Or 8
+                    EditorMain.ReadFixedConfigFlag(WriteID - 1) = EditorMain.ReadFixedConfigFlag(WriteID - 1) Or 8
                 End If
             End If
         End If
@@ -107,7 +107,7 @@ Partial Public Class FileBatDlg
                 ' One warning per script, showing the stored name next to the name actually used.
                 If f_sp <> 0 Then
                     EditorMain.Fnc.HexToASCII(d_data.Substring(2, 10), c_chk)
-                    EditorMain.MessageBx(EditorMain.CNF_MSG_REPLACE_SCRP_FILE_NAME_CHAR() & vbNewLine & vbNewLine & "    File Name : " & Chr(&H22) & "ID" & WriteID.ToString & "_Sc" & SCN.ToString & "_" & c_chk & Chr(&H22) & "  ->  " & Chr(&H22) & "ID" & WriteID.ToString & "_Sc" & SCN.ToString & "_" & FName & Chr(&H22), EditorMain.TTL_BATCH_FILE_WRT, MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                    EditorMain.MessageBx(EditorMain.CNF_MSG_REPLACE_SCRP_FILE_NAME_CHAR() & vbNewLine & vbNewLine & "    File Name : " & Chr(&H22) & "ID" & WriteID.ToString & "_Sc" & SCN.ToString & "_" & c_chk & Chr(&H22) & "  ->  " & Chr(&H22) & "ID" & WriteID.ToString & "_Sc" & SCN.ToString & FName & Chr(&H22), EditorMain.TTL_BATCH_FILE_WRT, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 End If
             Else
                 FName = ""
@@ -220,7 +220,7 @@ Partial Public Class FileBatDlg
             ' raised here.
             Me.Invoke(WriteSub)
         Catch ex As Exception
-            Me.Cursor = Cursors.Default
+            Me.Invoke(New MethodInvoker(Sub() Me.Cursor = Cursors.Default))
             Me.Invoke(MsgBx, EditorMain.ERR_MSG_EXCEPTION_FILE_BATCH_SAVE & ex.Message)
             Exit Sub
         End Try
