@@ -268,7 +268,7 @@ Partial Public Class FixedInfo
                 ' driver; DispId must not change until after this call.
                 UpdateAllData()
             Else
-                If EditorMain.ConnectedID(DispId - 1) <> 0 Then
+                If EditorMain.ConnectedID(CInt(nudID.Value) - 1) <> 0 Then
                     OpenOToolStripMenuItem.Enabled = False
                 Else
                     OpenOToolStripMenuItem.Enabled = True
