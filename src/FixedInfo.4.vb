@@ -14,6 +14,7 @@ Partial Public Class FixedInfo
         Dim prg As Integer
         Dim ret As Integer
         Dim monStop As Boolean
+        Dim monSaved As Boolean = False
         Dim result As DialogResult
 
         ' Function numbers 1 through 15, each exactly once, in send order. Numbers 10 to 15 have
@@ -61,7 +62,7 @@ Partial Public Class FixedInfo
         btnRead.Enabled = False
 
         If EditorMain.ConnectedID(DispId - 1) <> 1 Then
-            Exit Sub
+            GoTo OutOfLine
         End If
 
         ' Script states 1 and 2 and CAN error -1 each get a warning. Any other negative value
@@ -94,6 +95,7 @@ Partial Public Class FixedInfo
                     ' packets are sent.
                     monStop = EditorMain.MonitorStop
                     EditorMain.MonitorStop = True
+                    monSaved = True
 
                     ' If a monitor was running, waits one monitor interval before the first packet
                     ' so sending starts after that monitor cycle.
@@ -375,6 +377,7 @@ CanError:
 
 ' Every GoTo ends here, which puts back the default cursor and re-enables both buttons.
 OutOfLine:
+        If monSaved Then EditorMain.MonitorStop = monStop
         Me.Cursor = Cursors.Default
         btnRead.Enabled = True
         btnSend.Enabled = True
