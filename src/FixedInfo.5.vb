@@ -42,7 +42,7 @@ Partial Public Class FixedInfo
             ' Characters 2i and 2i+1 become Serial(i). Convert.ToByte throws if the parsed pair
             ' falls outside 0-255.
             For i As Integer = 0 To 4
-                EditorMain.CommonClass.SEED(DispId - 1).FSet.Serial(i) = Convert.ToByte(EditorMain.Fnc.ConvertToInt32X(tbxSerialData.Text.Substring(i * 2, 2)))
+                EditorMain.CommonClass.SEED(DispId - 1).FSet.Serial(i) = Convert.ToByte(EditorMain.Fnc.ConvertToInt32X(Data.Substring(i * 2, 2)))
             Next
 
             ' The box is rebuilt from the stored bytes, two hex digits per byte, so it always
