@@ -59,26 +59,18 @@ Partial Public Class FixedInfo
             If .FSet.Serial(1) <> Source.Serial(1) Then
                 tbxSerialData.BackColor = EditorMain.DefineClass.EditRenewBack
                 CoincideCount = False
-            Else
-                tbxSerialData.BackColor = Color.White
             End If
             If .FSet.Serial(2) <> Source.Serial(2) Then
                 tbxSerialData.BackColor = EditorMain.DefineClass.EditRenewBack
                 CoincideCount = False
-            Else
-                tbxSerialData.BackColor = Color.White
             End If
             If .FSet.Serial(3) <> Source.Serial(3) Then
                 tbxSerialData.BackColor = EditorMain.DefineClass.EditRenewBack
                 CoincideCount = False
-            Else
-                tbxSerialData.BackColor = Color.White
             End If
             If .FSet.Serial(4) <> Source.Serial(4) Then
                 tbxSerialData.BackColor = EditorMain.DefineClass.EditRenewBack
                 CoincideCount = False
-            Else
-                tbxSerialData.BackColor = Color.White
             End If
 
             'ファームバージョン
