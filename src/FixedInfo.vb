@@ -136,6 +136,6 @@ Partial Public Class FixedInfo
     ''' <summary>
     ''' This array is read by the same index as Connect_J, so both must keep exactly two entries.
     ''' </summary>
-    Dim Connect_E() As String = {"Connecting",
-                                 "Disconnecting"}                                               '接続状態データ(英語)
+    Dim Connect_E() As String = {"Disconnected",
+                                 "Connected"}                                                   '接続状態データ(英語)
 End Class
