@@ -25,7 +25,7 @@ Public Class Fnc
 
         Dim writeData As String
 
-        If Me.isHex(data) = False Then
+        If data.Length = 0 OrElse Me.isHex(data) = False Then
             ' The integer 0 is stored as the string "0".
             writeData = 0
         Else
