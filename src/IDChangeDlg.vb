@@ -74,9 +74,10 @@ Public Class IDChangeDlg
                     EditorMain.PasswordResult = False
 
                     ' Monitoring is paused for the whole change, and the earlier flag is restored
-                    ' only after the dialog closes.
+                    ' when this handler ends.
                     Dim Saveflg As Boolean = EditorMain.MonitorStop
                     EditorMain.MonitorStop = True
+                    Try
                     ' モニタ中であればトレースを終了する
                     If (EditorMain.cbxPrgStatus.Checked = True) Or (EditorMain.cbxMonitorON.Checked = True) Or (EditorMain.cbxIOMonitor.Checked = True) Then
                         ' If monitoring was not already paused, wait one monitor period
@@ -149,9 +150,10 @@ Public Class IDChangeDlg
                         Me.DialogResult = System.Windows.Forms.DialogResult.OK
                         Me.Close()
 
-                        EditorMain.MonitorStop = Saveflg
-
                     End If
+                    Finally
+                        EditorMain.MonitorStop = Saveflg
+                    End Try
 
                 End If
             End If
