@@ -141,6 +141,7 @@ Public Class LockSetup
                     LockUnlock1.SelectedID = Convert.ToInt32(cbxTargetID.SelectedItem)
                     LockUnlock1.ShowDialog()
                 End If
+                LockUnlock1.Dispose()
             End If
         ElseIf (isScriptRunning = 1 Or isScriptRunning = 2) Then
             EditorMain.MessageBx(EditorMain.WRN_MSG_SCRP_ACSS(), EditorMain.TTL_WRN(),
