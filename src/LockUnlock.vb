@@ -32,6 +32,7 @@ Public Class LockUnlock
         If EditorMain.IsReceiveMotorCont() Then
             EditorMain.MessageBx(EditorMain.CNF_MSG_MS_MOTOR_CONT_RECEIVE_ACCESS_NOT_ONLY_FOUCED_OUTAGE(), EditorMain.TTL_COM_PORT(), MessageBoxButtons.OK, MessageBoxIcon.Information)
             Me.Close()
+            Return
         End If
 
         ' Mode 2 with code 0 reads the lock state. A result of 1 is shown as unlocked, and
