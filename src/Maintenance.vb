@@ -118,7 +118,7 @@ Public Class Maintenance
 
         If re = 0 Then
             tbxInfo.Text += "CANUSB do not Respond ! ( Time Out " + EditorMain.TIME_OVER.ToString + " )" + vbCrLf
-            Return re
+            Return -1
         ElseIf re = &H7 Then
             tbxInfo.Text += "CANUSB Respond BELL Code !" + vbCrLf
         End If
@@ -268,7 +268,7 @@ Public Class Maintenance
             Return
         End Try
 
-        ' ResponseDisp returns 0 both on timeout and on success.
+        ' ResponseDisp returns -1 on timeout and 0 on success.
         If Me.ResponseDisp = -1 Then
             Return              'respond timeover or CANOpen is fail(Closed)
         End If
@@ -465,7 +465,13 @@ Public Class Maintenance
 
             Case TIMER1_MODE.NO_OPERATION
             Case TIMER1_MODE.CR_3_TIMES
-                EditorMain.SerialPort.Write(CStr(vbCr))
+                Try
+                    EditorMain.SerialPort.Write(CStr(vbCr))
+                Catch ex As Exception
+                    tbxInfo.Text += ex.Message + vbCrLf
+                    Timer1.Enabled = False
+                    Return
+                End Try
                 Timer1Counter = Timer1Counter + 1
                 ' Stops the timer, but Timer1Mode stays CR_3_TIMES until the next click sets it
                 ' again.
