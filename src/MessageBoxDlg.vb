@@ -186,16 +186,24 @@ Public Class MessageBoxDlg
                 ' Removes the buttons Load added, so another Load on this instance does not stack
                 ' a second set.
                 Me.Controls.Remove(OkBtn)
+                OkBtn.Dispose()
             Case MessageBoxButtons.OKCancel
                 Me.Controls.Remove(OkBtn)
                 Me.Controls.Remove(CancelBtn)
+                OkBtn.Dispose()
+                CancelBtn.Dispose()
             Case MessageBoxButtons.YesNoCancel
                 Me.Controls.Remove(YesBtn)
                 Me.Controls.Remove(NoBtn)
                 Me.Controls.Remove(CancelBtn)
+                YesBtn.Dispose()
+                NoBtn.Dispose()
+                CancelBtn.Dispose()
             Case MessageBoxButtons.YesNo
                 Me.Controls.Remove(YesBtn)
                 Me.Controls.Remove(NoBtn)
+                YesBtn.Dispose()
+                NoBtn.Dispose()
         End Select
         ' Only a built-in picture is disposed; the caller's img is left to the caller.
         If Me.ico <> MessageBoxIcon.None Then
