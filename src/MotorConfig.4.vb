@@ -211,13 +211,13 @@ Partial Public Class MotorConfig
                         btnRomRead_Color()
                     End If
                 End If
-
-                Me.Cursor = System.Windows.Forms.Cursors.Default
-                gbxConfig.Enabled = True
-                btnRomRead.Enabled = True
-                btnROMWrite.Enabled = True
-                btnSend.Enabled = True
             End If
+
+            Me.Cursor = System.Windows.Forms.Cursors.Default
+            gbxConfig.Enabled = True
+            btnRomRead.Enabled = True
+            btnROMWrite.Enabled = True
+            btnSend.Enabled = True
         End If
     End Sub
 
@@ -266,7 +266,7 @@ Partial Public Class MotorConfig
 
         If CompMotorParam(SelectedID, EditorMain.MotorConfTempDt) = False Then
             ' Edits not yet sent make the user confirm leaving. Cancel keeps the form open.
-            EditorMain.MotorConfigModifyFlag(EditorMain.DispFixedID - 1) = 0
+            EditorMain.MotorConfigModifyFlag(EditorMain.DispFixedID - 1) = 1
             btnRomRead_Color()
             If EditorMain.MessageBx(EditorMain.WRN_MSG_RENEWED, EditorMain.TTL_WRN, MessageBoxButtons.OKCancel, MessageBoxIcon.Exclamation) = Windows.Forms.DialogResult.Cancel Then
                 Exit Sub
