@@ -295,6 +295,7 @@ Partial Public Class MotorConfig
         ' state is shown.
         Dim frmUnlock As New LockUnlock With {.FuncName = LockSetup.ButtonTitle()(1), .SelectedID = SelectedID, .LockState = 0}
         frmUnlock.ShowDialog()
+        frmUnlock.Dispose()
 
         ' Any reply other than 1 leaves the form in the locked state: Send hidden, Unlock shown,
         ' red lock image.
