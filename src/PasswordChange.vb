@@ -62,7 +62,7 @@ Public Class PasswordChange
 
     End Sub
 
-    Private Sub btnOk_MouseClick(sender As Object, e As MouseEventArgs) Handles btnOk.MouseClick
+    Private Sub btnOk_Click(sender As Object, e As EventArgs) Handles btnOk.Click
         Dim oldPassword As String
         Dim outFilePath As String
         Dim backupINIFile As String
@@ -102,7 +102,7 @@ Public Class PasswordChange
    
     End Sub
 
-    Private Sub btnExit_MouseClick(sender As Object, e As MouseEventArgs) Handles btnExit.MouseClick
+    Private Sub btnExit_Click(sender As Object, e As EventArgs) Handles btnExit.Click
         Me.Close()
     End Sub
 
