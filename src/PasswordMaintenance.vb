@@ -88,6 +88,6 @@ Public Class PasswordMaintenance
 
     Private Sub PasswordDisp()
         lblPassword.Text = "[" + EditorMain.CommonClass.PASSWORD(cbxPSWItem.SelectedIndex + 1) + "]"
-        tmpPassword = ""
+        tmpPassword = tbxPassword.Text
     End Sub
 End Class
