@@ -980,7 +980,7 @@ Public Class PickUpTextDlg
                             pgControl(idx).pg(blk(idx) - 1) = cntrl3
                         End If
                     Next
-                    If rt Then
+                    If rt Or cnt > 0 Then
                         Array.Sort(tbl)
                         For idx3 As Integer = 0 To cnt - 1
                             str += tbl(idx3)
