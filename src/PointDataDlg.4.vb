@@ -437,6 +437,8 @@ Partial Public Class PointDataDlg
                 If ret = MtrStateDefine.STOP_DONE Then
 
                     PointReadConf.ID = i
+                    blankBC = btnRd(i - 1).BackColor
+                    blnMonitor = EditorMain.MonitorStop
 
                     If PointReadConf.ShowDialog = Windows.Forms.DialogResult.OK Then
 
@@ -475,6 +477,8 @@ Partial Public Class PointDataDlg
                             Else
                                 EditorMain.PointModifyFlag(i - 1) = 1
                             End If
+                            ' The panel gets the match colour only when the read succeeded.
+                            pnlID(i - 1).BackColor = EditorMain.DefineClass.MatchColor
 
                         End If
                         pgbPointData.Visible = False
@@ -482,7 +486,6 @@ Partial Public Class PointDataDlg
                     End If
                     '
                     EditorMain.MonitorStop = blnMonitor
-                    pnlID(i - 1).BackColor = EditorMain.DefineClass.MatchColor
                     btnRd(i - 1).BackColor = blankBC
                     btnRd(i - 1).Enabled = True
 
