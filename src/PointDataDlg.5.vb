@@ -49,19 +49,21 @@ Partial Public Class PointDataDlg
                 selRes = Windows.Forms.DialogResult.OK
             End If
 
-            selRes = EditorMain.PrgLockCheck(li)
+            If selRes <> Windows.Forms.DialogResult.Cancel Then
+                selRes = EditorMain.PrgLockCheck(li)
+            End If
             If selRes <> Windows.Forms.DialogResult.Cancel Then
                 errDate = EditorMain.IsScriptState(li)
                 If errDate = 0 Or errDate = 3 Then
                     errDate = EditorMain.IsMotorState(li, 0)
                     If errDate = 0 Then
-                        ' The scan stops at the first point with both values nonzero. If it runs
+                        ' The scan stops at the first point with either value nonzero. If it runs
                         ' to the end, SPos and EPos hold the last point's values, and the
                         ' blank-table warning depends on those.
                         For EPoint = 1 To EditorMain.DefineClass.MaxPoint
                             SPos = EditorMain.PointData(li - 1, EPoint - 1, 0)
                             EPos = EditorMain.PointData(li - 1, EPoint - 1, 1)
-                            If SPos <> 0 And EPos <> 0 Then Exit For
+                            If SPos <> 0 Or EPos <> 0 Then Exit For
                         Next
 
                         selRes = Windows.Forms.DialogResult.Yes
@@ -217,12 +219,12 @@ Partial Public Class PointDataDlg
                     If RetSt > 0 Then
                         ' A packet counts only if it ends in a carriage return.
                         If (RetSt > 0) And (rcvBuf(RetSt - 1) = 13) Then
-                            ' 116 is ASCII 't'. The last 't' in the buffer is taken as the start
-                            ' of the reply's fields, so earlier bytes in the same read are
-                            ' ignored.
+                            ' 116 is ASCII 't'. The last 't' among the bytes just read is taken as
+                            ' the start of the reply's fields, so earlier bytes in the same read
+                            ' are ignored.
                             IDChc = Convert.ToByte(116)
-                            posi = Array.LastIndexOf(Of Byte)(rcvBuf, IDChc)
-                            If posi >= 0 And RetSt >= (posi + 17) Then
+                            posi = Array.LastIndexOf(Of Byte)(rcvBuf, IDChc, RetSt - 1)
+                            If posi >= 0 And RetSt >= (posi + 22) Then
                                 ' Reply layout, counted from the 't': one hex digit of motor ID at
                                 ' +5, two hex digits of point number at +7, four hex digits of
                                 ' speed at +11 and six hex digits of position at +15.
@@ -272,7 +274,8 @@ Partial Public Class PointDataDlg
                 RetSt = -1
                 GoTo VerifyError
             ElseIf RetSt = 0 Then
-                If EditorMain.MessageBx((String.Format(EditorMain.ERR_MSG_NO_RESPONSE_SEC, EditorMain.TIME_OVER.ToString)) + "[PointVerify()]", EditorMain.TTL_ERR, MessageBoxButtons.OK, MessageBoxIcon.Error) = Windows.Forms.DialogResult.No Then
+                If EditorMain.MessageBx((String.Format(EditorMain.ERR_MSG_NO_RESPONSE_SEC, EditorMain.TIME_OVER.ToString)) + "[PointVerify()]", EditorMain.TTL_ERR, MessageBoxButtons.OK, MessageBoxIcon.Error) = Windows.Forms.DialogResult.OK Then
+                    RetSt = -1
                     GoTo VerifyError
                 End If
             End If
@@ -396,9 +399,9 @@ VerifyError:
                                 EditorMain.CANPortPacketRead(rcvBuf, 0, 256)
                             End If
                             EditorMain.MotionEndFlag(li - 1) = True
-                            EditorMain.MonitorStop = StopStatus
                         End If
                     End If
+                    EditorMain.MonitorStop = StopStatus
                 Else
                     EditorMain.MonitorStop = StopStatus
                     EditorMain.StatusDisplay(EditorMain.CNF_MSG_INPUT_SPEED)
