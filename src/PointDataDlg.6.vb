@@ -50,6 +50,7 @@ Partial Public Class PointDataDlg
                 End If
                 If SSpd = 0 Then
                     Call EditorMain.StatusDisplay(EditorMain.CNF_MSG_INPUT_SPEED)
+                    EditorMain.MonitorStop = waitFlg
                     Exit Sub
                 End If
                 ' ndat has seven entries, 0 to 6, but only 0 to 5 are cleared; ndat(0) carries the
@@ -60,7 +61,7 @@ Partial Public Class PointDataDlg
                 Next
                 If CInt(nudPDJOGStep(index - 1).Value) = 0 Then
                     Call EditorMain.StatusDisplay(EditorMain.CNF_MSG_INPUT_DISTANCE)
-                    EditorMain.MonitorStop = False
+                    EditorMain.MonitorStop = waitFlg
                     Exit Sub
                 End If
                 If EditorMain.MTStTbl(index - 1) = 0 Then EditorMain.MotorOnOff(index, 1)
@@ -75,10 +76,10 @@ Partial Public Class PointDataDlg
                 Sbuf = Hbuf & buf & vbCr
 
                 Call EditorMain.CANPortDiscared()
-                Status = EditorMain.CANPortWrite(Sbuf) : If Status Then Exit Sub
+                Status = EditorMain.CANPortWrite(Sbuf) : If Status Then EditorMain.MonitorStop = waitFlg : Exit Sub
                 ' Only a result of 13 counts as success; any other value returns at once and skips
                 ' the steps below.
-                Status = EditorMain.GetPacketResponse() : If Status <> 13 Then Exit Sub
+                Status = EditorMain.GetPacketResponse() : If Status <> 13 Then EditorMain.MonitorStop = waitFlg : Exit Sub
                 ' With RespMd = 1 a further packet is read into bufB, up to 256 bytes, before the
                 ' motion is flagged.
                 If EditorMain.CommonClass.SEED(index - 1).BSet.RespMd = 1 Then
@@ -137,8 +138,8 @@ Partial Public Class PointDataDlg
             Sbuf = Hbuf & buf & vbCr
 
             Call EditorMain.CANPortDiscared()
-            Status = EditorMain.CANPortWrite(Sbuf) : If Status Then Exit Sub
-            Status = EditorMain.GetPacketResponse() : If Status <> 13 Then Exit Sub
+            Status = EditorMain.CANPortWrite(Sbuf) : If Status Then EditorMain.MonitorStop = waitFlg : Exit Sub
+            Status = EditorMain.GetPacketResponse() : If Status <> 13 Then EditorMain.MonitorStop = waitFlg : Exit Sub
             If EditorMain.CommonClass.SEED(CanID - 1).BSet.RespMd = 1 Then
                 Call EditorMain.CANPortPacketRead(bufB, 0, 256)
             End If
@@ -203,8 +204,8 @@ Partial Public Class PointDataDlg
                         Sbuf = Hbuf & buf & vbCr
 
                         Call EditorMain.CANPortDiscared()
-                        Status = EditorMain.CANPortWrite(Sbuf) : If Status Then Exit Sub
-                        Status = EditorMain.GetPacketResponse() : If Status <> 13 Then Exit Sub
+                        Status = EditorMain.CANPortWrite(Sbuf) : If Status Then EditorMain.MonitorStop = waitFlg : Exit Sub
+                        Status = EditorMain.GetPacketResponse() : If Status <> 13 Then EditorMain.MonitorStop = waitFlg : Exit Sub
                         If EditorMain.CommonClass.SEED(CanID - 1).BSet.RespMd = 1 Then
                             Call EditorMain.CANPortPacketRead(bufB, 0, 256)
                         End If
