@@ -103,7 +103,7 @@ Partial Public Class PointDataDlg
                             End If
                         ElseIf (col = 3) Then   '時間設定
                             ' Times are capped at 65535, the largest 16-bit unsigned value.
-                            If val > 65535 Then
+                            If val > 65535 Or val < 0 Then
                                 WarningDlg.Mode = 0
                                 WarningDlg.ButtonFlag = 1
                                 WarningDlg.ErrMessage = EditorMain.ERR_MSG_OVER_16BIT() + vbCrLf
@@ -245,6 +245,8 @@ Partial Public Class PointDataDlg
 
                     Catch Ex As Exception
                         EditorMain.StatusDisplay(EditorMain.ERR_MSG_POIN_DATA_READ() + Ex.Message + " ")
+                    Finally
+                        If sr IsNot Nothing Then sr.Close()
                     End Try
 
                     ' This runs even after a read error, so the grid and the stored copy show
