@@ -54,6 +54,7 @@ Partial Public Class PointDataDlg
         Dim IsSelected As Integer
 
         Dim WriteOK As Integer
+        Dim VerifyRet As Integer
 
         Dim message As String
         Dim title As String
@@ -189,13 +190,12 @@ Partial Public Class PointDataDlg
         For IDf = 1 To 14
             If SelIDf(IDf - 1) <> 0 Then
 
-                ' The scan stops at the first point whose two fields are both nonzero. A
-                ' controller counts as blank only when the last point examined has both fields
-                ' zero.
+                ' The scan stops at the first point with either field nonzero. A controller
+                ' counts as blank only when the last point examined has both fields zero.
                 For indexf = 1 To EditorMain.DefineClass.MaxPoint
                     chk1 = EditorMain.PointData(IDf - 1, indexf - 1, 0)
                     chk2 = EditorMain.PointData(IDf - 1, indexf - 1, 1)
-                    If (chk1 <> 0) And (chk2 <> 0) Then
+                    If (chk1 <> 0) Or (chk2 <> 0) Then
                         Exit For
                     End If
                 Next
@@ -235,6 +235,7 @@ Partial Public Class PointDataDlg
                     WriteIDs(wri - 1) = IDf
                 End If
             Next
+            If wri = 0 Then GoTo AllWrite_End_label
 
             prewcolor = btnAllWrite.BackColor
             btnAllWrite.BackColor = Color.Gold
@@ -272,20 +273,23 @@ Partial Public Class PointDataDlg
 
                     If EditorMain.PWVerifySel Or EditorMain.PWVerifyFlag Then
                         EditorMain.tssCANStatus.Text = EditorMain.TSS_VERIFYING
-                        PointVerify(IDf)
+                        VerifyRet = PointVerify(IDf)
                         EditorMain.tssCANStatus.Text = EditorMain.TSS_COMPLETE_TO_VRIFY()
                     End If
 
                     pgbPointData.Visible = False
 
-                    ' The final panel colour and modify flag follow WVerifyErCount, overriding
-                    ' what was set from the write result.
-                    If EditorMain.WVerifyErCount <> 0 Then
-                        EditorMain.PointModifyFlag(IDf - 1) = 1
-                        pnlID(IDf - 1).BackColor = Color.White
-                    Else
-                        EditorMain.PointModifyFlag(IDf - 1) = 0
-                        pnlID(IDf - 1).BackColor = EditorMain.DefineClass.MatchColor
+                    ' When verification ran, the final panel colour and modify flag follow
+                    ' PointVerify's result (0 when every point matched), overriding what was set
+                    ' from the write result.
+                    If EditorMain.PWVerifySel Or EditorMain.PWVerifyFlag Then
+                        If VerifyRet <> 0 Then
+                            EditorMain.PointModifyFlag(IDf - 1) = 1
+                            pnlID(IDf - 1).BackColor = Color.White
+                        Else
+                            EditorMain.PointModifyFlag(IDf - 1) = 0
+                            pnlID(IDf - 1).BackColor = EditorMain.DefineClass.MatchColor
+                        End If
                     End If
 
                 End If
@@ -359,6 +363,7 @@ AllWrite_End_label:
         Dim RdNo As Integer
         Dim rtc As Integer
         Dim ReadIDs() As Integer
+        Dim ReadDone(13) As Boolean
 
         Dim ErrIDStr As String
 
@@ -430,6 +435,7 @@ AllWrite_End_label:
                     ReadIDs(RdNo - 1) = IDf
                 End If
             Next
+            If RdNo = 0 Then Exit Sub
 
             prewcolor = btnAllRead.BackColor
             btnAllRead.BackColor = Color.Gold
@@ -452,8 +458,8 @@ AllWrite_End_label:
             For RdNo = 0 To ReadIDs.Length - 1
 
                 IDf = ReadIDs(RdNo)
-                ' Only controllers with ConnectedID = 1 are read. The others keep their data but
-                ' still get the match colour below.
+                ' Only controllers with ConnectedID = 1 are read. The others keep their data and
+                ' are shown as not matched below.
                 If EditorMain.ConnectedID(IDf - 1) = 1 Then
 
                     pgbPointData.Visible = True
@@ -461,6 +467,7 @@ AllWrite_End_label:
 
                     ReadOK = EditorMain.AllPointRead(IDf)
                     If ReadOK = 0 Then
+                        ReadDone(IDf - 1) = True
                         EditorMain.RenewOrgPointData(IDf)
                         OneIDPointDisp(IDf)
                         ' After a successful read the modify flag comes from CompPointData.
@@ -483,8 +490,12 @@ AllWrite_End_label:
 
                 IDf = ReadIDs(RdNo)
 
-                ' Every listed panel gets the match colour, whether or not its read succeeded.
-                pnlID(IDf - 1).BackColor = EditorMain.DefineClass.MatchColor
+                ' A listed panel gets the match colour only when its read succeeded.
+                If ReadDone(IDf - 1) Then
+                    pnlID(IDf - 1).BackColor = EditorMain.DefineClass.MatchColor
+                Else
+                    pnlID(IDf - 1).BackColor = Color.White
+                End If
 
             Next
 
