@@ -68,6 +68,7 @@ AcknowledgeOK:
 
                     ' A reply is parsed only when the last byte read is a carriage return (13).
                     If Ret <= 0 Then
+                        Ret = -1
 
 
                     ElseIf Ret > 0 And GetData(Ret - 1) = 13 Then
@@ -79,10 +80,10 @@ AcknowledgeOK:
 
                         'Get status reply data index
                         Data = Convert.ToByte(Asc("t"c))
-                        ' The last 't' in the buffer marks the reply frame being parsed.
-                        ResultIndex = Array.LastIndexOf(Of Byte)(GetData, Data)
+                        ' The last 't' among the bytes just read marks the reply frame being parsed.
+                        ResultIndex = Array.LastIndexOf(Of Byte)(GetData, Data, Ret - 1)
 
-                        If ResultIndex >= 0 And Ret >= (ResultIndex + 17) Then
+                        If ResultIndex >= 0 And Ret >= (ResultIndex + 5 + 8 + 6 + 1) Then
                             'Get ID number
                             TempString = System.Text.Encoding.ASCII.GetString(GetData, ResultIndex + 5, 1)
                             ResultID = Convert.ToInt32(TempString, 16)
