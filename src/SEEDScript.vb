@@ -143,6 +143,7 @@ Public Class SEEDScript
         CANHeaderSetting(ID, Packet, 6)
         ' Request is command 30h, script, step, a count of 1 and two zero bytes.
         Packet += Hex(&H30) + Right("0" & Hex(ProgramNum), 2) + Right("0" & Hex(StepNum), 2) + "010000" + vbCr
+        Dim Request As String = Packet
 
         ' データ送信
         EditorMain.CANPortDiscared()
@@ -150,7 +151,7 @@ Public Class SEEDScript
         ' A write failure or a missing ack returns -1 at once. Success returns 12, the number of
         ' bytes placed in RecvData.
         For i As Integer = 0 To EditorMain.OVER_LIMIT
-            Ret = EditorMain.CANPortWrite(Packet)
+            Ret = EditorMain.CANPortWrite(Request)
             If Ret <> 0 Then
                 ProgramReadControl = -1
                 Exit Function
@@ -551,7 +552,6 @@ while_end:
                             If Data(Line - 1).Substring(0, 2).Equals("FF") Then
                                 Data(Line - 1) = "000000000000"
                             End If
-                            StepNo = Line
                             EditorMain.MessageBx(String.Format(EditorMain.ERR_MSG_SCRP_MULTI_LINE_READ, ID, ScriptNo, StepNo, Line - 1), EditorMain.TTL_SCRIPT_READ, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                             'ID : %dh スクリプト : %dh 行 : %dh よりサブユニットのスクリプト情報を正しく読み込めていません。スクリプト情報を正しく取得するには、行 : %dh　までを取得し再度セーブしてください。(読み込んだスクリプトは全て無効になりました。）
                             If EditorMain.Debug_Mode Then
@@ -565,6 +565,7 @@ while_end:
                                 '閉じる
                                 fw.Close()
                             End If
+                            StepNo = Line
                         Else
                             ' Reached when Line is StepNo + 1 or lies behind StepNo.
                             If (Line > 0) And (Line <= EndStep) Then
