@@ -169,6 +169,7 @@ Public Class ScriptLabel
         If tmpRet <> Nothing Then
             WarningLabelDlg.ErrMessage += ErrMsg
         End If
+        ErrMsg = ""
         RetVal = CheckUndefineLabelTable(ID, LbTbl, ErrMsg)
         If RetVal <> Nothing Then
             WarningLabelDlg.ErrMessage += ErrMsg
@@ -189,12 +190,13 @@ Public Class ScriptLabel
         If tmpRet <> Nothing Then
             WarningLabelDlg.ErrMessage += ErrMsg
         End If
+        ErrMsg = ""
         RetVal = CheckUndefineLabelTable(ID, LbTbl, ErrMsg)
         If RetVal <> Nothing Then
             WarningLabelDlg.ErrMessage += ErrMsg
         End If
-        ' The dialog follows ErrMsg, so text from either check opens it.
-        If ErrMsg <> "" Then
+        ' The dialog follows ErrMessage, so text from either check opens it.
+        If WarningLabelDlg.ErrMessage <> "" Then
             If WarningLabelDlg.Visible = False Then
                 WarningLabelDlg.Show()
             Else
@@ -366,7 +368,7 @@ Public Class ScriptLabel
         psum = 0
 
         For cnt = 1 To 5
-            psum += EditorMain.DefineClass.SeqByteValue(EditorMain.DispFixedID, code, cnt)
+            psum += EditorMain.DefineClass.SeqByteValue(ID, code, cnt)
             If psum >= bno Then
                 Exit For
             End If
@@ -390,6 +392,7 @@ Public Class ScriptLabel
         Dim Lxref() As Integer
         Dim BufLabel() As LABEL_TABLE
         Dim BufXref() As XREF_TABLE
+        Dim Taken() As Boolean
 
         tmax = UBound(table) + 1
         If tmax <= 1 Then
@@ -407,9 +410,10 @@ Public Class ScriptLabel
         'Step 2
         '行番号順にテーブルを作る
         ReDim BufLabel(tmax - 1)
+        ReDim Taken(tmax - 1)
         For lcnt = 0 To tmax - 1
             For rcnt = 0 To tmax - 1
-                If Lines(lcnt) = table(rcnt).Line Then
+                If Not Taken(rcnt) AndAlso Lines(lcnt) = table(rcnt).Line Then
                     xmax = UBound(table(rcnt).XRTb) + 1
                     If xmax > 1 Then
                         'Xrefを行番号順に並び替える
@@ -436,6 +440,7 @@ Public Class ScriptLabel
                         Next
                     End If
                     BufLabel(lcnt) = table(rcnt)
+                    Taken(rcnt) = True
                     ' Zeroing the taken row keeps a later equal nonzero line from matching it
                     ' again. BufLabel keeps the real line because the structure was copied first.
                     table(rcnt).Line = 0
@@ -564,6 +569,8 @@ Public Class ScriptLabel
 
         If FindLabelLabelTbl(Label, LbTbl).Length = 0 Then
             InxLbTbl = AddLabelTable(Label, Line, Status, LbTbl)
+        Else
+            InxLbTbl = FindLabelLabelTbl(Label, LbTbl)(0)
         End If
 
         LbTbl(InxLbTbl).XrCt = 0
@@ -646,7 +653,7 @@ Public Class ScriptLabel
         cnt2 = LbTbl.Length
         ctnum = 0
         For cnt = 0 To cnt2 - 1
-            If LbTbl(cnt).Line < 0 Then
+            If LbTbl(cnt).Line = 0 Then
                 ctnum += 1
             End If
         Next
