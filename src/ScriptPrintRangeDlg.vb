@@ -46,8 +46,11 @@ Public Class ScriptPrintRangeDlg
         ' Only a selection spanning more than one line switches to range mode.
         If start_line < end_line Then
             rbtRange.Checked = True
-            nudStart.Value = start_line
+            ' The start is lowered first so that neither ValueChanged handler clamps against the
+            ' range of an earlier opening.
+            nudStart.Value = nudStart.Minimum
             nudEnd.Value = end_line
+            nudStart.Value = start_line
         End If
 
         Language()
@@ -72,7 +75,7 @@ Public Class ScriptPrintRangeDlg
     End Sub
 
 
-    Private Sub btnOK_MouseClick(sender As Object, e As MouseEventArgs) Handles btnOK.MouseClick
+    Private Sub btnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click
         ' Mono では打ち込んだ文字がまだ Value に入っていないことがある：表示中の文字を範囲内で Value に入れる
         nudStart.Value = Math.Min(nudStart.Maximum, Math.Max(nudStart.Minimum, Val(nudStart.Text)))
         nudEnd.Value = Math.Min(nudEnd.Maximum, Math.Max(nudEnd.Minimum, Val(nudEnd.Text)))

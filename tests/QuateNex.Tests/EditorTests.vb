@@ -231,11 +231,24 @@ Public Class EditorTests
                                                           d.rbtRange.Checked = True
                                                           d.nudStart.Controls.OfType(Of TextBox).First().Text = r(0).ToString
                                                           d.nudEnd.Controls.OfType(Of TextBox).First().Text = r(1).ToString
-                                                          GetType(Control).GetMethod("OnMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(d.btnOK, New Object() {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+                                                          d.btnOK.PerformClick()
                                                       End Sub)
                      M.tsmiScriptPRange.PerformClick()
                      Assert.Equal(r, {M.Print_StartLine, M.Print_EndLine})
                  Next
+                 ' 複数行を選んで開くと、その範囲が出る（前に開いたときの範囲に引きずられない）
+                 Dim sel() As Integer = {M.Sel_StartLine, M.Sel_EndLine}
+                 For Each r In {({10, 20}), ({2, 5})}
+                     M.Sel_StartLine = r(0) : M.Sel_EndLine = r(1)
+                     Dim shown() As Integer = Nothing
+                     F.OnForm(Of ScriptPrintRangeDlg)(Sub(d)
+                                                          shown = {CInt(d.nudStart.Value), CInt(d.nudEnd.Value)}
+                                                          d.btnOK.PerformClick()
+                                                      End Sub)
+                     M.tsmiScriptPRange.PerformClick()
+                     Assert.Equal(r, shown)
+                 Next
+                 M.Sel_StartLine = sel(0) : M.Sel_EndLine = sel(1)
              End Sub)
     End Sub
 End Class
