@@ -104,6 +104,9 @@ Public Class VerifyDlg
         xID = Convert.ToInt32(cbxID.SelectedItem)
         ' Index 8 ("PointData") gives 9, which selects the point verify below.
         xScr = cbxTarget.SelectedIndex + 1
+        If xID < 1 Or xScr < 1 Then
+            Exit Sub
+        End If
 
         If xScr < 9 Then
 
@@ -205,12 +208,12 @@ Public Class VerifyDlg
                         If n > 0 And RespPacket(n - 1) = 13 Then
 
                             Stx = Convert.ToByte("t"c)   'SMID or..
-                            RespLen = Array.LastIndexOf(RespPacket, Stx)
+                            RespLen = Array.LastIndexOf(RespPacket, Stx, n - 1)
 
                             ' All fields are hex text at fixed offsets after the last 't': ID at
                             ' +5 (1 digit), point number at +7 (2), remark at +11 (4), Z at +15
                             ' (6).
-                            If RespLen >= 0 And n >= RespLen + 17 Then
+                            If RespLen >= 0 And n >= RespLen + 22 Then
                                 CANSTR = System.Text.Encoding.ASCII.GetString(RespPacket, RespLen + 5, 1)
                                 xID = Convert.ToInt32(CANSTR, 16)
                                 CANSTR = System.Text.Encoding.ASCII.GetString(RespPacket, RespLen + 5 + 2, 2)
@@ -248,9 +251,8 @@ Public Class VerifyDlg
                 EditorMain.StatusDisplay(String.Format(EditorMain.ERR_MSG_CANUSB_RESP_ERR(), ID.ToString) + "[PointVerify()]")  '"CAN-USBからエラーレスポンスを受信しました。 SEED ID" + ID.ToString + "  [PointVerify()]")
                 Return -1
             ElseIf n = 0 Then 'Time over
-                If EditorMain.MessageBx(String.Format(EditorMain.ERR_MSG_NO_RESPONSE_SEC(), EditorMain.TIME_OVER.ToString) + "[PointVerify()]", EditorMain.TTL_ERR(), MessageBoxButtons.OK, MessageBoxIcon.Error) = DialogResult.No Then
-                    Return 0
-                End If
+                EditorMain.MessageBx(String.Format(EditorMain.ERR_MSG_NO_RESPONSE_SEC(), EditorMain.TIME_OVER.ToString) + "[PointVerify()]", EditorMain.TTL_ERR(), MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Return 0
             End If
 
             ' n is reused here as the mismatch counter.
