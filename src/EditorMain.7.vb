@@ -55,6 +55,7 @@ Partial Public Class EditorMain
                       TTL_ERR_PARAM, MessageBoxButtons.OK, MessageBoxIcon.Error)
             ' Saving stops at the first failed line, so the file keeps every line written before
             ' it and none after it.
+            RtnStatus = -4
             GoTo CloseFile
         End Try
         ' ----------------------------------------------------------------------------------------------------
@@ -66,6 +67,7 @@ Partial Public Class EditorMain
         Catch ex As Exception
             MessageBx(String.Format(ERR_MSG_FILE_SAVE, My.Forms.MotorConfig.MotorConfigItems(1)) & ex.Message,
                       TTL_ERR_PARAM, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            RtnStatus = -4
             GoTo CloseFile
         End Try
         ' ----------------------------------------------------------------------------------------------------
