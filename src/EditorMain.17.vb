@@ -90,7 +90,9 @@ Partial Public Class EditorMain
                 If ret = 0 Then 'READ ALL
                     Me.Cursor = Cursors.WaitCursor
                     ret = ConfigRead(DispFixedID, 1)
-                    ReadConfigFlag(DispFixedID - 1) = ReadConfigFlag(DispFixedID - 1) Or 1
+                    If ret >= 0 Then
+                        ReadConfigFlag(DispFixedID - 1) = ReadConfigFlag(DispFixedID - 1) Or 1
+                    End If
                     Me.Cursor = Cursors.Default
                 End If
             Else
@@ -125,7 +127,9 @@ Partial Public Class EditorMain
                 If ret = 0 Then 'READ ALL
                     Me.Cursor = Cursors.WaitCursor
                     ret = ConfigRead(DispFixedID, 1)
-                    ReadConfigFlag(DispFixedID - 1) = ReadConfigFlag(DispFixedID - 1) Or 1
+                    If ret >= 0 Then
+                        ReadConfigFlag(DispFixedID - 1) = ReadConfigFlag(DispFixedID - 1) Or 1
+                    End If
                     Me.Cursor = Cursors.Default
                 End If
             Else

@@ -253,8 +253,7 @@ Partial Public Class EditorMain
         ' with bit 0 of ReadConfigFlag recording that; Or keeps the other bits.
         If Me.ConnectedID(DispFixedID - 1) Then
             If Me.ReadConfigFlag(DispFixedID - 1) = 0 Then
-                ConfigRead(DispFixedID, 0)
-                Me.ReadConfigFlag(DispFixedID - 1) = Me.ReadConfigFlag(DispFixedID - 1) Or 1
+                If ConfigRead(DispFixedID, 0) >= 0 Then Me.ReadConfigFlag(DispFixedID - 1) = Me.ReadConfigFlag(DispFixedID - 1) Or 1
             End If
             '    ＊＊＊＊　最大最小設定値チェック(MinSpeedはループスライディングレートか　プロポーショナルゲインかでスタートレートかオプトカウンタ切替設定値を読み込む)　　
             Dim inputMode As Integer = CommonClass.SEED(DispFixedID - 1).FSet.MtrCtrlType.Mode

@@ -145,8 +145,7 @@ Partial Public Class EditorMain
         End If
         If IsMotorState(DispFixedID, NORMAL_CHECK) = NORMAL_CHECK Then
             Me.Cursor = Cursors.WaitCursor
-            ConfigRead(DispFixedID, NORMAL_READ)
-            ReadConfigFlag(DispFixedID - 1) = ReadConfigFlag(DispFixedID - 1) Or (1 << (NORMAL_READ - 1))
+            If ConfigRead(DispFixedID, NORMAL_READ) >= NORMAL_CHECK Then ReadConfigFlag(DispFixedID - 1) = ReadConfigFlag(DispFixedID - 1) Or (1 << (NORMAL_READ - 1))
             Me.Cursor = Cursors.Default
         End If
         Return True

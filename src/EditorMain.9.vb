@@ -578,7 +578,9 @@ Partial Public Class EditorMain
                 ' Only motor state 0 allows the setup read.
                 If (MstSts = 0) Then
                     ' Or 1 sets bit 0 and keeps other bits, so the next open skips this ID.
-                    Cursor = Cursors.WaitCursor : ReadRtn = ConfigRead(ID, 1) : ReadConfigFlag(ID - 1) = ReadConfigFlag(ID - 1) Or 1 : Cursor = Cursors.Default
+                    Cursor = Cursors.WaitCursor : ReadRtn = ConfigRead(ID, 1)
+                    If ReadRtn >= 0 Then ReadConfigFlag(ID - 1) = ReadConfigFlag(ID - 1) Or 1
+                    Cursor = Cursors.Default
                 Else
                     MessageBx(WRN_MSG_ACTIVE_MOTOR_NO_READ_PARAM_FOR_EDIT(), TTL_WRN(), MessageBoxButtons.OK, MessageBoxIcon.Warning) : Exit Sub
                 End If

@@ -423,10 +423,9 @@ Partial Public Class PointDataDlg
         If EditorMain.ConnectedID(i - 1) Then
 
             ' The configuration is read only while no config flag bit is set for the unit; after
-            ' the read, the point-data bit is added.
+            ' a good read, the point-data bit is added.
             If EditorMain.ReadConfigFlag(i - 1) = 0 Then
-                Call EditorMain.ConfigRead(i, 0)
-                EditorMain.ReadConfigFlag(i - 1) = EditorMain.ReadConfigFlag(i - 1) Or ConfigReadFlag.PointData_conf
+                If EditorMain.ConfigRead(i, 0) >= 0 Then EditorMain.ReadConfigFlag(i - 1) = EditorMain.ReadConfigFlag(i - 1) Or ConfigReadFlag.PointData_conf
             End If
             '
             ret = EditorMain.IsScriptState(i)

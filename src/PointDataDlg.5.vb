@@ -37,8 +37,7 @@ Partial Public Class PointDataDlg
             ' Reads each connected motor's configuration once. Bit 0 of ReadConfigFlag marks it as
             ' read.
             If (EditorMain.ConnectedID(li - 1) <> 0) AndAlso (EditorMain.ReadConfigFlag(li - 1) = 0) Then
-                EditorMain.ConfigRead(li, 0)
-                EditorMain.ReadConfigFlag(li - 1) = (EditorMain.ReadConfigFlag(li - 1) Or 1)
+                If EditorMain.ConfigRead(li, 0) >= 0 Then EditorMain.ReadConfigFlag(li - 1) = (EditorMain.ReadConfigFlag(li - 1) Or 1)
             End If
 
             If EditorMain.isFirmEditorVersion(li) = False Then

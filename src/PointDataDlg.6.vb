@@ -291,8 +291,9 @@ Partial Public Class PointDataDlg
                 If Status = 0 Then
                     Cursor = Cursors.WaitCursor
                     Status = EditorMain.ConfigRead(CID, 1)
-                    ' Setting bit 0 means later clicks on this grid skip the config read.
-                    EditorMain.ReadConfigFlag(CID - 1) = EditorMain.ReadConfigFlag(CID - 1) Or 1
+                    ' Setting bit 0 after a good read means later clicks on this grid skip the
+                    ' config read.
+                    If Status >= 0 Then EditorMain.ReadConfigFlag(CID - 1) = EditorMain.ReadConfigFlag(CID - 1) Or 1
                     Cursor = Cursors.Default
                 End If
             End If

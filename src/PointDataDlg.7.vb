@@ -200,8 +200,7 @@ Partial Public Class PointDataDlg
         ' Configuration is read from a connected controller only while its whole ReadConfigFlag is
         ' 0. Setting bit 0 stops a second read on later open or save.
         If (EditorMain.ConnectedID(SelectedID - 1) <> 0) AndAlso (EditorMain.ReadConfigFlag(SelectedID - 1) = 0) Then
-            Call EditorMain.ConfigRead(SelectedID, 0)
-            EditorMain.ReadConfigFlag(SelectedID - 1) = EditorMain.ReadConfigFlag(SelectedID - 1) Or &H1
+            If EditorMain.ConfigRead(SelectedID, 0) >= 0 Then EditorMain.ReadConfigFlag(SelectedID - 1) = EditorMain.ReadConfigFlag(SelectedID - 1) Or &H1
         End If
         If EditorMain.isFirmEditorVersion(SelectedID) = False Then
             ' The version is shown as bits 16 to 39 in hex, then the low 16 bits padded to four
@@ -271,8 +270,7 @@ Partial Public Class PointDataDlg
         result2 = IDSelectDlg.ShowDialog()
         If result2 <> System.Windows.Forms.DialogResult.OK Then Exit Sub
         If (EditorMain.ConnectedID(SelectedID - 1) <> 0) AndAlso (EditorMain.ReadConfigFlag(SelectedID - 1) = 0) Then
-            Call EditorMain.ConfigRead(SelectedID, 0)
-            EditorMain.ReadConfigFlag(SelectedID - 1) = EditorMain.ReadConfigFlag(SelectedID - 1) Or &H1
+            If EditorMain.ConfigRead(SelectedID, 0) >= 0 Then EditorMain.ReadConfigFlag(SelectedID - 1) = EditorMain.ReadConfigFlag(SelectedID - 1) Or &H1
         End If
 
         If EditorMain.isFirmEditorVersion(SelectedID) = False Then

@@ -149,8 +149,7 @@ Partial Public Class PointDataDlg
                 ' Each controller's configuration is read at most once; bit 0 of ReadConfigFlag
                 ' records that the read was done.
                 If EditorMain.ReadConfigFlag(IDf - 1) = 0 Then
-                    EditorMain.ConfigRead(IDf, 0)
-                    EditorMain.ReadConfigFlag(IDf - 1) = EditorMain.ReadConfigFlag(IDf - 1) Or 1
+                    If EditorMain.ConfigRead(IDf, 0) >= 0 Then EditorMain.ReadConfigFlag(IDf - 1) = EditorMain.ReadConfigFlag(IDf - 1) Or 1
                 End If
             End If
 
@@ -386,8 +385,7 @@ AllWrite_End_label:
             If SelIDf(IDf - 1) <> 0 Then
 
                 If EditorMain.ReadConfigFlag(IDf - 1) = 0 Then
-                    EditorMain.ConfigRead(IDf, 0)
-                    EditorMain.ReadConfigFlag(IDf - 1) = EditorMain.ReadConfigFlag(IDf - 1) Or 1
+                    If EditorMain.ConfigRead(IDf, 0) >= 0 Then EditorMain.ReadConfigFlag(IDf - 1) = EditorMain.ReadConfigFlag(IDf - 1) Or 1
                 End If
             End If
             If SelIDf(IDf - 1) <> 0 Then
