@@ -217,7 +217,7 @@ Partial Public Class FileBatDlg
             End If
 
         Catch ex As Exception
-            Me.Cursor = Cursors.Default
+            Me.Invoke(New MethodInvoker(Sub() Me.Cursor = Cursors.Default))
             ' A failure inside a read is reported through the UI thread with the exception text
             ' attached.
             Me.Invoke(proc1, EditorMain.ERR_MSG_SCRIPT_RECEIVE + ex.Message)

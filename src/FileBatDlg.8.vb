@@ -39,7 +39,7 @@ Partial Public Class FileBatDlg
                 Me.Invoke(Scr00Delg)
             End If
         Catch ex As Exception
-            Me.Cursor = System.Windows.Forms.Cursors.Default
+            Me.Invoke(New MethodInvoker(Sub() Me.Cursor = Cursors.Default))
 
             Me.Invoke(MsgDelg, EditorMain.ERR_MSG_EXCEPTION_BATCH_TRANSMIT_SCRIPT + ex.Message)
         End Try
@@ -375,7 +375,7 @@ Partial Public Class FileBatDlg
         Try
             Me.Invoke(rdDelg)
         Catch ex As Exception
-            Me.Cursor = System.Windows.Forms.Cursors.Default
+            Me.Invoke(New MethodInvoker(Sub() Me.Cursor = Cursors.Default))
             Me.Invoke(MsgDelg, EditorMain.ERR_MSG_EXCEPTION_FILE_READ + ex.Message)
         End Try
 
