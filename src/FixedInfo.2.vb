@@ -144,7 +144,7 @@ Partial Public Class FixedInfo
             btnRead.Text = "Read ROM"
             btnSend.Text = "Send SEED"
 
-            lblConnect.Text = "Disconnecting"
+            lblConnect.Text = "Disconnected"
 
             lblID.Text = "ID"
             lblODCurrent.Text = "1.4A"
