@@ -112,6 +112,7 @@ Partial Public Class BasicConfig
         dlg.SelectedID = SelectedID
         dlg.LockState = 0
         dlg.ShowDialog()
+        dlg.Dispose()
 
         ' The lock state is read back from the unit, not taken from the dialog result. A cancelled
         ' dialog still refreshes the buttons from the device. A result of 1 means unlocked, which

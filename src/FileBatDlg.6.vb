@@ -71,6 +71,7 @@ Partial Public Class FileBatDlg
                 ' The dialog starts from the stored flag.
                 Lock.LockState = LockFlg(a - 1, b)
                 Lock.ShowDialog()
+                Lock.Dispose()
                 ' The stored state comes from LockComSend after the dialog closes, not from the
                 ' dialog itself.
                 LockFlg(a - 1, b) = EditorMain.LockComSend(a, BtnNo, 2, 0)

@@ -225,6 +225,7 @@ Public Class IDChangeDlg
             LockFrm.SelectedID = EditorMain.DispFixedID
             LockFrm.LockState = LockStates
             LockFrm.ShowDialog()
+            LockFrm.Dispose()
             '=============================================================
             ' パスワードロック
             '=============================================================
