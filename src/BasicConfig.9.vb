@@ -247,7 +247,7 @@ Partial Public Class BasicConfig
     End Function
 
 
-    Private Sub btnConfigMirror_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnConfigMirror.MouseClick
+    Private Sub btnConfigMirror_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnConfigMirror.Click
         Dim tmpMgm(13) As Common.SetUp
 
         EditorMain.GetManagementParam(tmpMgm)
@@ -725,7 +725,7 @@ Partial Public Class BasicConfig
     ''' <param name="sender">btnExtendedIOを指す</param>
     ''' <param name="e">btnExtendedIOのクリックイベント</param>
     ''' <remarks>拡張IOの設定画面を表示する</remarks>
-    Private Sub btnExtendedIO_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnExtendedIO.MouseClick
+    Private Sub btnExtendedIO_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnExtendedIO.Click
         ' ShowDialog blocks until the extended IO form is closed.
         ' OKなら各BANKのコンボを拡張IOの表示に合わせる(コンボの変更処理でExIoMdへ保存される)
         If ExtendedIO.ShowDialog() = DialogResult.OK Then

@@ -551,7 +551,7 @@ Partial Public Class EditorMain
             uCDgree = uCDgree_E                                             '2.0.0
         End If                                                              '2.0.0
     End Function                                                            '2.0.0
-    Private Sub btnUnitDebug_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnUnitDebug.MouseClick
+    Private Sub btnUnitDebug_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnUnitDebug.Click
 
     End Sub
     ''' <summary>

@@ -6,7 +6,7 @@ Partial Public Class FixedInfo
     ''' and compares. DispId is 1-based, and every per-unit array here is indexed with DispId - 1.
     ''' Any failed packet stops the sequence, so later functions are not sent.
     ''' </summary>
-    Private Sub btnSend_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnSend.MouseClick
+    Private Sub btnSend_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSend.Click
         Dim paramPacket As String = Nothing
         Dim data(255) As Byte
         Dim readLine As String

@@ -224,7 +224,7 @@ Partial Public Class FixedInfo
     End Sub
 
 
-    Private Sub btnRead_MouseClick(sender As Object, e As MouseEventArgs) Handles btnRead.MouseClick
+    Private Sub btnRead_Click(sender As Object, e As EventArgs) Handles btnRead.Click
 
         ' This returns before the buttons are disabled, so nothing needs to be restored.
         If EditorMain.IsReceiveMotorCont() Then EditorMain.MessageBx(EditorMain.CNF_MSG_MS_MOTOR_CONT_RECEIVE_ACCESS_NOT_ONLY_FOUCED_OUTAGE,

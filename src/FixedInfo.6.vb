@@ -190,7 +190,7 @@ Partial Public Class FixedInfo
     '============================================================================
     'キャンセルボタン 処理（マウスクリック）
     '============================================================================
-    Private Sub btnCancel_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnCancel.MouseClick
+    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
 
         Dim strMsg As String
 
@@ -251,7 +251,7 @@ Partial Public Class FixedInfo
     '============================================================================
     'OKボタン 処理
     '============================================================================
-    Private Sub btnOK_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnOK.MouseClick
+    Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
 
         ' In display-only mode the dialog closes with OK, and UpdateAllData is not called.
         If EditorMain.Debug_Mode = 0 And EditorMain.Mainte_Mode = 0 Then

@@ -155,7 +155,7 @@ Public Class Maintenance
 
     End Sub
 
-    Private Sub btnStatusRead_MouseClick(sender As Object, e As MouseEventArgs) Handles btnStatusRead.MouseClick
+    Private Sub btnStatusRead_Click(sender As Object, e As EventArgs) Handles btnStatusRead.Click
         'read can usb status
         Dim st(3) As Byte
         Dim rt As Integer
@@ -209,7 +209,7 @@ Public Class Maintenance
 
     End Sub
 
-    Private Sub btnCANClose_MouseClick(sender As Object, e As MouseEventArgs) Handles btnCANClose.MouseClick
+    Private Sub btnCANClose_Click(sender As Object, e As EventArgs) Handles btnCANClose.Click
         Try
             EditorMain.SerialPort.Write("C" + vbCr)     'インターフェースをクローズする
         Catch ex As Exception
@@ -221,7 +221,7 @@ Public Class Maintenance
 
     End Sub
 
-    Private Sub btnComClose_MouseClick(sender As Object, e As MouseEventArgs) Handles btnComClose.MouseClick
+    Private Sub btnComClose_Click(sender As Object, e As EventArgs) Handles btnComClose.Click
         Dim rest_inbuf, rest_outbuf As Integer
 
         ' Only in debug mode: it reports the unsent and unread byte counts. The port is closed
@@ -246,7 +246,7 @@ Public Class Maintenance
 
     End Sub
 
-    Private Sub btnComOpen_MouseClick(sender As Object, e As MouseEventArgs) Handles btnComOpen.MouseClick
+    Private Sub btnComOpen_Click(sender As Object, e As EventArgs) Handles btnComOpen.Click
 
         Try
             EditorMain.SerialPort.Open()
@@ -257,7 +257,7 @@ Public Class Maintenance
 
     End Sub
 
-    Private Sub btnCANOpen_MouseClick(sender As Object, e As MouseEventArgs) Handles btnCANOpen.MouseClick
+    Private Sub btnCANOpen_Click(sender As Object, e As EventArgs) Handles btnCANOpen.Click
 
         Try
             ' The rate command is sent and answered before the open command. If the open write
@@ -325,13 +325,13 @@ Public Class Maintenance
         EditorMain.SerialPort.DiscardOutBuffer()
     End Sub
 
-    Private Sub btnRingCount_MouseClick(sender As Object, e As MouseEventArgs) Handles btnRingCount.MouseClick
+    Private Sub btnRingCount_Click(sender As Object, e As EventArgs) Handles btnRingCount.Click
         tbxInfo.Text += vbCrLf
         tbxInfo.Text += "Ring Buffer Counter = " + EditorMain.CR_Counter.ToString
         tbxInfo.Text += vbCrLf
     End Sub
 
-    Private Sub btnRingData_MouseClick(sender As Object, e As MouseEventArgs) Handles btnRingData.MouseClick
+    Private Sub btnRingData_Click(sender As Object, e As EventArgs) Handles btnRingData.Click
         Dim get_pointer As Integer
         Dim CR_Buffer() As Byte = Nothing
 
@@ -355,7 +355,7 @@ Public Class Maintenance
     End Sub
 
 
-    Private Sub btnSendClear_MouseClick(sender As Object, e As EventArgs) Handles btnSendClear.MouseClick
+    Private Sub btnSendClear_Click(sender As Object, e As EventArgs) Handles btnSendClear.Click
         Dim j, i, re As Integer
         Dim se As Integer   'ステータスバイトの頭の桁位置
         Dim bt(2) As Byte
@@ -398,7 +398,7 @@ Public Class Maintenance
 
     End Sub
 
-    Private Sub btnRecieveClear_MouseClick(sender As Object, e As MouseEventArgs) Handles btnRecieveClear.MouseClick
+    Private Sub btnRecieveClear_Click(sender As Object, e As EventArgs) Handles btnRecieveClear.Click
         Dim j, i, re As Integer
         Dim se As Integer   'ステータスバイトの頭の桁位置
         Dim bt(3) As Byte

@@ -263,7 +263,7 @@ Partial Public Class MotorConfig
 
     End Sub
 
-    Private Sub btnConfigMirror_MouseClick(sender As Object, e As MouseEventArgs) Handles btnConfigMirror.MouseClick
+    Private Sub btnConfigMirror_Click(sender As Object, e As EventArgs) Handles btnConfigMirror.Click
 
         EditorMain.GetManagementParam(Param)
 

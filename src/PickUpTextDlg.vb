@@ -725,7 +725,7 @@ Public Class PickUpTextDlg
     '========================================================================================
     '   コントロール検索ボタンクリック処理
     '========================================================================================
-    Private Sub btnControlSearch_MouseClick(sender As Object, e As MouseEventArgs) Handles btnControlSearch.MouseClick
+    Private Sub btnControlSearch_Click(sender As Object, e As EventArgs) Handles btnControlSearch.Click
 
 
         ' Each dialog's Language method runs before the walk, so the listing shows the texts as

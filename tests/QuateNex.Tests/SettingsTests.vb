@@ -74,7 +74,7 @@ Public Class SettingsTests
                                               follows = d.rbtCh18PullDown.Checked AndAlso d.rbtCh28PulUp.Checked
                                               d.btnOK.PerformClick()
                                           End Sub)
-                 Dim click = Sub() GetType(Control).GetMethod("OnMouseClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f.btnExtendedIO, {New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)})
+                 Dim click = Sub() f.btnExtendedIO.PerformClick()
                  click()
                  Assert.True(shown AndAlso follows)
                  Assert.Equal({1, 2, 3, 1}, {f.cbxBank1.SelectedIndex, f.cbxBank2.SelectedIndex, f.cbxBank3.SelectedIndex, f.cbxBank4.SelectedIndex})
@@ -204,7 +204,7 @@ Public Class SettingsTests
     ' 保守モード（起動オプション /mainte で Mainte_Mode = 1）: 固定設定の機種・シリアルを変えてユニット 1 へ送信すると、電源を入れ直した後も同じ値が読める（最後に戻す）
     <Fact> Public Sub FixedSettingsSentInMaintenanceModeReadBackAfterPowerCycle()
         Dim old As String() = Nothing, back As String() = Nothing
-        Dim click = Sub(c As Control) GetType(Control).GetMethod("OnMouseClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)})
+        Dim click = Sub(c As Button) c.PerformClick()
         For Each v As String() In {({"MC3A3", "0102030405"}), Nothing}
             Fx.Ui(Sub()
                       M.Mainte_Mode = 1 : M.DispFixedID = 1 : M.MotorOnOff(1, 0)
