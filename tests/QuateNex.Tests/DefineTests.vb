@@ -75,6 +75,15 @@ Public Class DefineTests
     End Sub
 
     <Fact>
+    Public Sub LineNumberZeroKeepsTheFollowingFields()
+        Fx.Ui(Sub()
+                  Dim em = Main(3)
+                  ' ループ（回数 0、行 0、終了行 7）：行番号 0 は "01" になり、終了行はその後ろの欄に入る
+                  Assert.Equal("760101070000", Encode(em, &H76, 0, "0", "0", "7"))
+              End Sub)
+    End Sub
+
+    <Fact>
     Public Sub HiddenFormHasNoParameter()
         Fx.Ui(Sub()
                   Dim em = Main(1)

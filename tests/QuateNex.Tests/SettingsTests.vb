@@ -51,6 +51,16 @@ Public Class SettingsTests
                  Assert.True(f.rbtCh4OutputD.Checked AndAlso f.ckbFStopH2.Checked AndAlso f.ckbOROTH4.Checked)
                  f.Close()
                  M.BasicConfigFileWrite(1, fileB)
+                 ' 表にない IO 名の欄は知らせて前の値のまま読み、次の保存も最後の行まで書ける
+                 Dim lines = File.ReadAllLines(fileA)
+                 Dim io = Array.FindIndex(lines, Function(l) l.StartsWith(f.BasicConfigItems()(9) & M.SEPERATOR))
+                 Dim v = lines(io).Split(M.SEPERATOR) : v(2) = "Open drain" : lines(io) = String.Join(M.SEPERATOR, v)
+                 Dim fileC = Path.GetTempFileName()
+                 File.WriteAllLines(fileC, lines)
+                 Fx.Press()
+                 Assert.Equal(0, M.BasicConfigFileRead(1, fileC))
+                 Assert.Equal(2, M.CommonClass.SEED(0).BSet.IOMd.Ch2)
+                 Assert.Equal(0, M.BasicConfigFileWrite(1, fileC))
                  M.CommonClass.SEED(0).BSet = keep : M.ModelName(0) = keepModel
                  Assert.Equal(File.ReadAllText(fileA), File.ReadAllText(fileB))
              End Sub)
@@ -228,6 +238,21 @@ Public Class SettingsTests
 
     ' ID変更: ユニット 1 の ID を 5 に変えると、電源を入れ直して再接続した後は ID 5 として接続される（最後に 1 へ戻す）
     <Fact> Public Sub ChangedIDShowsAfterReconnect()
+        ' 確認でキャンセルすると ID は変えず、モニタは止める前のまま
+        Fx.Ui(Sub()
+                  M.DispFixedID = 1 : M.MonitorStop = False
+                  Fx.OnForm(Of IDChangeDlg)(Sub(d)
+                                                d.cbxID.SelectedIndex = 4
+                                                Fx.OnForm(Of Password)(Sub(p)
+                                                                           Enter(p, "")
+                                                                           Fx.Press("ｷｬﾝｾﾙ")
+                                                                       End Sub)
+                                                d.OK_Button.PerformClick()
+                                                d.Cancel_Button.PerformClick()
+                                            End Sub)
+                  M.ID変更IToolStripMenuItem.PerformClick()
+                  Assert.False(M.MonitorStop)
+              End Sub)
         For Each ids As Integer() In {({1, 5}), ({5, 1})}
             Fx.Ui(Sub()
                       M.DispFixedID = ids(0)
