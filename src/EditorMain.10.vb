@@ -86,7 +86,7 @@ Partial Public Class EditorMain
 
     End Sub
 
-    ''' <summary>ID ラベル左クリック：その ID を選択し、接続を確かめて表示・操作部を切り替える（PointDataDlg.lblID1_MouseClick と同じ流れ）</summary>
+    ''' <summary>ID ラベル左クリック：その ID を選択し、接続を確かめて表示・操作部を切り替える（PointDataDlg.lblSelID1_MouseClick と同じ流れ）</summary>
     Private Sub lblID1_MouseClick(sender As Object, e As MouseEventArgs) Handles lblID1.MouseClick, lblID2.MouseClick, lblID3.MouseClick, lblID4.MouseClick, lblID5.MouseClick, lblID6.MouseClick, lblID7.MouseClick, lblID8.MouseClick, lblID9.MouseClick, lblID10.MouseClick, lblID11.MouseClick, lblID12.MouseClick, lblID13.MouseClick, lblID14.MouseClick
         If e.Button <> MouseButtons.Left Then Exit Sub
         For i As Integer = 1 To 14
@@ -107,7 +107,7 @@ Partial Public Class EditorMain
     ''' <summary>
     ''' NUDコントロールブレ判定
     ''' </summary>
-    Private Sub nud_TextChanged(sender As Object, e As EventArgs) Handles nudTarget.Leave, nudScriptNo.Leave, nudJOGSpeed1.Leave, nudJOGStep.Leave
+    Private Sub nud_Leave(sender As Object, e As EventArgs) Handles nudTarget.Leave, nudScriptNo.Leave, nudJOGSpeed1.Leave, nudJOGStep.Leave
         ' Runs on Leave for the listed inputs. An empty box or a lone minus sign is replaced so
         ' text and value agree again: the script number gets 1 and the others get 0. sender is
         ' late-bound, so Text and Value are resolved at run time.

@@ -243,7 +243,7 @@ Partial Public Class EditorMain
 
 
     ' 速度欄を離れた時に調べる（Mono はフォームを閉じる時に全コントロールの Validated を起こすので Validated では閉じる度に警告が出る）
-    Private Sub nudJOGSpeed1_Validated(ByVal sender As Object, ByVal e As System.EventArgs) _
+    Private Sub nudJOGSpeed1_Leave(ByVal sender As Object, ByVal e As System.EventArgs) _
                                                                 Handles nudJOGSpeed1.Leave, nudJOGSpeed2.Leave
         Dim inputSpeed As Integer
         Dim mincheck As Integer

@@ -286,7 +286,7 @@ Partial Public Class FixedInfo
     '============================================================================
     '空欄をNumericBoxにコピーすると最大値になるので、最小値セットへ変更
     '============================================================================
-    Private Sub nud_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles nudInstantCurData.Leave, nudMaxADRateData.Leave, _
+    Private Sub nud_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles nudInstantCurData.Leave, nudMaxADRateData.Leave, _
            nudInstantTimeData.Leave, nudPulseData.Leave, nudMotorVoaltageData.Leave, nudMotorTypeData.Leave, nudMotorMaxCurData.Leave, _
            nudMaxRevData.Leave, nudMaxCurData.Leave
 

@@ -5,7 +5,7 @@ Partial Public Class MotorConfig
     ''' One handler serves every editable control. The sender picks which field of the selected
     ''' controller's MSet receives the value.
     ''' </summary>
-    Private Sub nudCurLmt_Validated(sender As Object, e As EventArgs) Handles nudCurLmt.ValueChanged, _
+    Private Sub nudCurLmt_ValueChanged(sender As Object, e As EventArgs) Handles nudCurLmt.ValueChanged, _
         nudCprm1.ValueChanged, nudCprm2.ValueChanged, nudCprm3.ValueChanged, nudCprm4.ValueChanged, _
         nudAutoCurrentDown.ValueChanged, nudSpdLmt.ValueChanged, nudInposition.ValueChanged, _
         nudAccel.ValueChanged, nudDecel.ValueChanged, _

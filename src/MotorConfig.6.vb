@@ -280,7 +280,7 @@ Partial Public Class MotorConfig
     ''' 0. sender is used late-bound, so every handled control must have Text, Minimum and Value
     ''' members.
     ''' </summary>
-    Private Sub nud_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles nudSpdLmt.Leave, nudInposition.Leave, nudAutoCurrentDown.Leave, nudCurLmt.Leave, nudDecel.Leave, nudAccel.Leave, nudPunch.Leave, nudDGain.Leave, nudIGain.Leave, nudPGain.Leave, nudInitSpeed.Leave, nudCCWLimit.Leave, nudCWLimit.Leave, nudHiVoltage.Leave, nudLoVoltage.Leave, nudTemperLimit.Leave, nudPulseMargin.Leave, nudEncTimeOut.Leave, nudCprm4.Leave, nudCprm3.Leave, nudCprm2.Leave, nudCprm1.Leave, nudMtCurLmt.Leave, nudContAdj.Leave
+    Private Sub nud_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles nudSpdLmt.Leave, nudInposition.Leave, nudAutoCurrentDown.Leave, nudCurLmt.Leave, nudDecel.Leave, nudAccel.Leave, nudPunch.Leave, nudDGain.Leave, nudIGain.Leave, nudPGain.Leave, nudInitSpeed.Leave, nudCCWLimit.Leave, nudCWLimit.Leave, nudHiVoltage.Leave, nudLoVoltage.Leave, nudTemperLimit.Leave, nudPulseMargin.Leave, nudEncTimeOut.Leave, nudCprm4.Leave, nudCprm3.Leave, nudCprm2.Leave, nudCprm1.Leave, nudMtCurLmt.Leave, nudContAdj.Leave
         If sender.Text = "" Or sender.Text = "-" Then
             sender.Text = sender.Minimum.ToString()
             sender.Value = Convert.ToDecimal(sender.Text)

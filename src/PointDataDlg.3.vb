@@ -191,10 +191,10 @@ Partial Public Class PointDataDlg
             nudTPt(i).Minimum = MinTmp
             nudTPt(i).TextAlign = HorizontalAlignment.Right
             ' Leave handlers run in the order they were added. EditorMain.nudTarget_Leave
-            ' therefore runs before nud_TextChanged.
+            ' therefore runs before nud_Leave.
             AddHandler nudTPt(i).Enter, AddressOf EditorMain.nudTarget_Enter
             AddHandler nudTPt(i).Leave, AddressOf EditorMain.nudTarget_Leave
-            AddHandler nudTPt(i).Leave, AddressOf nud_TextChanged
+            AddHandler nudTPt(i).Leave, AddressOf nud_Leave
             ToolTip1.SetToolTip(nudTPt(i), PD_STR(11, EditorMain.CommonClass.DisplayLanguge))
             '
             gbxJOG(i).Controls.Add(btnPDGo(i))
@@ -242,7 +242,7 @@ Partial Public Class PointDataDlg
             ' as the target.
             nudPDJOGStep(i).Minimum = 0
             nudPDJOGStep(i).Value = 0
-            AddHandler nudPDJOGStep(i).Leave, AddressOf nud_TextChanged
+            AddHandler nudPDJOGStep(i).Leave, AddressOf nud_Leave
             ToolTip1.SetToolTip(nudPDJOGStep(i), PD_STR(19, EditorMain.CommonClass.DisplayLanguge))
             gbxJOG(i).Controls.Add(lblPDJOGStepUnit(i))
             lblPDJOGStepUnit(i).Size = New System.Drawing.Size(54, 12)
@@ -260,8 +260,8 @@ Partial Public Class PointDataDlg
             ' Both speed boxes share one handler, run on Leave (Mono validates every control when a form closes).
             nudPDJOGSpeed1(i).Minimum = 1
             nudPDJOGSpeed1(i).Value = 1
-            AddHandler nudPDJOGSpeed1(i).Leave, AddressOf nud_TextChanged
-            AddHandler nudPDJOGSpeed1(i).Leave, AddressOf nudSpeed_Validated
+            AddHandler nudPDJOGSpeed1(i).Leave, AddressOf nud_Leave
+            AddHandler nudPDJOGSpeed1(i).Leave, AddressOf nudSpeed_Leave
 
             ToolTip1.SetToolTip(nudPDJOGSpeed1(i), PD_STR(22, EditorMain.CommonClass.DisplayLanguge))
 
@@ -274,8 +274,8 @@ Partial Public Class PointDataDlg
             nudPDJOGSpeed2(i).Maximum = Convert.ToDecimal(65535)
             nudPDJOGSpeed2(i).Minimum = 1
             nudPDJOGSpeed2(i).Value = 1
-            AddHandler nudPDJOGSpeed2(i).Leave, AddressOf nud_TextChanged
-            AddHandler nudPDJOGSpeed2(i).Leave, AddressOf nudSpeed_Validated
+            AddHandler nudPDJOGSpeed2(i).Leave, AddressOf nud_Leave
+            AddHandler nudPDJOGSpeed2(i).Leave, AddressOf nudSpeed_Leave
             ToolTip1.SetToolTip(nudPDJOGSpeed2(i), PD_STR(22, EditorMain.CommonClass.DisplayLanguge))
 
             'radioSpeed

@@ -162,7 +162,7 @@ Partial Public Class PointDataDlg
 
     End Sub
     '———————————————————————————————————————————————————————————
-    Private Sub lblID1_MouseEnter(sender As Object, e As EventArgs) Handles lblSelID1.MouseEnter, lblSelID2.MouseEnter,
+    Private Sub lblSelID1_MouseEnter(sender As Object, e As EventArgs) Handles lblSelID1.MouseEnter, lblSelID2.MouseEnter,
         lblSelID3.MouseEnter, lblSelID4.MouseEnter, lblSelID5.MouseEnter, lblSelID6.MouseEnter, lblSelID7.MouseEnter,
         lblSelID8.MouseEnter, lblSelID9.MouseEnter, lblSelID10.MouseEnter, lblSelID11.MouseEnter, lblSelID12.MouseEnter,
         lblSelID13.MouseEnter, lblSelID14.MouseEnter
@@ -204,7 +204,7 @@ Partial Public Class PointDataDlg
         Next
     End Sub
     '———————————————————————————————————————————————————————————
-    Private Sub lblID1_MouseLeave(sender As Object, e As EventArgs) Handles lblSelID1.MouseLeave, lblSelID2.MouseLeave,
+    Private Sub lblSelID1_MouseLeave(sender As Object, e As EventArgs) Handles lblSelID1.MouseLeave, lblSelID2.MouseLeave,
         lblSelID3.MouseLeave, lblSelID4.MouseLeave, lblSelID5.MouseLeave, lblSelID6.MouseLeave, lblSelID7.MouseLeave,
         lblSelID8.MouseLeave, lblSelID9.MouseLeave, lblSelID10.MouseLeave, lblSelID11.MouseLeave, lblSelID12.MouseLeave,
         lblSelID13.MouseLeave, lblSelID14.MouseLeave
@@ -219,7 +219,7 @@ Partial Public Class PointDataDlg
     End Sub
     '　PointDataGet ID
     '———————————————————————————————————————————————————————————
-    Private Sub lblID1_MouseClick(sender As Object, e As MouseEventArgs) Handles lblSelID1.MouseClick, lblSelID2.MouseClick,
+    Private Sub lblSelID1_MouseClick(sender As Object, e As MouseEventArgs) Handles lblSelID1.MouseClick, lblSelID2.MouseClick,
         lblSelID3.MouseClick, lblSelID4.MouseClick, lblSelID5.MouseClick, lblSelID6.MouseClick, lblSelID7.MouseClick,
         lblSelID8.MouseClick, lblSelID9.MouseClick, lblSelID10.MouseClick, lblSelID11.MouseClick, lblSelID12.MouseClick,
         lblSelID13.MouseClick, lblSelID14.MouseClick
@@ -336,7 +336,7 @@ Partial Public Class PointDataDlg
     '―――――――――――――――――――――――――――――――――――――――――――――――――――――
     ' Point Table number Check
     '―――――――――――――――――――――――――――――――――――――――――――――――――――――
-    Private Sub nud_TextChanged(sender As Object, e As EventArgs) Handles nudPtNo.Leave
+    Private Sub nud_Leave(sender As Object, e As EventArgs) Handles nudPtNo.Leave
 
         ' An empty box or a lone minus sign on leaving is reset to the control's Minimum.
         If sender.Text = "" Or sender.Text = "-" Then
@@ -346,7 +346,7 @@ Partial Public Class PointDataDlg
 
     End Sub
     '―――――――――――――――――――――――――――――――――――――――――――――――――――――
-    Private Sub nudSpeed_Validated(sender As Object, e As EventArgs)
+    Private Sub nudSpeed_Leave(sender As Object, e As EventArgs)
 
         Dim Speed As Integer
         Dim i As Integer

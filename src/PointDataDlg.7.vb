@@ -494,7 +494,7 @@ Partial Public Class PointDataDlg
     End Sub
 
     '2015/10/15 add start
-    Private Sub btnReleaseAStop_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAllReset.Click
+    Private Sub btnAllReset_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAllReset.Click
         ' The button passes its click on to EditorMain's handler.
         EditorMain.btnReleaseAStop_Click(sender, e)
     End Sub
