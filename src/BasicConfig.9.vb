@@ -412,8 +412,6 @@ Partial Public Class BasicConfig
                 ckbScriptStopEn.BackColor = SystemColors.Control
             End If
 
-            Dim sName = EditorMain.CommonClass.SEED(SelectedID - 1).BSet.MtCtrSt.ScriptRun
-
             If EditorMain.CommonClass.SEED(SelectedID - 1).BSet.MtCtrSt.Motor <> Source.MtCtrSt.Motor Then
                 tmp = False
                 ckbMotorComEn.BackColor = EditorMain.DefineClass.EditRenewBack

@@ -535,7 +535,7 @@ Partial Public Class EditorMain
                     lblIOBank3.Enabled = False : lblIOBit2027.Enabled = False : pnlIOBank3.Enabled = False : lblIOBank3Data.Enabled = False
                     lblIOBank4.Enabled = False : lblIOBit282F.Enabled = False : pnlIOBank4.Enabled = False : lblIOBank4Data.Enabled = False
                 End If
-                CtrlStatusDispOn(DispFixedID - 1) = True : MonitorStop = False : Dim tmp As Integer = CInt(nudMonitorTime.Value)
+                CtrlStatusDispOn(DispFixedID - 1) = True : MonitorStop = False
             Else
                 btnScriptRead.Enabled = False : btnScriptWrite.Enabled = False
                 btnScript1.Enabled = False : btnScript2.Enabled = False : btnScript3.Enabled = False : btnScript4.Enabled = False

@@ -466,7 +466,7 @@ Public Class Maintenance
             Case TIMER1_MODE.NO_OPERATION
             Case TIMER1_MODE.CR_3_TIMES
                 Try
-                    EditorMain.SerialPort.Write(CStr(vbCr))
+                    EditorMain.SerialPort.Write(vbCr)
                 Catch ex As Exception
                     tbxInfo.Text += ex.Message + vbCrLf
                     Timer1.Enabled = False

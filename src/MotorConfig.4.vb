@@ -184,7 +184,7 @@ Partial Public Class MotorConfig
                         If EditorMain.ConfigPassword(0, 2) = Windows.Forms.DialogResult.OK Then
                             If EditorMain.PasswordResult = True Then
                                 EditorMain.PasswordResult = False
-                                ChkFlg = CInt(EditorMain.MotorParamWrite(SelectedID))
+                                ChkFlg = EditorMain.MotorParamWrite(SelectedID)
                                 If ChkFlg = 0 Then
                                     ' Bit 2 of ReadMotorConfigFlag records a successful write.
                                     ' Bits are ORed, so earlier read (1) and file (4) marks are

@@ -139,13 +139,13 @@ Partial Public Class PointDataDlg
                                 ' The completion message matches the mode: write only, write then
                                 ' verify, or verify only.
                                 If EditorMain.PWVerifySel = False And EditorMain.PWVerifyFlag = False Then
-                                    str1 = String.Format(EditorMain.CNF_MSG_COMPLTE_POINT_DATA_WRITE, CStr(li).ToString)
+                                    str1 = String.Format(EditorMain.CNF_MSG_COMPLTE_POINT_DATA_WRITE, CStr(li))
                                     Str2 = EditorMain.TTL_MSG_COMPLTE_POINT_DATA_WRITE
                                 ElseIf EditorMain.PWVerifySel = False And EditorMain.PWVerifyFlag = True Then
-                                    str1 = String.Format(EditorMain.CNF_MSG_COMPLTE_POINT_DATA_WRITE_VERIFY, CStr(li).ToString)
+                                    str1 = String.Format(EditorMain.CNF_MSG_COMPLTE_POINT_DATA_WRITE_VERIFY, CStr(li))
                                     Str2 = EditorMain.TTL_MSG_COMPLTE_POINT_DATA_WRITE_VERIFY
                                 Else
-                                    str1 = String.Format(EditorMain.CNF_MSG_COMPLTE_POINT_DATA_VERIFY, CStr(li).ToString)
+                                    str1 = String.Format(EditorMain.CNF_MSG_COMPLTE_POINT_DATA_VERIFY, CStr(li))
                                     Str2 = EditorMain.TTL_MSG_COMPLTE_POINT_DATA_VERIFY
                                 End If
 

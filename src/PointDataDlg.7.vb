@@ -296,7 +296,7 @@ Partial Public Class PointDataDlg
                     For i = 0 To EditorMain.DefineClass.MaxPoint - 1
                         ' One line per point: position, SEPERATOR, time. This is the layout the
                         ' open handler splits.
-                        theLine = EditorMain.PointData(SelectedID - 1, i, 0).ToString() & CType(EditorMain.SEPERATOR, String) _
+                        theLine = EditorMain.PointData(SelectedID - 1, i, 0).ToString() & EditorMain.SEPERATOR _
                             & EditorMain.PointData(SelectedID - 1, i, 1).ToString()
                         Call sw.WriteLine(theLine)
                     Next
