@@ -28,7 +28,7 @@ Public Class ConformVersionDlg
         Dim cf As EditorMain.EdtVerConf
         Language()
         lvwVersion.Items.Clear()
-        For ID As Integer = 1 To 14
+        For ID As Integer = 1 To EditorMain.MAX_CTRL_OBJ
             If EditorMain.ConnectedID(ID - 1) = EditorMain.CONNECT.OK Then
                 With EditorMain.CommonClass.SEED(ID - 1).FSet
                     ' 完全一致＝適合、設定ファイルと同じ上位桁の一致（isFirmEditorVersion）＝使用可能、それ以外＝不適合

@@ -516,7 +516,7 @@ Partial Public Class EditorMain
 
     ''' <summary>ID 1～14 の接続を調べる</summary>
     Public Sub ScanID()
-        For ID As Integer = 1 To 14
+        For ID As Integer = 1 To MAX_CTRL_OBJ
             CheckConnectID(ID)
         Next
     End Sub
@@ -560,7 +560,7 @@ Partial Public Class EditorMain
 
     ''' <summary>切断時：全 ID を未接続にして ID 表示を戻す</summary>
     Public Sub ResetConnectedStatus()
-        For ID As Integer = 1 To 14
+        For ID As Integer = 1 To MAX_CTRL_OBJ
             ConnectedID(ID - 1) = UNCONNECTED_
             IndicateIDLabel(ID)
         Next
@@ -1025,7 +1025,7 @@ Partial Public Class EditorMain
     ''' </summary>
     Public Function IsScriptState(ByVal ID As Integer) As Integer
         Dim Sts As Integer
-        If GetInfoData(ID, &H44, 1, Sts) <> 0 Then Return ERROR_BUFFER
+        If GetInfoData(ID, Define.COM_READ_MTST, 1, Sts) <> 0 Then Return ERROR_BUFFER
         Return Sts
     End Function
 
@@ -1033,7 +1033,7 @@ Partial Public Class EditorMain
     ''' モータ状態を MTStTbl に読み込む。駆動中(1)・異常(11以上)はその値、それ以外は NORMAL_CHECK、-1:CANエラー
     ''' </summary>
     Public Function IsMotorState(ByVal ID As Integer, ByVal mode As Integer) As Integer
-        If GetInfoData(ID, &H44, 0, MTStTbl(ID - 1)) <> 0 Then Return ERROR_BUFFER
+        If GetInfoData(ID, Define.COM_READ_MTST, 0, MTStTbl(ID - 1)) <> 0 Then Return ERROR_BUFFER
         If (MTStTbl(ID - 1) = Define.MotorState.MOTOR_ON) Or (MTStTbl(ID - 1) >= Define.MotorState.TMPR_ERROR) Then Return MTStTbl(ID - 1)
         Return NORMAL_CHECK
     End Function
@@ -1043,9 +1043,9 @@ Partial Public Class EditorMain
     ''' </summary>
     Public Sub MotionStateDisp(ByVal ID As Integer, ByVal mode As Integer)
         Dim OldSt As Integer = MTStTbl(ID - 1) : Dim OldCtrl As Integer = CtrlTbl(ID - 1)
-        If GetInfoData(ID, &H44, 0, MTStTbl(ID - 1)) <> 0 Then Exit Sub
+        If GetInfoData(ID, Define.COM_READ_MTST, 0, MTStTbl(ID - 1)) <> 0 Then Exit Sub
         If MTStTbl(ID - 1) <> OldSt Then MTStDtTbl(ID - 1) = DateTime.Now
-        If GetInfoData(ID, &H44, 5, CtrlTbl(ID - 1)) <> 0 Then Exit Sub
+        If GetInfoData(ID, Define.COM_READ_MTST, 5, CtrlTbl(ID - 1)) <> 0 Then Exit Sub
         If CtrlStatusDispOn(ID - 1) Or (CtrlTbl(ID - 1) <> OldCtrl) Then
             CtrlStatusDispOn(ID - 1) = False : ControlStatusDisp(ID)
         End If
@@ -1056,7 +1056,7 @@ Partial Public Class EditorMain
     ''' 現在位置を NPosTbl に読み込み、表示中のIDならモニタに表示する。0:正常 -1:エラー
     ''' </summary>
     Public Function NowPosDisp(ByVal ID As Integer) As Integer
-        If GetInfoData(ID, &H42, 0, NPosTbl(ID - 1)) <> 0 Then Return -1
+        If GetInfoData(ID, Define.COM_READ_NPSN, 0, NPosTbl(ID - 1)) <> 0 Then Return -1
         If (ID = DispFixedID) And cbxMonitorON.Checked Then lblNowPosData.Text = NPosTbl(ID - 1).ToString
         Return 0
     End Function
@@ -1065,7 +1065,7 @@ Partial Public Class EditorMain
     ''' 目標位置を TPosTbl に読み込み、表示中のIDならモニタに表示する
     ''' </summary>
     Public Sub TrgPosDisp(ByVal ID As Integer)
-        If GetInfoData(ID, &H41, 0, TPosTbl(ID - 1)) <> 0 Then Exit Sub
+        If GetInfoData(ID, Define.COM_READ_TPSN, 0, TPosTbl(ID - 1)) <> 0 Then Exit Sub
         If (ID = DispFixedID) And cbxMonitorON.Checked And TargetPosToMonit Then lblTargetData.Text = TPosTbl(ID - 1).ToString
     End Sub
 

@@ -673,10 +673,10 @@ Partial Public Class EditorMain
         Dim point As Integer
         Dim seqseg As Integer
 
-        ' 要求 58 (開始点1, 終了点 MaxPoint)、応答は1点1フレーム
+        ' 要求 (開始点1, 終了点 MaxPoint)、応答は1点1フレーム
         argElement(0) = "1"
         argElement(1) = DefineClass.MaxPoint.ToString
-        CommonClass.ResistSequenceDataLine(ID, CanComm, 58, argElement, 0)
+        CommonClass.ResistSequenceDataLine(ID, CanComm, Define.COM_READ_PONT, argElement, 0)
         ScriptClass.CANHeaderSetting(ID, Header, 6)
         CANPortDiscared()
         If CANPortWrite(Header & CanComm & vbCr) <> 0 Then Return -1
@@ -735,7 +735,7 @@ Partial Public Class EditorMain
         If EndP = 0 Then EndP = DefineClass.MaxPoint
         argElement(0) = StartP.ToString
         argElement(1) = EndP.ToString
-        CommonClass.ResistSequenceDataLine(ID, CanComm, 59, argElement, 0)
+        CommonClass.ResistSequenceDataLine(ID, CanComm, Define.COM_WRIT_PONT, argElement, 0)
         ScriptClass.CANHeaderSetting(ID, Header, 6)
         CANPortDiscared()
         If CANPortWrite(Header & CanComm & vbCr) <> 0 Then Return -1
@@ -744,7 +744,7 @@ Partial Public Class EditorMain
 
         ' 点データフレームは 0x3A 応答と同じ並び: b1 = 点番号, 3B, 速度(2), 位置(3)
         For point = StartP To EndP
-            TDT(0) = &H3B
+            TDT(0) = Define.COM_WRIT_PONT
             TDT(1) = (PointData(ID - 1, point - 1, 1) >> 8) And &HFF
             TDT(2) = PointData(ID - 1, point - 1, 1) And &HFF
             TDT(3) = (PointData(ID - 1, point - 1, 0) >> 16) And &HFF

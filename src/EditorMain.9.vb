@@ -100,7 +100,7 @@ Partial Public Class EditorMain
         StatusDisplayClear()
         Dim OldStop As Boolean = MonitorStop : MonitorStop = True : If Not OldStop Then Thread.Sleep(0)
         ' 53 00(全ID) 01(停止)
-        CommonClass.ResistSequenceDataLine(DispFixedID, ParamStr, &H53, Param, 0)
+        CommonClass.ResistSequenceDataLine(DispFixedID, ParamStr, Define.COM_FORC_STOP, Param, 0)
         ScriptClass.CANHeaderSetting(0, CANLine, 6) : CANLine = CANLine & ParamStr & vbCr
         CANPortDiscared()
         If CANPortWrite(CANLine) = 0 Then
@@ -226,18 +226,18 @@ Partial Public Class EditorMain
         If ConnectedID(ID - 1) <> UNCONNECTED_ Then
             If cbxMonitorON.Checked Then
                 NowPosDisp(ID) : TrgPosDisp(ID)
-                GetInfoData(ID, &H42, 1, SpdTbl(ID - 1)) : GetInfoData(ID, &H42, 2, DiffTbl(ID - 1))
-                GetInfoData(ID, &H43, 0, OCurTbl(ID - 1)) : GetInfoData(ID, &H43, 1, MCurTbl(ID - 1))
-                GetInfoData(ID, &H45, 0, TmprTbl(ID - 1)) : GetInfoData(ID, &H45, 1, PVolTbl(ID - 1))
+                GetInfoData(ID, Define.COM_READ_NPSN, 1, SpdTbl(ID - 1)) : GetInfoData(ID, Define.COM_READ_NPSN, 2, DiffTbl(ID - 1))
+                GetInfoData(ID, Define.COM_READ_CURR, 0, OCurTbl(ID - 1)) : GetInfoData(ID, Define.COM_READ_CURR, 1, MCurTbl(ID - 1))
+                GetInfoData(ID, Define.COM_READ_SENS, 0, TmprTbl(ID - 1)) : GetInfoData(ID, Define.COM_READ_SENS, 1, PVolTbl(ID - 1))
                 MonitorDisp(True)
             End If
             If cbxIOMonitor.Checked Then
-                For i = 0 To 3 : GetInfoData(ID, &H47, i, ADdtTbl(ID - 1, i)) : Next
-                GetInfoData(ID, &H48, 0, DIOdTbl(ID - 1))
+                For i = 0 To 3 : GetInfoData(ID, Define.COM_READ_ADDT, i, ADdtTbl(ID - 1, i)) : Next
+                GetInfoData(ID, Define.COM_READ_DGIO, 0, DIOdTbl(ID - 1))
                 IODisp(True)
             End If
             If cbxPrgStatus.Checked Then
-                GetInfoData(ID, &H44, 2, ExSNTbl(ID - 1)) : GetInfoData(ID, &H44, 3, ExSLTbl(ID - 1)) : GetInfoData(ID, &H44, 4, ExPTTbl(ID - 1))
+                GetInfoData(ID, Define.COM_READ_MTST, 2, ExSNTbl(ID - 1)) : GetInfoData(ID, Define.COM_READ_MTST, 3, ExSLTbl(ID - 1)) : GetInfoData(ID, Define.COM_READ_MTST, 4, ExPTTbl(ID - 1))
                 ProgramStatusDisp(True)
                 ' 実行中の行は表示中のスクリプトの時だけ選択表示する
                 If ExSNTbl(ID - 1) = CInt(nudScriptNo.Value) Then ExLineSel(ExSLTbl(ID - 1))
@@ -267,7 +267,7 @@ Partial Public Class EditorMain
         ModelStr = [Enum].GetNames(GetType(MODEL_NAME))
         ' 再起動が必要な設定項目（モータ設定 28h～2Ah）、(0,0) の行が終端
         ReDim RenewRebootItem(13, 3, 1)
-        For i = 1 To 14
+        For i = 1 To MAX_CTRL_OBJ
             ManagementParamClear(i)
             ModelName(i - 1) = MODEL_NAME.SEED2
             For j = 0 To 2 : RenewRebootItem(i - 1, j, 0) = Define.COM_MOTOR_CFG_MTDV + j : Next

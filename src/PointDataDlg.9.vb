@@ -779,7 +779,7 @@ AllWrite_End_label:
 
         Status = EditorMain.IsScriptState(ID)
         If Status = 0 Then
-            If EditorMain.MTStTbl(ID - 1) >= 11 Then Return -1
+            If EditorMain.MTStTbl(ID - 1) >= Define.MotorState.TMPR_ERROR Then Return -1
             Call EditorMain.StatusDisplayClear()
             waitFlg = EditorMain.MonitorStop
             EditorMain.MonitorStop = True
@@ -790,7 +790,7 @@ AllWrite_End_label:
                     ndat(0) = CInt(nudPDJOGSpeed2(ID - 1).Value).ToString
                 End If
                 ndat(1) = EditorMain.PointData(ID - 1, Pt - 1, 0).ToString
-                Call EditorMain.CommonClass.ResistSequenceDataLine(ID, buf, 102, ndat, 0)
+                Call EditorMain.CommonClass.ResistSequenceDataLine(ID, buf, Define.COM_SPED_AMOV, ndat, 0)
             Else
                 ndat(0) = ID.ToString
                 ndat(1) = Pt.ToString
