@@ -1,6 +1,6 @@
 ' Device stand-in (not part of QuateNex): answers on one end of a socat pty pair as the USB-CAN
-' adapter (LAWICEL-style ASCII: S8/O/C/F/V/t, 0x04) and as SEED units 1..14, per ../shared/notes/protocol.md
-' §2-§4 ([PROPOSED] layouts where the program's code does not decide). Settings, locks, scripts, points,
+' adapter (LAWICEL-style ASCII: S8/O/C/F/V/t, 0x04) and as SEED units 1..14, with the frame layouts the
+' program's code uses (where the code leaves a layout open, the stand-in picks one). Settings, locks, scripts, points,
 ' motion and script runs follow the frames received and the state each unit holds. A plain stand-in for
 ' what the device measures: current (0x43), temperature/voltage (0x45) and IO (0x47/0x48) are fixed
 ' readings, and the adapter status (F) reports no fault.
