@@ -247,7 +247,7 @@ Partial Public Class BasicConfig
     End Function
 
 
-    Private Sub btnConfigMirror_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnConfigMirror.MouseClick
+    Private Sub btnConfigMirror_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnConfigMirror.Click
         Dim tmpMgm(13) As Common.SetUp
 
         EditorMain.GetManagementParam(tmpMgm)
@@ -411,8 +411,6 @@ Partial Public Class BasicConfig
             Else
                 ckbScriptStopEn.BackColor = SystemColors.Control
             End If
-
-            Dim sName = EditorMain.CommonClass.SEED(SelectedID - 1).BSet.MtCtrSt.ScriptRun
 
             If EditorMain.CommonClass.SEED(SelectedID - 1).BSet.MtCtrSt.Motor <> Source.MtCtrSt.Motor Then
                 tmp = False
@@ -725,7 +723,7 @@ Partial Public Class BasicConfig
     ''' <param name="sender">btnExtendedIOを指す</param>
     ''' <param name="e">btnExtendedIOのクリックイベント</param>
     ''' <remarks>拡張IOの設定画面を表示する</remarks>
-    Private Sub btnExtendedIO_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnExtendedIO.MouseClick
+    Private Sub btnExtendedIO_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnExtendedIO.Click
         ' ShowDialog blocks until the extended IO form is closed.
         ' OKなら各BANKのコンボを拡張IOの表示に合わせる(コンボの変更処理でExIoMdへ保存される)
         If ExtendedIO.ShowDialog() = DialogResult.OK Then

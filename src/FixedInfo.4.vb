@@ -6,7 +6,7 @@ Partial Public Class FixedInfo
     ''' and compares. DispId is 1-based, and every per-unit array here is indexed with DispId - 1.
     ''' Any failed packet stops the sequence, so later functions are not sent.
     ''' </summary>
-    Private Sub btnSend_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnSend.MouseClick
+    Private Sub btnSend_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSend.Click
         Dim paramPacket As String = Nothing
         Dim data(255) As Byte
         Dim readLine As String
@@ -14,6 +14,7 @@ Partial Public Class FixedInfo
         Dim prg As Integer
         Dim ret As Integer
         Dim monStop As Boolean
+        Dim monSaved As Boolean = False
         Dim result As DialogResult
 
         ' Function numbers 1 through 15, each exactly once, in send order. Numbers 10 to 15 have
@@ -61,7 +62,7 @@ Partial Public Class FixedInfo
         btnRead.Enabled = False
 
         If EditorMain.ConnectedID(DispId - 1) <> 1 Then
-            Exit Sub
+            GoTo OutOfLine
         End If
 
         ' Script states 1 and 2 and CAN error -1 each get a warning. Any other negative value
@@ -94,6 +95,7 @@ Partial Public Class FixedInfo
                     ' packets are sent.
                     monStop = EditorMain.MonitorStop
                     EditorMain.MonitorStop = True
+                    monSaved = True
 
                     ' If a monitor was running, waits one monitor interval before the first packet
                     ' so sending starts after that monitor cycle.
@@ -375,6 +377,7 @@ CanError:
 
 ' Every GoTo ends here, which puts back the default cursor and re-enables both buttons.
 OutOfLine:
+        If monSaved Then EditorMain.MonitorStop = monStop
         Me.Cursor = Cursors.Default
         btnRead.Enabled = True
         btnSend.Enabled = True

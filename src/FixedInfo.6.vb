@@ -59,26 +59,18 @@ Partial Public Class FixedInfo
             If .FSet.Serial(1) <> Source.Serial(1) Then
                 tbxSerialData.BackColor = EditorMain.DefineClass.EditRenewBack
                 CoincideCount = False
-            Else
-                tbxSerialData.BackColor = Color.White
             End If
             If .FSet.Serial(2) <> Source.Serial(2) Then
                 tbxSerialData.BackColor = EditorMain.DefineClass.EditRenewBack
                 CoincideCount = False
-            Else
-                tbxSerialData.BackColor = Color.White
             End If
             If .FSet.Serial(3) <> Source.Serial(3) Then
                 tbxSerialData.BackColor = EditorMain.DefineClass.EditRenewBack
                 CoincideCount = False
-            Else
-                tbxSerialData.BackColor = Color.White
             End If
             If .FSet.Serial(4) <> Source.Serial(4) Then
                 tbxSerialData.BackColor = EditorMain.DefineClass.EditRenewBack
                 CoincideCount = False
-            Else
-                tbxSerialData.BackColor = Color.White
             End If
 
             'ファームバージョン
@@ -198,7 +190,7 @@ Partial Public Class FixedInfo
     '============================================================================
     'キャンセルボタン 処理（マウスクリック）
     '============================================================================
-    Private Sub btnCancel_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnCancel.MouseClick
+    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
 
         Dim strMsg As String
 
@@ -259,7 +251,7 @@ Partial Public Class FixedInfo
     '============================================================================
     'OKボタン 処理
     '============================================================================
-    Private Sub btnOK_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btnOK.MouseClick
+    Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
 
         ' In display-only mode the dialog closes with OK, and UpdateAllData is not called.
         If EditorMain.Debug_Mode = 0 And EditorMain.Mainte_Mode = 0 Then
@@ -294,7 +286,7 @@ Partial Public Class FixedInfo
     '============================================================================
     '空欄をNumericBoxにコピーすると最大値になるので、最小値セットへ変更
     '============================================================================
-    Private Sub nud_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles nudInstantCurData.Leave, nudMaxADRateData.Leave, _
+    Private Sub nud_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles nudInstantCurData.Leave, nudMaxADRateData.Leave, _
            nudInstantTimeData.Leave, nudPulseData.Leave, nudMotorVoaltageData.Leave, nudMotorTypeData.Leave, nudMotorMaxCurData.Leave, _
            nudMaxRevData.Leave, nudMaxCurData.Leave
 

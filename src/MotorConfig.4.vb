@@ -184,7 +184,7 @@ Partial Public Class MotorConfig
                         If EditorMain.ConfigPassword(0, 2) = Windows.Forms.DialogResult.OK Then
                             If EditorMain.PasswordResult = True Then
                                 EditorMain.PasswordResult = False
-                                ChkFlg = CInt(EditorMain.MotorParamWrite(SelectedID))
+                                ChkFlg = EditorMain.MotorParamWrite(SelectedID)
                                 If ChkFlg = 0 Then
                                     ' Bit 2 of ReadMotorConfigFlag records a successful write.
                                     ' Bits are ORed, so earlier read (1) and file (4) marks are
@@ -211,13 +211,13 @@ Partial Public Class MotorConfig
                         btnRomRead_Color()
                     End If
                 End If
-
-                Me.Cursor = System.Windows.Forms.Cursors.Default
-                gbxConfig.Enabled = True
-                btnRomRead.Enabled = True
-                btnROMWrite.Enabled = True
-                btnSend.Enabled = True
             End If
+
+            Me.Cursor = System.Windows.Forms.Cursors.Default
+            gbxConfig.Enabled = True
+            btnRomRead.Enabled = True
+            btnROMWrite.Enabled = True
+            btnSend.Enabled = True
         End If
     End Sub
 
@@ -266,7 +266,7 @@ Partial Public Class MotorConfig
 
         If CompMotorParam(SelectedID, EditorMain.MotorConfTempDt) = False Then
             ' Edits not yet sent make the user confirm leaving. Cancel keeps the form open.
-            EditorMain.MotorConfigModifyFlag(EditorMain.DispFixedID - 1) = 0
+            EditorMain.MotorConfigModifyFlag(EditorMain.DispFixedID - 1) = 1
             btnRomRead_Color()
             If EditorMain.MessageBx(EditorMain.WRN_MSG_RENEWED, EditorMain.TTL_WRN, MessageBoxButtons.OKCancel, MessageBoxIcon.Exclamation) = Windows.Forms.DialogResult.Cancel Then
                 Exit Sub

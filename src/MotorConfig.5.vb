@@ -5,7 +5,7 @@ Partial Public Class MotorConfig
     ''' One handler serves every editable control. The sender picks which field of the selected
     ''' controller's MSet receives the value.
     ''' </summary>
-    Private Sub nudCurLmt_Validated(sender As Object, e As EventArgs) Handles nudCurLmt.ValueChanged, _
+    Private Sub nudCurLmt_ValueChanged(sender As Object, e As EventArgs) Handles nudCurLmt.ValueChanged, _
         nudCprm1.ValueChanged, nudCprm2.ValueChanged, nudCprm3.ValueChanged, nudCprm4.ValueChanged, _
         nudAutoCurrentDown.ValueChanged, nudSpdLmt.ValueChanged, nudInposition.ValueChanged, _
         nudAccel.ValueChanged, nudDecel.ValueChanged, _
@@ -263,7 +263,7 @@ Partial Public Class MotorConfig
 
     End Sub
 
-    Private Sub btnConfigMirror_MouseClick(sender As Object, e As MouseEventArgs) Handles btnConfigMirror.MouseClick
+    Private Sub btnConfigMirror_Click(sender As Object, e As EventArgs) Handles btnConfigMirror.Click
 
         EditorMain.GetManagementParam(Param)
 
@@ -295,6 +295,7 @@ Partial Public Class MotorConfig
         ' state is shown.
         Dim frmUnlock As New LockUnlock With {.FuncName = LockSetup.ButtonTitle()(1), .SelectedID = SelectedID, .LockState = 0}
         frmUnlock.ShowDialog()
+        frmUnlock.Dispose()
 
         ' Any reply other than 1 leaves the form in the locked state: Send hidden, Unlock shown,
         ' red lock image.

@@ -725,7 +725,7 @@ Public Class PickUpTextDlg
     '========================================================================================
     '   コントロール検索ボタンクリック処理
     '========================================================================================
-    Private Sub btnControlSearch_MouseClick(sender As Object, e As MouseEventArgs) Handles btnControlSearch.MouseClick
+    Private Sub btnControlSearch_Click(sender As Object, e As EventArgs) Handles btnControlSearch.Click
 
 
         ' Each dialog's Language method runs before the walk, so the listing shows the texts as
@@ -980,7 +980,7 @@ Public Class PickUpTextDlg
                             pgControl(idx).pg(blk(idx) - 1) = cntrl3
                         End If
                     Next
-                    If rt Then
+                    If rt Or cnt > 0 Then
                         Array.Sort(tbl)
                         For idx3 As Integer = 0 To cnt - 1
                             str += tbl(idx3)

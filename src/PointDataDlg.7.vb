@@ -103,7 +103,7 @@ Partial Public Class PointDataDlg
                             End If
                         ElseIf (col = 3) Then   '時間設定
                             ' Times are capped at 65535, the largest 16-bit unsigned value.
-                            If val > 65535 Then
+                            If val > 65535 Or val < 0 Then
                                 WarningDlg.Mode = 0
                                 WarningDlg.ButtonFlag = 1
                                 WarningDlg.ErrMessage = EditorMain.ERR_MSG_OVER_16BIT() + vbCrLf
@@ -200,8 +200,7 @@ Partial Public Class PointDataDlg
         ' Configuration is read from a connected controller only while its whole ReadConfigFlag is
         ' 0. Setting bit 0 stops a second read on later open or save.
         If (EditorMain.ConnectedID(SelectedID - 1) <> 0) AndAlso (EditorMain.ReadConfigFlag(SelectedID - 1) = 0) Then
-            Call EditorMain.ConfigRead(SelectedID, 0)
-            EditorMain.ReadConfigFlag(SelectedID - 1) = EditorMain.ReadConfigFlag(SelectedID - 1) Or &H1
+            If EditorMain.ConfigRead(SelectedID, 0) >= 0 Then EditorMain.ReadConfigFlag(SelectedID - 1) = EditorMain.ReadConfigFlag(SelectedID - 1) Or &H1
         End If
         If EditorMain.isFirmEditorVersion(SelectedID) = False Then
             ' The version is shown as bits 16 to 39 in hex, then the low 16 bits padded to four
@@ -245,6 +244,8 @@ Partial Public Class PointDataDlg
 
                     Catch Ex As Exception
                         EditorMain.StatusDisplay(EditorMain.ERR_MSG_POIN_DATA_READ() + Ex.Message + " ")
+                    Finally
+                        If sr IsNot Nothing Then sr.Close()
                     End Try
 
                     ' This runs even after a read error, so the grid and the stored copy show
@@ -269,8 +270,7 @@ Partial Public Class PointDataDlg
         result2 = IDSelectDlg.ShowDialog()
         If result2 <> System.Windows.Forms.DialogResult.OK Then Exit Sub
         If (EditorMain.ConnectedID(SelectedID - 1) <> 0) AndAlso (EditorMain.ReadConfigFlag(SelectedID - 1) = 0) Then
-            Call EditorMain.ConfigRead(SelectedID, 0)
-            EditorMain.ReadConfigFlag(SelectedID - 1) = EditorMain.ReadConfigFlag(SelectedID - 1) Or &H1
+            If EditorMain.ConfigRead(SelectedID, 0) >= 0 Then EditorMain.ReadConfigFlag(SelectedID - 1) = EditorMain.ReadConfigFlag(SelectedID - 1) Or &H1
         End If
 
         If EditorMain.isFirmEditorVersion(SelectedID) = False Then
@@ -296,7 +296,7 @@ Partial Public Class PointDataDlg
                     For i = 0 To EditorMain.DefineClass.MaxPoint - 1
                         ' One line per point: position, SEPERATOR, time. This is the layout the
                         ' open handler splits.
-                        theLine = EditorMain.PointData(SelectedID - 1, i, 0).ToString() & CType(EditorMain.SEPERATOR, String) _
+                        theLine = EditorMain.PointData(SelectedID - 1, i, 0).ToString() & EditorMain.SEPERATOR _
                             & EditorMain.PointData(SelectedID - 1, i, 1).ToString()
                         Call sw.WriteLine(theLine)
                     Next
@@ -494,7 +494,7 @@ Partial Public Class PointDataDlg
     End Sub
 
     '2015/10/15 add start
-    Private Sub btnReleaseAStop_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAllReset.Click
+    Private Sub btnAllReset_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAllReset.Click
         ' The button passes its click on to EditorMain's handler.
         EditorMain.btnReleaseAStop_Click(sender, e)
     End Sub

@@ -54,6 +54,7 @@ Partial Public Class PointDataDlg
         Dim IsSelected As Integer
 
         Dim WriteOK As Integer
+        Dim VerifyRet As Integer
 
         Dim message As String
         Dim title As String
@@ -148,8 +149,7 @@ Partial Public Class PointDataDlg
                 ' Each controller's configuration is read at most once; bit 0 of ReadConfigFlag
                 ' records that the read was done.
                 If EditorMain.ReadConfigFlag(IDf - 1) = 0 Then
-                    EditorMain.ConfigRead(IDf, 0)
-                    EditorMain.ReadConfigFlag(IDf - 1) = EditorMain.ReadConfigFlag(IDf - 1) Or 1
+                    If EditorMain.ConfigRead(IDf, 0) >= 0 Then EditorMain.ReadConfigFlag(IDf - 1) = EditorMain.ReadConfigFlag(IDf - 1) Or 1
                 End If
             End If
 
@@ -189,13 +189,12 @@ Partial Public Class PointDataDlg
         For IDf = 1 To 14
             If SelIDf(IDf - 1) <> 0 Then
 
-                ' The scan stops at the first point whose two fields are both nonzero. A
-                ' controller counts as blank only when the last point examined has both fields
-                ' zero.
+                ' The scan stops at the first point with either field nonzero. A controller
+                ' counts as blank only when the last point examined has both fields zero.
                 For indexf = 1 To EditorMain.DefineClass.MaxPoint
                     chk1 = EditorMain.PointData(IDf - 1, indexf - 1, 0)
                     chk2 = EditorMain.PointData(IDf - 1, indexf - 1, 1)
-                    If (chk1 <> 0) And (chk2 <> 0) Then
+                    If (chk1 <> 0) Or (chk2 <> 0) Then
                         Exit For
                     End If
                 Next
@@ -235,6 +234,7 @@ Partial Public Class PointDataDlg
                     WriteIDs(wri - 1) = IDf
                 End If
             Next
+            If wri = 0 Then GoTo AllWrite_End_label
 
             prewcolor = btnAllWrite.BackColor
             btnAllWrite.BackColor = Color.Gold
@@ -272,20 +272,23 @@ Partial Public Class PointDataDlg
 
                     If EditorMain.PWVerifySel Or EditorMain.PWVerifyFlag Then
                         EditorMain.tssCANStatus.Text = EditorMain.TSS_VERIFYING
-                        PointVerify(IDf)
+                        VerifyRet = PointVerify(IDf)
                         EditorMain.tssCANStatus.Text = EditorMain.TSS_COMPLETE_TO_VRIFY()
                     End If
 
                     pgbPointData.Visible = False
 
-                    ' The final panel colour and modify flag follow WVerifyErCount, overriding
-                    ' what was set from the write result.
-                    If EditorMain.WVerifyErCount <> 0 Then
-                        EditorMain.PointModifyFlag(IDf - 1) = 1
-                        pnlID(IDf - 1).BackColor = Color.White
-                    Else
-                        EditorMain.PointModifyFlag(IDf - 1) = 0
-                        pnlID(IDf - 1).BackColor = EditorMain.DefineClass.MatchColor
+                    ' When verification ran, the final panel colour and modify flag follow
+                    ' PointVerify's result (0 when every point matched), overriding what was set
+                    ' from the write result.
+                    If EditorMain.PWVerifySel Or EditorMain.PWVerifyFlag Then
+                        If VerifyRet <> 0 Then
+                            EditorMain.PointModifyFlag(IDf - 1) = 1
+                            pnlID(IDf - 1).BackColor = Color.White
+                        Else
+                            EditorMain.PointModifyFlag(IDf - 1) = 0
+                            pnlID(IDf - 1).BackColor = EditorMain.DefineClass.MatchColor
+                        End If
                     End If
 
                 End If
@@ -359,6 +362,7 @@ AllWrite_End_label:
         Dim RdNo As Integer
         Dim rtc As Integer
         Dim ReadIDs() As Integer
+        Dim ReadDone(13) As Boolean
 
         Dim ErrIDStr As String
 
@@ -381,8 +385,7 @@ AllWrite_End_label:
             If SelIDf(IDf - 1) <> 0 Then
 
                 If EditorMain.ReadConfigFlag(IDf - 1) = 0 Then
-                    EditorMain.ConfigRead(IDf, 0)
-                    EditorMain.ReadConfigFlag(IDf - 1) = EditorMain.ReadConfigFlag(IDf - 1) Or 1
+                    If EditorMain.ConfigRead(IDf, 0) >= 0 Then EditorMain.ReadConfigFlag(IDf - 1) = EditorMain.ReadConfigFlag(IDf - 1) Or 1
                 End If
             End If
             If SelIDf(IDf - 1) <> 0 Then
@@ -430,6 +433,7 @@ AllWrite_End_label:
                     ReadIDs(RdNo - 1) = IDf
                 End If
             Next
+            If RdNo = 0 Then Exit Sub
 
             prewcolor = btnAllRead.BackColor
             btnAllRead.BackColor = Color.Gold
@@ -452,8 +456,8 @@ AllWrite_End_label:
             For RdNo = 0 To ReadIDs.Length - 1
 
                 IDf = ReadIDs(RdNo)
-                ' Only controllers with ConnectedID = 1 are read. The others keep their data but
-                ' still get the match colour below.
+                ' Only controllers with ConnectedID = 1 are read. The others keep their data and
+                ' are shown as not matched below.
                 If EditorMain.ConnectedID(IDf - 1) = 1 Then
 
                     pgbPointData.Visible = True
@@ -461,6 +465,7 @@ AllWrite_End_label:
 
                     ReadOK = EditorMain.AllPointRead(IDf)
                     If ReadOK = 0 Then
+                        ReadDone(IDf - 1) = True
                         EditorMain.RenewOrgPointData(IDf)
                         OneIDPointDisp(IDf)
                         ' After a successful read the modify flag comes from CompPointData.
@@ -483,8 +488,12 @@ AllWrite_End_label:
 
                 IDf = ReadIDs(RdNo)
 
-                ' Every listed panel gets the match colour, whether or not its read succeeded.
-                pnlID(IDf - 1).BackColor = EditorMain.DefineClass.MatchColor
+                ' A listed panel gets the match colour only when its read succeeded.
+                If ReadDone(IDf - 1) Then
+                    pnlID(IDf - 1).BackColor = EditorMain.DefineClass.MatchColor
+                Else
+                    pnlID(IDf - 1).BackColor = Color.White
+                End If
 
             Next
 
@@ -770,7 +779,7 @@ AllWrite_End_label:
 
         Status = EditorMain.IsScriptState(ID)
         If Status = 0 Then
-            If EditorMain.MTStTbl(ID - 1) >= 11 Then Return -1
+            If EditorMain.MTStTbl(ID - 1) >= Define.MotorState.TMPR_ERROR Then Return -1
             Call EditorMain.StatusDisplayClear()
             waitFlg = EditorMain.MonitorStop
             EditorMain.MonitorStop = True
@@ -781,7 +790,7 @@ AllWrite_End_label:
                     ndat(0) = CInt(nudPDJOGSpeed2(ID - 1).Value).ToString
                 End If
                 ndat(1) = EditorMain.PointData(ID - 1, Pt - 1, 0).ToString
-                Call EditorMain.CommonClass.ResistSequenceDataLine(ID, buf, 102, ndat, 0)
+                Call EditorMain.CommonClass.ResistSequenceDataLine(ID, buf, Define.COM_SPED_AMOV, ndat, 0)
             Else
                 ndat(0) = ID.ToString
                 ndat(1) = Pt.ToString

@@ -51,6 +51,16 @@ Public Class SettingsTests
                  Assert.True(f.rbtCh4OutputD.Checked AndAlso f.ckbFStopH2.Checked AndAlso f.ckbOROTH4.Checked)
                  f.Close()
                  M.BasicConfigFileWrite(1, fileB)
+                 ' 表にない IO 名の欄は知らせて前の値のまま読み、次の保存も最後の行まで書ける
+                 Dim lines = File.ReadAllLines(fileA)
+                 Dim io = Array.FindIndex(lines, Function(l) l.StartsWith(f.BasicConfigItems()(9) & M.SEPERATOR))
+                 Dim v = lines(io).Split(M.SEPERATOR) : v(2) = "Open drain" : lines(io) = String.Join(M.SEPERATOR, v)
+                 Dim fileC = Path.GetTempFileName()
+                 File.WriteAllLines(fileC, lines)
+                 Fx.Press()
+                 Assert.Equal(0, M.BasicConfigFileRead(1, fileC))
+                 Assert.Equal(2, M.CommonClass.SEED(0).BSet.IOMd.Ch2)
+                 Assert.Equal(0, M.BasicConfigFileWrite(1, fileC))
                  M.CommonClass.SEED(0).BSet = keep : M.ModelName(0) = keepModel
                  Assert.Equal(File.ReadAllText(fileA), File.ReadAllText(fileB))
              End Sub)
@@ -74,7 +84,7 @@ Public Class SettingsTests
                                               follows = d.rbtCh18PullDown.Checked AndAlso d.rbtCh28PulUp.Checked
                                               d.btnOK.PerformClick()
                                           End Sub)
-                 Dim click = Sub() GetType(Control).GetMethod("OnMouseClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f.btnExtendedIO, {New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)})
+                 Dim click = Sub() f.btnExtendedIO.PerformClick()
                  click()
                  Assert.True(shown AndAlso follows)
                  Assert.Equal({1, 2, 3, 1}, {f.cbxBank1.SelectedIndex, f.cbxBank2.SelectedIndex, f.cbxBank3.SelectedIndex, f.cbxBank4.SelectedIndex})
@@ -204,7 +214,7 @@ Public Class SettingsTests
     ' 保守モード（起動オプション /mainte で Mainte_Mode = 1）: 固定設定の機種・シリアルを変えてユニット 1 へ送信すると、電源を入れ直した後も同じ値が読める（最後に戻す）
     <Fact> Public Sub FixedSettingsSentInMaintenanceModeReadBackAfterPowerCycle()
         Dim old As String() = Nothing, back As String() = Nothing
-        Dim click = Sub(c As Control) GetType(Control).GetMethod("OnMouseClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)})
+        Dim click = Sub(c As Button) c.PerformClick()
         For Each v As String() In {({"MC3A3", "0102030405"}), Nothing}
             Fx.Ui(Sub()
                       M.Mainte_Mode = 1 : M.DispFixedID = 1 : M.MotorOnOff(1, 0)
@@ -228,6 +238,21 @@ Public Class SettingsTests
 
     ' ID変更: ユニット 1 の ID を 5 に変えると、電源を入れ直して再接続した後は ID 5 として接続される（最後に 1 へ戻す）
     <Fact> Public Sub ChangedIDShowsAfterReconnect()
+        ' 確認でキャンセルすると ID は変えず、モニタは止める前のまま
+        Fx.Ui(Sub()
+                  M.DispFixedID = 1 : M.MonitorStop = False
+                  Fx.OnForm(Of IDChangeDlg)(Sub(d)
+                                                d.cbxID.SelectedIndex = 4
+                                                Fx.OnForm(Of Password)(Sub(p)
+                                                                           Enter(p, "")
+                                                                           Fx.Press("ｷｬﾝｾﾙ")
+                                                                       End Sub)
+                                                d.OK_Button.PerformClick()
+                                                d.Cancel_Button.PerformClick()
+                                            End Sub)
+                  M.ID変更IToolStripMenuItem.PerformClick()
+                  Assert.False(M.MonitorStop)
+              End Sub)
         For Each ids As Integer() In {({1, 5}), ({5, 1})}
             Fx.Ui(Sub()
                       M.DispFixedID = ids(0)
