@@ -23,12 +23,12 @@ Partial Public Class EditorMain
         Dim dumy = New Byte(255) {}
         TempPort = CommonClass.SEED(ID - 1)
         ErrorFlg = 0
+        gOldMonitorStop = MonitorStop
         ' Nothing is sent to a unit whose ConnectedID entry is not 1.
         If ConnectedID(ID - 1) <> 1 Then
             GoTo EROOR_RETURN_1
         End If
         'MonitorStopˆÈŠO’l‚ÌŽž‚ÉˆêŽž’âŽ~ 
-        gOldMonitorStop = MonitorStop
         ' Monitoring is paused before any command goes out. If a monitor was active and not
         ' already stopped, the code waits nudMonitorTime milliseconds so a poll already under way
         ' can finish before the replies below are read.

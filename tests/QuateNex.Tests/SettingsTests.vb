@@ -109,6 +109,12 @@ Public Class SettingsTests
                  M.CommonClass.SEED(0).BSet.StpMd.Motor = 9
                  Assert.Equal(0, M.BasicParamRead(1))
                  Assert.Equal(v, M.CommonClass.SEED(0).BSet.StpMd.Motor)
+                 ' 監視を止めている間に未接続のユニット 2 へ書き込むと、何も送らず監視も止めたまま
+                 M.MonitorStop = True
+                 Fx.Press()
+                 Assert.Equal(-1, M.BasicParamWrite(2, 0))
+                 Assert.True(M.MonitorStop)
+                 M.MonitorStop = False
              End Sub)
     End Sub
 
