@@ -195,13 +195,13 @@ Public Class PointsTests
                  TypeIn(d.nudPtNo, "3") : TypeIn(d.nudEndPtNo, "3") : d.ValidateChildren()   ' 打ち込んで Tab
                  TypeIn(d.nudPtNo, "1")   ' 開始を打ち直す：表示中の数が使われる
                  F.Press(Global.QuateNex.My.MyProject.Forms.MessageBoxDlg.BTN_TTL_OK)   ' モータ OFF なら ON の確認
-                 d.btnPointGo.PerformClick()
                  Dim highest As Integer = Integer.MinValue   ' ポイント 1 に着いてからの最高位置
-                 Assert.True(F.WaitFor(Function()
-                                           M.NowPosDisp(1)
-                                           If M.NPosTbl(0) = 500 OrElse highest > Integer.MinValue Then highest = Math.Max(highest, M.NPosTbl(0))
-                                           Return highest > Integer.MinValue AndAlso M.NPosTbl(0) = -700
-                                       End Function))
+                 F.OnForm(Of PointDataDlg)(Sub(x)   ' 連続ポイントGO のタイマーの間に現在位置を見る
+                                               M.NowPosDisp(1)
+                                               If M.NPosTbl(0) = 500 OrElse highest > Integer.MinValue Then highest = Math.Max(highest, M.NPosTbl(0))
+                                           End Sub, every:=True)
+                 d.btnPointGo.PerformClick()
+                 Assert.True(F.WaitFor(Function() highest > Integer.MinValue AndAlso M.NPosTbl(0) = -700))
                  Assert.Equal(1500, highest)   ' ポイント 2 を通った
                  d.SelIDf(0) = 0
                  d.Close()
